@@ -1,0 +1,614 @@
+Option Strict Off
+Option Explicit On
+
+Imports VB = Microsoft.VisualBasic
+Imports System
+Imports System.Math
+Imports System.Drawing.Drawing2D
+Imports System.Drawing
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows フォーム デザイナで生成されたコード "
+
+#End Region 'Windows フォーム デザイナで生成されたコードの終わり
+
+
+
+
+
+
+
+
+
+    ''' <summary>
+    ''' Draws every live enemy of the stage in m_Back_No. Each block of rows of the (row, slot)
+    ''' tables has its own image and size. The tables must already be sized to at least 57 rows by
+    ''' 36 slots, or indexing throws. Any stage number other than 1 to 4 draws nothing.
+    ''' </summary>
+    Public Sub DrawTeki1_1_V36_Val0_0_1(CanvasWork As Bitmap)
+
+        Dim g As Graphics
+
+
+        ' The four stage checks are separate Ifs, but they test one value against distinct
+        ' numbers, so at most one block runs per call.
+        If m_Back_No = 1 Then
+
+            Dim m As Integer
+
+            ' The first row comes from ch_Teki1_1_C_V1_Val0_0_0_MAX, which is 19, so this loop
+            ' covers rows 19 to 22. Changing that constant moves the start of this block.
+            For m = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+
+                Dim i As Integer
+
+                ' Slots 0 to 35 are read for every row, so the second dimension must hold at least
+                ' 36.
+                For i = 0 To 35
+
+                    ' A slot is drawn only when active is exactly 1 and bonbon is 0. Any other
+                    ' value in either table hides the sprite.
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            ' A fresh matrix is made for every sprite. RotateAt on a shared matrix
+                            ' would add each new rotation to the ones before it.
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            ' Converts the heading dr from radians to degrees and subtracts 90,
+                            ' then rounds to a whole degree with CInt, so fractional degrees are
+                            ' lost. For example, dr = PI/2 gives 0 degrees and dr = 1.0 gives
+                            ' -32.7, which rounds to -33. The pivot is the sprite's own centre, so
+                            ' the sprite turns in place instead of swinging around the canvas
+                            ' origin.
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            ' The transform must be set before DrawImage, because it applies only
+                            ' to draws made after it is assigned.
+                            g.Transform = gm
+
+                            ' The destination rectangle puts the 22x40 sprite's centre on (x, y).
+                            ' At x = 100 and y = 100 its top-left corner is (89, 80). The source
+                            ' rectangle is the same size, so the image is copied 1:1 from its
+                            ' top-left corner without scaling. An image with no Image set makes
+                            ' DrawImage throw.
+                            g.DrawImage(PicSt1_Tg0_3_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 22 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 40 / 2)), New Size(22, 40)), New Rectangle(New System.Drawing.Point(0, 0), New Size(22, 40)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 23 To 29
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicZak1_1_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 16 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 34 / 2)), New Size(16, 34)), New Rectangle(New System.Drawing.Point(0, 0), New Size(16, 34)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            ' Row 56 is drawn last in every stage, so it lands on top of all other enemies. Each
+            ' stage draws that row with a different image.
+            For m = 56 To 56
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt1_Fbs0_3_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 46 / 2)), New Size(24, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(24, 46)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+
+        End If
+
+        If m_Back_No = 2 Then
+
+            Dim m As Integer
+
+            For m = 0 To 5
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt2_Zak1_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 16 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 26 / 2)), New Size(16, 26)), New Rectangle(New Point(0, 0), New Size(16, 26)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 37 To 40
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt2_Tg0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 28 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 44 / 2)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 41 To 44
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt2_Tg1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 34 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 44 / 2)), New Size(34, 44)), New Rectangle(New Point(0, 0), New Size(34, 44)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 45 To 54
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt2_Hou1_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 38 / 2)), New Size(26, 38)), New Rectangle(New Point(0, 0), New Size(26, 38)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 56 To 56
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt2_Fbs1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 54 / 2)), New Size(24, 54)), New Rectangle(New Point(0, 0), New Size(24, 54)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+
+        End If
+
+        If m_Back_No = 3 Then
+
+            Dim m As Integer
+
+            For m = 9 To 11
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt3_Tg1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 50 / 2)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 12 To 14
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt3_Hou1_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 18 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 36 / 2)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            ' Rows 25 to 36 reuse the same 18x36 image as rows 12 to 14.
+            For m = 25 To 36
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt3_Hou1_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 18 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 36 / 2)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+
+            For m = 50 To 54
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt3_Tg0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 30 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 52 / 2)), New Size(30, 52)), New Rectangle(New Point(0, 0), New Size(30, 52)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 56 To 56
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt3_Fbs2_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 48 / 2)), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+
+        End If
+
+        If m_Back_No = 4 Then
+
+            Dim m As Integer
+
+            ' Rows 29 to 40 in stage 4 use the smallest sprite, 10x10, centred by a 5-pixel offset
+            ' each way.
+            For m = 29 To 40
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt4_Zak2_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 10 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 10 / 2)), New Size(10, 10)), New Rectangle(New Point(0, 0), New Size(10, 10)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 41 To 43
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt4_Tg1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 34 / 2)), New Size(24, 34)), New Rectangle(New Point(0, 0), New Size(24, 34)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 53 To 55
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt4_Hou0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 14 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 42 / 2)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+            For m = 56 To 56
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
+
+                        If ch_Teki1_1_V36_Val0_0_1_bonbon(m, i) = 0 Then
+
+                            Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                            gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_1_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i))))
+
+                            g = Graphics.FromImage(CanvasWork)
+                            g.Transform = gm
+
+                            g.DrawImage(PicSt4_Fbs3_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 10 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 40 / 2)), New Size(10, 40)), New Rectangle(New Point(0, 0), New Size(10, 40)), GraphicsUnit.Pixel)
+
+
+                        End If
+
+                    End If
+
+                Next
+
+            Next
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Resets the YW tables for rows 0 to 64 and slots 0 to 39 to their starting values. Every
+    ''' table must already be at least that large, or the first index past its bound throws. After
+    ''' this runs, every slot is inactive, so nothing from this group counts as live until something
+    ''' sets active again.
+    ''' </summary>
+    Public Sub InitTeki1_1_YW_V2_Val0_0_0()
+
+        Dim n As Integer
+
+        ' Row bound 64 means the first dimension of every YW table, and the length of the counter
+        ' array, must be at least 65.
+        For n = 0 To 64
+
+            Dim i As Integer
+
+            For i = 0 To 39
+
+                ' Every slot starts at the same point, 2550 pixels past B270. With B270 = 270 the
+                ' start x is 2820.
+                ch_Teki1_1_YW_V2_Val0_0_0_x(n, i) = B270 + 2550
+                ' Under Option Strict Off, / is floating division, so the Double keeps a half.
+                ' B480 = 480 gives 235, and B480 = 481 gives 235.5.
+                ch_Teki1_1_YW_V2_Val0_0_0_y(n, i) = (B480 - 10) / 2
+                ch_Teki1_1_YW_V2_Val0_0_0_dx(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_dy(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_dr(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_drt(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_acnt(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_stf(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_bonbon(n, i) = 0
+                ch_Teki1_1_YW_V2_Val0_0_0_bonbon_cnt(n, i) = 0
+                ' Cleared last among the per-slot values, so a slot comes back with zeroed motion,
+                ' counters and flags as well as being switched off.
+                ch_Teki1_1_YW_V2_Val0_0_0_active(n, i) = 0
+
+            Next i
+
+            ' The row counter is reset once per row, after all 40 of that row's slots are cleared.
+            ch_Teki1_1_YW_V2_Val0_0_0_cnt(n) = 0
+
+        Next n
+
+    End Sub
+
+End Class
