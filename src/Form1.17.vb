@@ -96,9 +96,9 @@ Partial Public Class Form1
 								
 								' The side parts sit 25 + 0.5 * Rt1_2 to each side of the centre.
 								' For Rt1_2 = 10 that is 30 pixels left and right.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
 								' This flame is 4 * BkfCnt1_1 high, and its lower edge stays at
 								' Py.
@@ -106,23 +106,23 @@ Partial Public Class Form1
 								
 								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 15 + 10, ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 15 + 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 15 - 10, ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 15 - 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
 								' The outer parts spread by 40 + 0.5 * Rt1_2 + 2.8 * Rt1_3. Each
 								' flame is drawn just before its body so the body covers it.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 20, ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 20, ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
 							End If
 						End If
@@ -132,35 +132,35 @@ Partial Public Class Form1
 								
 								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 + 16, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
 								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 6, ch_Teki1_1_Py(i) - 15 + 15 - (6) * ch_Teki1_1_BkfCnt1_1(i), 18, (6) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 17 + 11, ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 17 + 11), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 17 - 9, ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 17 - 9), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
 								' Tg0_3 and Tg0_4 mirror each other: the same offset is subtracted
 								' on one side and added on the other.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_3.Image, ch_Teki1_1_Px(i) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) - 3.3 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_3.Image, CInt(ch_Teki1_1_Px(i) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) - 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_4.Image, ch_Teki1_1_Px(i) - 75 + 90 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 3.3 * ch_Teki1_1_Rt1_4(i), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_4.Image, CInt(ch_Teki1_1_Px(i) - 75 + 90 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 15, ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 15, ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
 							End If
 						End If
@@ -181,7 +181,7 @@ Partial Public Class Form1
 								Mtx4.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
 								G = System.Drawing.Graphics.FromImage(CanvasWork)
 								G.Transform = Mtx4
-								G.DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								Dim Mtx1 As New System.Drawing.Drawing2D.Matrix
 								
@@ -189,12 +189,12 @@ Partial Public Class Form1
 								Mtx1.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
 								G1 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G1.Transform = Mtx1
-								G1.DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G1.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' This is the straight copy of the flame, drawn with no transform.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								Dim Mtx3 As New System.Drawing.Drawing2D.Matrix
 								
@@ -202,7 +202,7 @@ Partial Public Class Form1
 								Mtx3.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
 								G3 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G3.Transform = Mtx3
-								G3.DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G3.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								Dim Mtx2 As New System.Drawing.Drawing2D.Matrix
 								
@@ -210,11 +210,11 @@ Partial Public Class Form1
 								Mtx2.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
 								G2 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G2.Transform = Mtx2
-								G2.DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G2.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								' The barrel image jitters upward by 0 to 11 pixels only while Py
 								' lies between 120 and B480 - 120. Outside that band it is drawn
@@ -241,23 +241,23 @@ Partial Public Class Form1
 								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' The two Hou1_3 parts sit 15 + 0.3 * Rt1_2 to each side of Px.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
 								
 								' The outer flames follow their bodies' spread of 30 + 0.6 * Rt1_2
 								' + 2.7 * Rt1_3, shifted 3 pixels in.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
 									

@@ -69,8 +69,8 @@ Partial Public Class Form1
                                 ' The twin parts mirror around Px - 2 at ±(17 + 0.4 * Rt1_2), so
                                 ' they spread apart as Rt1_2 grows. For example, Rt1_2 = 10 puts
                                 ' them 21 px each side.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, (ch_Teki1_1_Px(i) - 2 - 17 - (0.4 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, (ch_Teki1_1_Px(i) - 2 + 17 + (0.4 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 - 17 - (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 + 17 + (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_3.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 - 24), 50, 50)
                                 ' The flame jitters only while Py is between 120 and B480 - 120.
                                 ' Random.Next(12) returns 0 to 11, which lifts the sprite by up to
@@ -82,36 +82,36 @@ Partial Public Class Form1
                                     Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33), 50, 156)
                                 End If
                                 Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.8 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.8 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
                                 ' The outer pods sit 35 + 0.8 * Rt1_2 + 3.2 * Rt1_3 from the
                                 ' centre. Their flames (+22) and pod bodies (+10) below repeat
                                 ' this x expression, so all three must change together to stay
                                 ' attached.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, (ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, (ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, (ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
+                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, (ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
+                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
 
                                 End If
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, (ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
+                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, (ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
+                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
 
                                 End If
                                 ' The pod bodies are drawn after their flames so each body covers
                                 ' the top of its flame.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, (ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, (ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.2 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.2 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
+                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
 
                             End If
                         End If
@@ -145,8 +145,8 @@ Partial Public Class Form1
                                 ' 180 + Mr1_1 about Px + 15, Py + 15. The side flames are 10 *
                                 ' BkfCnt1_1 tall, with their bottoms held at Py - 5 - 2.8 * Rt1_3
                                 ' so they follow the pods.
-                                g1.DrawImage(PicZak2_1_Bkf00.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) + 7), (ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)) + 10 - (10 * ch_Teki1_1_BkfCnt1_1(i))), 36, (10 * ch_Teki1_1_BkfCnt1_1(i)))
-                                g1.DrawImage(PicZak2_1_Bkf00.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + 7), (ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)) + 10 - (10 * ch_Teki1_1_BkfCnt1_1(i))), 36, (10 * ch_Teki1_1_BkfCnt1_1(i)))
+                                g1.DrawImage(PicZak2_1_Bkf00.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) + 7)), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)) + 10 - (10 * ch_Teki1_1_BkfCnt1_1(i)))), 36, (10 * ch_Teki1_1_BkfCnt1_1(i)))
+                                g1.DrawImage(PicZak2_1_Bkf00.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + 7)), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)) + 10 - (10 * ch_Teki1_1_BkfCnt1_1(i)))), 36, (10 * ch_Teki1_1_BkfCnt1_1(i)))
                                 g1.DrawImage(PicZak3_3.Image, (ch_Teki1_1_Px(i) - 64), (ch_Teki1_1_Py(i) - 5 - 60 - (2 * ch_Teki1_1_Rt1_4(i))), 158, 52)
                                 g1.DrawImage(PicZak3_2.Image, (ch_Teki1_1_Px(i) + 5 - 10 - 7), (ch_Teki1_1_Py(i) - 5 - 70), 20, 60)
                                 g1.DrawImage(PicZak3_2.Image, (ch_Teki1_1_Px(i) + 5 + 10 + 7), (ch_Teki1_1_Py(i) - 5 - 70), 20, 60)
@@ -157,8 +157,8 @@ Partial Public Class Form1
                                 g1.DrawImage(PicZak1_1_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 3, (ch_Teki1_1_Py(i) + 5 - (5 * ch_Teki1_1_BkfCnt1_1(i)))), New Size(36, (5 * ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(0, 0, 36, 40), GraphicsUnit.Pixel)
 
                                 g1.DrawImage(PicZak1_1.Image, (ch_Teki1_1_Px(i) - 5), (ch_Teki1_1_Py(i) - 5), 40, 40)
-                                g1.DrawImage(PicZak2_1.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i))), 50, 60)
-                                g1.DrawImage(PicZak2_1.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i))), 50, 60)
+                                g1.DrawImage(PicZak2_1.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)))), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)))), 50, 60)
+                                g1.DrawImage(PicZak2_1.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)))), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)))), 50, 60)
 
                             End If
                         End If
@@ -168,21 +168,21 @@ Partial Public Class Form1
                             ' The chain's sideways shift grows down its length (factors 0.1 up to
                             ' 4.3 of Rt1_10), so the tail bends more than the head. For example,
                             ' Rt1_10 = 10 shifts the links by about 1, 3, 7, 13, 21, 31 and 43 px.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (0.1 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (0.3 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 32), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (0.7 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 64), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (1.3 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 96), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (3.1 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 160), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, (ch_Teki1_1_Px(i) + (4.3 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 32), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.7 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 64), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (1.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 96), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (3.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 160), 30, 30)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (4.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 30, 30)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10 + (4.6 * ch_Teki1_1_Rt1_10(i))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 50, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + (4.6 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 50, 60)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_1.Image, (ch_Teki1_1_Px(i) - 7), (ch_Teki1_1_Py(i) - 15 - 74), 44, 120)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 15), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, (ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) - (1.5 * ch_Teki1_1_Rt1_4(i))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, (ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + (1.5 * ch_Teki1_1_Rt1_4(i))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) - (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
 
                             ' The six arms fan out from one pivot per side: 25 px right of each
                             ' 50-wide arm's left edge, at its top edge. The left side turns by 2,
@@ -193,43 +193,43 @@ Partial Public Class Form1
                             matrix1.RotateAt(2 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = matrix1
-                            g1.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g1.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             Dim matrix2 As Matrix = New Matrix()
                             matrix2.RotateAt(4 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                             g2.Transform = matrix2
-                            g2.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g2.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             Dim matrix3 As Matrix = New Matrix()
                             matrix3.RotateAt(6 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g3 As Graphics = Graphics.FromImage(CanvasWork)
                             g3.Transform = matrix3
-                            g3.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g3.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             Dim matrix4 As Matrix = New Matrix()
                             matrix4.RotateAt(-2 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g4 As Graphics = Graphics.FromImage(CanvasWork)
                             g4.Transform = matrix4
-                            g4.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g4.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             Dim matrix5 As Matrix = New Matrix()
                             matrix5.RotateAt(-4 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g5 As Graphics = Graphics.FromImage(CanvasWork)
                             g5.Transform = matrix5
-                            g5.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g5.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             Dim matrix6 As Matrix = New Matrix()
                             matrix6.RotateAt(-6 * ch_Teki1_1_Rt1_3(i), (New Point((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35 + 25), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18))))
                             Dim g6 As Graphics = Graphics.FromImage(CanvasWork)
                             g6.Transform = matrix6
-                            g6.DrawImage(PicSt3_Tg0_4.Image, (ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
+                            g6.DrawImage(PicSt3_Tg0_4.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + 35)), (ch_Teki1_1_Py(i) - 15 - 22 - 30 + 18), 50, 240)
 
                             ' Graphics.FromImage starts with an identity transform, so these root
                             ' plates are drawn unrotated. Drawing them last puts them over the
                             ' roots of the arms.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, (ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, (ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
+                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
 
                         End If
                         ' Slot 56 alone is drawn by Display_Ptn_Teki_56_No3.

@@ -69,20 +69,20 @@ Partial Public Class Form1
                             ' 21 pixels hide the top of the flame. The + 8 centres the 24-wide
                             ' flame on the 40-wide body.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 + 59 _
                                         , 24, 9 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 _
                                         , 40, 80)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 + 59 _
                                         , 24, 9 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 _
                                         , 40, 80)
 
@@ -99,30 +99,30 @@ Partial Public Class Form1
                             ' Rt values grow. With Rt1_2 = 10 the Tg0_6 pieces move 4 pixels each
                             ' way, but Tg0_2 moves 12.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_2.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 5 - 17 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 5 - 17 _
                                     , 40, 40)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_2.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 5 - 17 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 5 - 17 _
                                    , 40, 40)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_4.Image _
-                                 , (ch_Teki1_1_Px(i阿) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
+                                 , CInt((ch_Teki1_1_Px(i阿) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿))) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 + 14 _
                                      , 80, 40)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_5.Image _
-                                 , ch_Teki1_1_Px(i阿) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 + 14 _
                                      , 80, 40)
 
                             ' Tg0_3 is drawn last, so it lies on top of the other parts.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 _
                                      , 40, 80)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 _
                                      , 40, 80)
 
@@ -152,31 +152,31 @@ Partial Public Class Form1
                             ' bends into a curve. With Rt1_10 = 10 the segments shift 1, 3, 7, 13,
                             ' 21, 31 and 43 pixels.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 30 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 30 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 60 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 60 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.7 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 90 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.7 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 90 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 1.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 120 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 1.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 120 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 2.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 150 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 2.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 150 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 3.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 180 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 3.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 180 _
                                     , 16, 30)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 4.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 210 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 4.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 _
                                     , 16, 30)
 
                             ' The tip sits directly on the last segment, from Py - 270 to Py -
                             ' 220, and is shifted by 4.6 * Rt1_10.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 4.6 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 210 - 50 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 4.6 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 - 50 _
                                     , 50, 50)
                             ' The 50 by 50 core at Px - 10, Py - 10 is centred on (Px + 15, Py +
                             ' 15). The side pods mirror around the same x.
@@ -189,50 +189,50 @@ Partial Public Class Form1
                             ' the flame's lowest 15 pixels. The + 16 centres the 18-wide flame on
                             ' the 50-wide pod.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16, ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 - 25 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16, ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 - 25 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_1.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 + 33 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_1.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 + 33 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_2.Image _
-                                 , (ch_Teki1_1_Px(i阿) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(i阿) - 1.5 * ch_Teki1_1_Rt1_3(i阿)) _
+                                 , CInt((ch_Teki1_1_Px(i阿) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(i阿) - 1.5 * ch_Teki1_1_Rt1_3(i阿))) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(i阿) + 1.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(i阿) + 1.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_7.Image _
-                                 , ch_Teki1_1_Px(i阿) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) - 0.8 * ch_Teki1_1_Rt1_5(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) - 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_8.Image _
-                                 , ch_Teki1_1_Px(i阿) - 28 + 43 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) + 0.8 * ch_Teki1_1_Rt1_5(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 28 + 43 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) + 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_5.Image _
-                                 , ch_Teki1_1_Px(i阿) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 4.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 4.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_6.Image _
-                                 , ch_Teki1_1_Px(i阿) - 60 + 75 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 4.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 60 + 75 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 4.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
 
@@ -241,20 +241,20 @@ Partial Public Class Form1
                             ' the 150-high Tg1_4 starting at Py - 100, so that part covers it. The
                             ' + 13 centres the 24-wide flame on the 50-wide part.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
@@ -286,97 +286,97 @@ Partial Public Class Form1
                             g.Transform = m
 
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 30 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 30 _
                                     , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 60 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 60 _
                                     , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 0.7 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 90 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.7 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 90 _
                                     , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 1.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 120 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 1.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 120 _
                                     , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 2.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 150 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 2.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 150 _
                                     , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 3.1 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 180 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 3.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 180 _
                                    , 16, 30)
                             g.DrawImage(PicSt4_Tg1_9.Image _
-                                 , ch_Teki1_1_Px(i阿) + 7 + 4.3 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 210 _
+                                 , CInt(ch_Teki1_1_Px(i阿) + 7 + 4.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 _
                                  , 16, 30)
 
                             g.DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 4.6 * ch_Teki1_1_Rt1_10(i阿), ch_Teki1_1_Py(i阿) - 10 - 210 - 50 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 4.6 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 - 50 _
                                     , 50, 50)
                             g.DrawImage(PicSt4_Tg1_0.Image _
                                  , ch_Teki1_1_Px(i阿) - 10, ch_Teki1_1_Py(i阿) - 10 _
                                     , 50, 50)
 
                             g.DrawImage(PicSt4_Tg1_0_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16, ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
                             g.DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 - 25 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
                             g.DrawImage(PicSt4_Tg1_0_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16, ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
                             g.DrawImage(PicSt4_Tg1_0.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 - 25 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
                             g.DrawImage(PicSt4_Tg1_1.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 + 33 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
                             g.DrawImage(PicSt4_Tg1_1.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i阿), ch_Teki1_1_Py(i阿) - 10 + 33 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
 
                             g.DrawImage(PicSt4_Tg1_2.Image _
-                                 , (ch_Teki1_1_Px(i阿) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(i阿) - 1.5 * ch_Teki1_1_Rt1_3(i阿)) _
+                                 , CInt((ch_Teki1_1_Px(i阿) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(i阿) - 1.5 * ch_Teki1_1_Rt1_3(i阿))) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
                             g.DrawImage(PicSt4_Tg1_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(i阿) + 1.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(i阿) + 1.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
 
                             g.DrawImage(PicSt4_Tg1_7.Image _
-                                 , ch_Teki1_1_Px(i阿) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) - 0.8 * ch_Teki1_1_Rt1_5(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) - 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
                             g.DrawImage(PicSt4_Tg1_8.Image _
-                                 , ch_Teki1_1_Px(i阿) - 28 + 43 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) + 0.8 * ch_Teki1_1_Rt1_5(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 28 + 43 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) + 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
 
                             g.DrawImage(PicSt4_Tg1_5.Image _
-                                 , ch_Teki1_1_Px(i阿) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 4.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 4.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
                             g.DrawImage(PicSt4_Tg1_6.Image _
-                                 , ch_Teki1_1_Px(i阿) - 60 + 75 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 4.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 60 + 75 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 4.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
 
                             g.DrawImage(PicSt4_Tg1_4_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
                             g.DrawImage(PicSt4_Tg1_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
                             g.DrawImage(PicSt4_Tg1_4_Bkf00.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
                             g.DrawImage(PicSt4_Tg1_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
@@ -398,20 +398,20 @@ Partial Public Class Form1
                             ' centres the 24-wide flame. Its lower edge stays at Py - 77, 18
                             ' pixels inside the body that begins at Py - 95.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
-                                 , (ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23) _
+                                 , CInt((ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 + 18 - 10 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 10 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 _
                                      , 70, 92)
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
-                                 , (ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23) _
+                                 , CInt((ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 + 18 - 10 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 10 * ch_Teki1_1_BkfCnt1_1(i阿))
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 _
                                      , 70, 92)
 
@@ -422,11 +422,11 @@ Partial Public Class Form1
                         If i阿 = 55 Then
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 _
                                      , 70, 92)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 _
                                      , 70, 92)
 
@@ -434,11 +434,11 @@ Partial Public Class Form1
                             ' above it at Py + 139. It is drawn after that part, so it covers the
                             ' overlap.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_5.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 + 72 _
                                      , 70, 200)
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_5.Image _
-                                 , ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 + 72 _
                                      , 70, 200)
 
@@ -446,23 +446,23 @@ Partial Public Class Form1
                             ' 100-high Hou0_4 that starts at Py - 62. The + 38 centres the 24-wide
                             ' flame on that 100-wide part, which mirrors around Px + 15.
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 + 23 - 12 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 12 * ch_Teki1_1_BkfCnt1_1(i阿))
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 _
                                      , 100, 100)
 
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38 _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 + 23 - 12 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 12 * ch_Teki1_1_BkfCnt1_1(i阿))
 
                             Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_4.Image _
-                                 , ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿) _
+                                 , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 _
                                      , 100, 100)
 
