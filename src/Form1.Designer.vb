@@ -209,7 +209,7 @@ Partial Class Form1
         Me.PicLayerCg14 = New System.Windows.Forms.PictureBox
         Me.PicText_AllClear_1_1 = New System.Windows.Forms.PictureBox
         Me.PicText_ThankYou_1_1 = New System.Windows.Forms.PictureBox
-        Me.PicText_QUARETRA_1_1 = New System.Windows.Forms.PictureBox
+        Me.PicText_SRSG_1_1 = New System.Windows.Forms.PictureBox
         Me.PicText_LanraNor_1_1 = New System.Windows.Forms.PictureBox
         Me.PicJikiSelect01 = New System.Windows.Forms.PictureBox
         Me.PicJikiSelect02 = New System.Windows.Forms.PictureBox
@@ -651,7 +651,7 @@ Partial Class Form1
         CType(Me.PicLayerCg14, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicText_AllClear_1_1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicText_ThankYou_1_1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.PicText_QUARETRA_1_1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicText_SRSG_1_1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicText_LanraNor_1_1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicJikiSelect01, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PicJikiSelect02, System.ComponentModel.ISupportInitialize).BeginInit()
