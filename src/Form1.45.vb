@@ -17,6 +17,73 @@ Partial Public Class Form1
 
 
 
+    ''' <summary>
+    ''' Draws the ring shots of the Val0_0_0 set, the left-hand twin of DrawTeki1_1_V36_Val0_0_1.
+    ''' Each stage draws the rows that PutTeki1_1_V36_Val0_0_0 spawns from, with the same image
+    ''' and size as the twin, except stage 2's rows 0 to 5, which take St2_Zak1_0_Val01.
+    ''' </summary>
+    Public Sub DrawTeki1_1_V36_Val0_0_0(CanvasWork As Bitmap)
+
+        Dim m As Integer
+
+        For m = 0 To 64
+
+            Dim img As Image = Nothing
+            Dim w As Integer
+            Dim h As Integer
+
+            If m_Back_No = 1 Then
+                If m >= ch_Teki1_1_C_V1_Val0_0_0_MAX And m <= 22 Then img = PicSt1_Tg0_3_Val00.Image : w = 22 : h = 40
+                If m >= 23 And m <= 29 Then img = PicZak1_1_Val01.Image : w = 16 : h = 34
+                If m = 56 Then img = PicSt1_Fbs0_3_Val00.Image : w = 24 : h = 46
+            End If
+            If m_Back_No = 2 Then
+                If m >= 0 And m <= 5 Then img = PicSt2_Zak1_0_Val01.Image : w = 16 : h = 26
+                If m >= 37 And m <= 40 Then img = PicSt2_Tg0_2_Val00.Image : w = 28 : h = 44
+                If m >= 41 And m <= 44 Then img = PicSt2_Tg1_2_Val00.Image : w = 34 : h = 44
+                If m >= 45 And m <= 54 Then img = PicSt2_Hou1_0_Val01.Image : w = 26 : h = 38
+                If m = 56 Then img = PicSt2_Fbs1_4_Val00.Image : w = 24 : h = 54
+            End If
+            If m_Back_No = 3 Then
+                If m >= 9 And m <= 11 Then img = PicSt3_Tg1_5_Val00.Image : w = 26 : h = 50
+                If m >= 12 And m <= 14 Or m >= 25 And m <= 36 Then img = PicSt3_Hou1_0_Val00.Image : w = 18 : h = 36
+                If m >= 50 And m <= 54 Then img = PicSt3_Tg0_2_Val00.Image : w = 30 : h = 52
+                If m = 56 Then img = PicSt3_Fbs2_5_Val00.Image : w = 26 : h = 48
+            End If
+            If m_Back_No = 4 Then
+                If m >= 29 And m <= 40 Then img = PicSt4_Zak2_Val02.Image : w = 10 : h = 10
+                If m >= 41 And m <= 43 Then img = PicSt4_Tg1_5_Val00.Image : w = 24 : h = 34
+                If m >= 53 And m <= 55 Then img = PicSt4_Hou0_3_Val00.Image : w = 14 : h = 42
+                If m = 56 Then img = PicSt4_Fbs3_11_Val01.Image : w = 10 : h = 40
+            End If
+
+            If img IsNot Nothing Then
+
+                Dim i As Integer
+
+                For i = 0 To 35
+
+                    If ch_Teki1_1_V36_Val0_0_0_active(m, i) = 1 And ch_Teki1_1_V36_Val0_0_0_bonbon(m, i) = 0 Then
+
+                        Dim gm As New System.Drawing.Drawing2D.Matrix
+
+                        gm.RotateAt(CInt(-90 + (ch_Teki1_1_V36_Val0_0_0_dr(m, i) * 180 / PI)), New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(m, i)), CInt(ch_Teki1_1_V36_Val0_0_0_y(m, i))))
+
+                        Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.Transform = gm
+
+                        g.DrawImage(img, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(m, i) - w / 2), CInt(ch_Teki1_1_V36_Val0_0_0_y(m, i) - h / 2)), New Size(w, h)), New Rectangle(New Point(0, 0), New Size(w, h)), GraphicsUnit.Pixel)
+
+                    End If
+
+                Next
+
+            End If
+
+        Next
+
+    End Sub
+
 
 
 
