@@ -191,10 +191,10 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub Stage1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Stage1ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stage1ToolStripMenuItem.Click
         If Stage1ToolStripMenuItem.Checked = True Then
             InitData1_1()
             ' These two are assigned after InitData1_1, so they keep the values chosen here
@@ -209,7 +209,7 @@ Partial Public Class Form1
         Stage4ToolStripMenuItem.Checked = False
         StageAllToolStripMenuItem.Checked = False
     End Sub
-    Private Sub Stage2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Stage2ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stage2ToolStripMenuItem.Click
         If Stage2ToolStripMenuItem.Checked = True Then
             InitData1_1()
             m_Back_No = 2
@@ -220,7 +220,7 @@ Partial Public Class Form1
         Stage4ToolStripMenuItem.Checked = False
         StageAllToolStripMenuItem.Checked = False
     End Sub
-    Private Sub Stage3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Stage3ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stage3ToolStripMenuItem.Click
         If Stage3ToolStripMenuItem.Checked = True Then
             InitData1_1()
             m_Back_No = 3
@@ -232,7 +232,7 @@ Partial Public Class Form1
         StageAllToolStripMenuItem.Checked = False
     End Sub
 
-    Private Sub Stage4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Stage4ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Stage4ToolStripMenuItem.Click
         If Stage4ToolStripMenuItem.Checked = True Then
             InitData1_1()
             m_Back_No = 4
@@ -244,7 +244,7 @@ Partial Public Class Form1
         StageAllToolStripMenuItem.Checked = False
     End Sub
 
-    Private Sub StageAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StageAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StageAllToolStripMenuItem.Click
         If StageAllToolStripMenuItem.Checked = True Then
             InitData1_1()
             m_Back_No = 0
@@ -258,14 +258,14 @@ Partial Public Class Form1
         Stage4ToolStripMenuItem.Checked = False
     End Sub
 
-    Private Sub TitleBarOnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TitleBarOnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TitleBarOnToolStripMenuItem.Click
         If TitleBarOnToolStripMenuItem.Checked = True Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
         End If
         ' The two title bar items act as a pair, so checking one always clears the other.
         TitleBarOffToolStripMenuItem.Checked = False
     End Sub
-    Private Sub TitleBarOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TitleBarOffToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TitleBarOffToolStripMenuItem.Click
         If TitleBarOffToolStripMenuItem.Checked = True Then
             Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         End If
@@ -273,7 +273,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' This shows the default instance of Form2 without blocking, so repeated clicks reuse that
         ' same form.
         Form2.Show()
