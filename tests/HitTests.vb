@@ -53,6 +53,23 @@ Public Class HitTests
     End Sub
 
     <Fact>
+    Public Sub RingShotsAreDrawnWhereTheyAre()
+        Using g As New Game()
+            g.Play(1)
+            g.Tick()
+            Dim red As New Bitmap(22, 40)
+            Graphics.FromImage(red).Clear(Color.Red)
+            g("PicSt1_Tg0_3_Val00").Image = red
+            ShotOnShip(g)
+            g.Tick()
+            Dim frame = CType(g.Form.BackgroundImage, Bitmap)
+            Dim x As Integer = g("ch_Teki1_1_V36_Val0_0_0_x")(19, 0), y As Integer = g("ch_Teki1_1_V36_Val0_0_0_y")(19, 0)
+            Assert.Equal(Color.Red.ToArgb(), frame.GetPixel(x, y).ToArgb())
+            Assert.NotEqual(Color.Red.ToArgb(), frame.GetPixel(x + 40, y).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnEnemyShotCostsOneLife()
         Using g As New Game()
             g.Play(1)
