@@ -23,29 +23,30 @@ Partial Public Class Form1
 		'***手足体***
 		
 		'頭
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11), 60, 80)
+		Dim Gra0 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+		Gra0.DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11), 60, 80)
 		' Mirrored pair: the left copy subtracts and the right adds the same offset. With Px=100
 		' and Rt1_2=10, the left x is 100-45-8=47 and the right x is 100+15+8=123.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11 + 34), 60, 80)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11 + 34), 60, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11 + 34), 60, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 + 11 + 34), 60, 80)
 		' The height is 6*BkfCnt1_1 and the top is moved up by the same amount, so the flame's
 		' bottom edge stays at Py and it grows upward. A counter of 3 gives a height of 18 from
 		' Py-18 to Py. A counter of 0 draws nothing.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_0_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 3, ch_Teki1_1_Py(ti1_1) - 15 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 15, 24, 6 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+		Gra0.DrawImage(PicSt1_Fbs0_0_Bkf00.Image, ch_Teki1_1_Px(ti1_1) + 3, ch_Teki1_1_Py(ti1_1) - 15 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 15, 24, 6 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		' Drawn after the flame so the body covers the flame's base.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_0.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
+		Gra0.DrawImage(PicSt1_Fbs0_0.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
 		
 		'肩
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13), 60, 80)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13), 60, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13), 60, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13), 60, 80)
 		' The shoulder plates follow only Rt1_2.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27), 50, 60)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27), 50, 60)
+		Gra0.DrawImage(PicSt1_Fbs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27), 50, 60)
+		Gra0.DrawImage(PicSt1_Fbs0_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27), 50, 60)
 		
 		'手首
 		Dim Gra1 As System.Drawing.Graphics
 		' A separate Graphics is needed because its Transform applies only to draws made through
-		' that object. Each plain FromImage call starts with the identity transform.
+		' that object. The shared Gra0 used for the other draws keeps the identity transform.
 		Dim Mat1 As New System.Drawing.Drawing2D.Matrix()
 		' The angle is in degrees, and positive turns clockwise on screen. The pivot x is 10 px
 		' right of the 20-wide bar's left edge, which is its centre. The pivot y is the bar's top,
@@ -69,8 +70,8 @@ Partial Public Class Form1
 		Gra2.DrawImage(PicSt1_Fbs0_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 15), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 + 99, 20, 200)
 		
 		'前腕
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27), 50, 120)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27), 50, 120)
+		Gra0.DrawImage(PicSt1_Fbs0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27), 50, 120)
+		Gra0.DrawImage(PicSt1_Fbs0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1)), CInt(ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27), 50, 120)
 		
 		'足首	回転率　右足
 		
@@ -97,12 +98,12 @@ Partial Public Class Form1
 		Gra4.DrawImage(PicSt1_Fbs0_9.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1) + 4 * ch_Teki1_1_Rt1_6(ti1_1) + 25), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27 + 38 + 116, 30, 260)
 		
 		'膝
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1) - 4 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27 + 38, 80, 160)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1) + 4 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27 + 38, 80, 160)
+		Gra0.DrawImage(PicSt1_Fbs0_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1) - 4 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27 + 38, 80, 160)
+		Gra0.DrawImage(PicSt1_Fbs0_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1) + 4 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27 + 38, 80, 160)
 		
 		'大腿
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27, 200, 80)
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27, 200, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(ti1_1) - 3.1 * ch_Teki1_1_Rt1_3(ti1_1) - 4 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27, 200, 80)
+		Gra0.DrawImage(PicSt1_Fbs0_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(ti1_1) + 3.1 * ch_Teki1_1_Rt1_3(ti1_1) + 4 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 13 - 27 - 27, 200, 80)
 		
 		'松明
 		
@@ -127,10 +128,10 @@ Partial Public Class Form1
 		
 		' The 36-wide flame at +22 has its centre at +40, which is the centre of the 80-wide image
 		' drawn next. It is 22 px tall per counter step.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_4_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 22), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130 + 35 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+		Gra0.DrawImage(PicSt1_Fbs0_4_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 22), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130 + 35 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		
 		' Drawn last so it covers the bases of all three flames.
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130, 80, 160)
+		Gra0.DrawImage(PicSt1_Fbs0_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130, 80, 160)
 		
 		'右足
 		Dim Gra7 As System.Drawing.Graphics
@@ -149,9 +150,19 @@ Partial Public Class Form1
 		Gra8.Transform = Mat8
 		Gra8.DrawImage(PicSt1_Fbs0_4_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 28), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130 + 35 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1), 24, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_4_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 22), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130 + 35 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+		Gra0.DrawImage(PicSt1_Fbs0_4_Bkf00.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 22), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130 + 35 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 		
-		System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt1_Fbs0_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130, 80, 160)
+		Gra0.DrawImage(PicSt1_Fbs0_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15 - 27 - 130, 80, 160)
+		
+		Gra0.Dispose()
+		Gra1.Dispose()
+		Gra2.Dispose()
+		Gra3.Dispose()
+		Gra4.Dispose()
+		Gra5.Dispose()
+		Gra6.Dispose()
+		Gra7.Dispose()
+		Gra8.Dispose()
 		
 	End Sub
 End Class
