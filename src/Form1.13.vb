@@ -23,6 +23,7 @@ Partial Public Class Form1
                     50, _
                     60)
         '脚
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         ' The 0.4 factor makes X a Double. CSng narrows it to Single so the Single overload of
         ' DrawImage is chosen, and the Integer Y widens to match. With Px = 100 and Rt1_2 = 10,
@@ -32,6 +33,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(ti1_1) - 15 + 28 + 52, _
                     36, _
                     232)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_2.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + 7), _
@@ -39,12 +41,14 @@ Partial Public Class Form1
                     36, _
                     232)
         '耳
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_0.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), _
                     ch_Teki1_1_Py(ti1_1) - 15 + 28, _
                     50, _
                     60)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_0.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -52,12 +56,14 @@ Partial Public Class Form1
                     50, _
                     60)
         '羽根
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.4 * ch_Teki1_1_Rt1_2(ti1_1) - 2 * ch_Teki1_1_Rt1_3(ti1_1)), _
                     ch_Teki1_1_Py(ti1_1) - 15 + 28 - 9, _
                     80, _
                     100)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(ti1_1) + 2 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -65,6 +71,7 @@ Partial Public Class Form1
                     80, _
                     100)
         '胴体
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         ' The strip grows upward. Its top rises 11 px per BkfCnt1_1 step while its bottom stays at
         ' Py - 39. A count of 3 gives a 33 px strip from Py - 72 to Py - 39. The +7 puts its
@@ -74,6 +81,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(ti1_1) - 15 - 31 + 7 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
                     26, _
                     11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_3.Image, _
                     ch_Teki1_1_Px(ti1_1) - 35, _
@@ -81,6 +89,7 @@ Partial Public Class Form1
                     100, _
                     60)
         '腕
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         ' Arms spread 2.5 px per Rt1_2 step on each side, while legs and ears spread only 0.4 px.
         ' Rt1_2 = 10 moves the arms 25 px outward but the ears only 4 px.
@@ -89,6 +98,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1, _
                     60, _
                     50)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_5.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -129,6 +139,7 @@ Partial Public Class Form1
                      40, _
                      21 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         '脚正面
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         ' The same strip is drawn three times: at -20°, at +20°, and upright, with the upright
         ' copy on top. The 80x100 leg image drawn next covers the bases of the strips, which sit
@@ -138,6 +149,7 @@ Partial Public Class Form1
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 65 + 38 - 21 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
                      40, _
                      21 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 1.2 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -172,12 +184,14 @@ Partial Public Class Form1
                       ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 65 + 38 - 21 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
                       40, _
                       21 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1_Bkf00.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 1.2 * ch_Teki1_1_Rt1_4(ti1_1) + 20), _
                       ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 65 + 38 - 21 * ch_Teki1_1_BkfCnt1_1(ti1_1), _
                       40, _
                       21 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 1.2 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -185,6 +199,7 @@ Partial Public Class Form1
                       80, _
                       100)
         '突起物上
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_2.Image, _
                      ch_Teki1_1_Px(ti1_1) - 3, _
@@ -192,12 +207,14 @@ Partial Public Class Form1
                      36, _
                      232)
         '足首上
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_6.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1)), _
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35, _
                      100, _
                      80)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_7.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -205,12 +222,14 @@ Partial Public Class Form1
                      100, _
                      80)
         '棒
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_8.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 4.1 * ch_Teki1_1_Rt1_4(ti1_1)), _
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 29, _
                      50, _
                      260)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_8.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 4.1 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -250,12 +269,14 @@ Partial Public Class Form1
                      260)
         ' The caps are drawn after both rings so they cover the ring bases, which end 10 px below
         ' the caps' top at Py - 101.
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 4.9 * ch_Teki1_1_Rt1_4(ti1_1)), _
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX, _
                      80, _
                      100)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 4.9 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -278,6 +299,7 @@ Partial Public Class Form1
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 37 - 212, _
                      50, _
                      260)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_10.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -297,6 +319,7 @@ Partial Public Class Form1
                      ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 37 - 212, _
                      50, _
                      260)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_10.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -304,6 +327,7 @@ Partial Public Class Form1
                      50, _
                      260)
         '小鎖の本体
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         ' The chain bodies are drawn last so that, spanning Py - 84 to Py - 34, they cover the
         ' lower 48 px of the chain images, whose bottoms sit at Py - 36.
@@ -312,12 +336,30 @@ Partial Public Class Form1
                       ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 37, _
                       60, _
                       50)
+        g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_9.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 0.6 * ch_Teki1_1_Rt1_2(ti1_1)), _
                       ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 37, _
                       60, _
                       50)
+        g.Dispose()
+        g1.Dispose()
+        g2.Dispose()
+        g3.Dispose()
+        g4.Dispose()
+        g5.Dispose()
+        g6.Dispose()
+        g7.Dispose()
+        g8.Dispose()
+        matrix1.Dispose()
+        matrix2.Dispose()
+        matrix3.Dispose()
+        matrix4.Dispose()
+        matrix5.Dispose()
+        matrix6.Dispose()
+        matrix7.Dispose()
+        matrix8.Dispose()
     End Sub
 
 
