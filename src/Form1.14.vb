@@ -214,6 +214,14 @@ Partial Public Class Form1
         Dim g20_0 As Graphics = Graphics.FromImage(CanvasWork)
         g20_0.DrawImage(PicSt3_Fbs2_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(ti1_1) + 0.6 * ch_Teki1_1_Rt1_3(ti1_1) + 2.9 * ch_Teki1_1_Rt1_4(ti1_1)),
                           ch_Teki1_1_Py(ti1_1) - 15 - 28 - 16 - 103 + 30 - 91, 100, 200)
+
+        For Each d As IDisposable In New IDisposable() {g00, g10, g11, g_0_Bkf00, g_0_Bkf01, g0, g1, g2, g3, g4,
+                                                        g50, g51, g52, g53, g531, g54, g7, g71, g8, g81,
+                                                        g91, g9_1, g92, g9_2, g10_1, g11_1, g11_0, g10_0,
+                                                        g20_1, g21_1, g21_0, g20_0,
+                                                        Canvas50, Canvas52, Canvas53, Canvas54, Canvas10, Canvas11, Canvas20, Canvas21}
+            d.Dispose()
+        Next
     End Sub
 
 End Class
