@@ -37,6 +37,7 @@ Partial Public Class Form1
                                 ' overlap.
                                 g.DrawImage(PicZak1_1_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 3, ch_Teki1_1_Py(i) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(i)), New Size(3 + 30 + 3, 5 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(36, 40)), GraphicsUnit.Pixel)
                                 g.DrawImage(PicZak1_1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
+                                g.Dispose() : ptf.Dispose()
                             End If
                         End If
                         '［戦艦２］
@@ -119,27 +120,27 @@ Partial Public Class Form1
                                 Dim g As Graphics
                                 g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 10 + 31, 50, 60)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 + 31 + 32, 50, 60)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 + 31 + 32, 50, 60)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 ' Both flames are centred on x = Px + 15, with their bottom edges
                                 ' at Py + 2. The taller Ef00 flame, 36 px per BkfCnt1_1 step, is
                                 ' drawn first so the 6 px-per-step flame shows over it. The 50 by
                                 ' 50 body spans Py - 10 to Py + 40 and covers their lowest 12 px.
                                 g.DrawImage(PicSt1_Tg0_0_Bkf00_Ef00.Image, ch_Teki1_1_Px(i) + 5, ch_Teki1_1_Py(i) - 10 + 12 - 3 * 12 * ch_Teki1_1_BkfCnt1_1(i), 20, 3 * 12 * ch_Teki1_1_BkfCnt1_1(i))
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 10 + 12 - 1 * 6 * ch_Teki1_1_BkfCnt1_1(i), 22, 1 * 6 * ch_Teki1_1_BkfCnt1_1(i))
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 10, 50, 50)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 ' The two claws mirror about x = Px + 15. On each side they move
                                 ' out 1.2 px per unit of Rt1_2 and 6.3 px per unit of Rt1_3.
                                 g.DrawImage(PicSt1_Tg0_3.Image, CType(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 6.3 * ch_Teki1_1_Rt1_3(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29, 60, 50)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_4.Image, CType(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 6.3 * ch_Teki1_1_Rt1_3(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29, 60, 50)
 
                                 '先端だけ。
@@ -187,12 +188,12 @@ Partial Public Class Form1
                                 g9.DrawImage(PicSt1_Tg0_5_Bkf01.Image, CType(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 6.3 * ch_Teki1_1_Rt1_3(i) - 3.5 * ch_Teki1_1_Rt1_3(i) + 5 + 22, Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24 + 27 - 11 * ch_Teki1_1_BkfCnt1_1(i), 16, 11 * ch_Teki1_1_BkfCnt1_1(i))
 
                                 '▲硬い棒1。中央、底.
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 ' This flame and the Tg0_5 image are both centred 30 px right of
                                 ' the image's left edge. The image starts at Py - 39, so drawing
                                 ' the flame first lets the image hide the flame's lowest 27 px.
                                 g.DrawImage(PicSt1_Tg0_5_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 6.3 * ch_Teki1_1_Rt1_3(i) - 3.5 * ch_Teki1_1_Rt1_3(i) + 14, Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24 + 27 - 11 * ch_Teki1_1_BkfCnt1_1(i), 32, 11 * ch_Teki1_1_BkfCnt1_1(i))
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_5.Image, CType(ch_Teki1_1_Px(i) - 15 - 30 - 1.2 * ch_Teki1_1_Rt1_2(i) - 6.3 * ch_Teki1_1_Rt1_3(i) - 3.5 * ch_Teki1_1_Rt1_3(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24, 60, 120)
 
                                 '▲右硬い棒1。中央、底.
@@ -214,9 +215,9 @@ Partial Public Class Form1
                                 g7.Transform = ptf7
                                 g7.DrawImage(PicSt1_Tg0_5_Bkf01.Image, CType(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 6.3 * ch_Teki1_1_Rt1_3(i) + 3.5 * ch_Teki1_1_Rt1_3(i) - 5 + 22, Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24 + 27 - 11 * ch_Teki1_1_BkfCnt1_1(i), 16, 11 * ch_Teki1_1_BkfCnt1_1(i))
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_5_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 6.3 * ch_Teki1_1_Rt1_3(i) + 3.5 * ch_Teki1_1_Rt1_3(i) + 14, Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24 + 27 - 11 * ch_Teki1_1_BkfCnt1_1(i), 32, 11 * ch_Teki1_1_BkfCnt1_1(i))
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_5.Image, CType(ch_Teki1_1_Px(i) - 15 + 30 + 1.2 * ch_Teki1_1_Rt1_2(i) + 6.3 * ch_Teki1_1_Rt1_3(i) + 3.5 * ch_Teki1_1_Rt1_3(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 + 29 - 24, 60, 120)
 
                                 Dim ptf10 As New Drawing2D.Matrix
@@ -246,12 +247,12 @@ Partial Public Class Form1
                                 g12.DrawImage(PicSt1_Tg0_6.Image, CType(ch_Teki1_1_Px(i) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i) + 80 - 32, Integer), ch_Teki1_1_Py(i) - 10 - 34 - 170, 30, 200)
 
                                 '[左右のブッチライン]
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 ' The Tg0_2 pair mirrors about x = Px + 15. It is drawn after the
                                 ' lower Tg0_6 images, so it covers them where they overlap between
                                 ' Py - 44 and Py - 14.
                                 g.DrawImage(PicSt1_Tg0_2.Image, CType(ch_Teki1_1_Px(i) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 - 34, 80, 100)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_2.Image, CType(ch_Teki1_1_Px(i) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 - 34, 80, 100)
 
                                 Dim ptf13 As New Drawing2D.Matrix
@@ -269,12 +270,14 @@ Partial Public Class Form1
                                 g14.Transform = ptf14
                                 g14.DrawImage(PicSt1_Tg0_6.Image, CType(ch_Teki1_1_Px(i) - 25 + 40 + 0.4 * ch_Teki1_1_Rt1_2(i) + 25, Integer), ch_Teki1_1_Py(i) - 10 - 34 - 86 - 158, 30, 200)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 ' These are drawn last, so they cover every other part of the
                                 ' crab.
                                 g.DrawImage(PicSt1_Tg0_5.Image, CType(ch_Teki1_1_Px(i) - 15 - 30 - 0.4 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 - 86, 60, 120)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicSt1_Tg0_5.Image, CType(ch_Teki1_1_Px(i) - 15 + 30 + 0.4 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 10 - 34 - 86, 60, 120)
+                                g.Dispose() : g1.Dispose() : g2.Dispose() : g3.Dispose() : g4.Dispose() : g5.Dispose() : g6.Dispose() : g7.Dispose() : g9.Dispose() : g10.Dispose() : g10_2.Dispose() : g11.Dispose() : g12.Dispose() : g13.Dispose() : g14.Dispose()
+                                ptf.Dispose() : ptf1.Dispose() : ptf2.Dispose() : ptf3.Dispose() : ptf4.Dispose() : ptf5.Dispose() : ptf6.Dispose() : ptf7.Dispose() : ptf10.Dispose() : ptf10_2.Dispose() : ptf11.Dispose() : ptf12.Dispose() : ptf13.Dispose() : ptf14.Dispose()
                             End If
                         End If
 
@@ -287,7 +290,7 @@ Partial Public Class Form1
                                 ' These flames are drawn first, so the side parts drawn later
                                 ' cover them.
                                 g.DrawImage(PicZak2_1_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i) + 7, Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i) + 10 - 10 * ch_Teki1_1_BkfCnt1_1(i), Integer), 3 + 30 + 3, 10 * ch_Teki1_1_BkfCnt1_1(i))
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak2_1_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i) + 7, Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i) + 10 - 10 * ch_Teki1_1_BkfCnt1_1(i), Integer), 3 + 30 + 3, 10 * ch_Teki1_1_BkfCnt1_1(i))
 
                                 Dim ptf As New Drawing2D.Matrix
@@ -307,20 +310,21 @@ Partial Public Class Form1
                                 h2.Transform = ptf2
                                 h2.DrawImage(PicZak3_2.Image, CType(ch_Teki1_1_Px(i) + 5 + 10 + 2 + 8 + 1.2 * ch_Teki1_1_Rt1_3(i), Integer), CType(ch_Teki1_1_Py(i) - 5 - 29 - 21 - 3.8 * ch_Teki1_1_Rt1_4(i), Integer), 20, 60)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak3_1.Image, ch_Teki1_1_Px(i) + 5 - 10 - 2, ch_Teki1_1_Py(i) - 5 + 29, 20, 60)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak3_1.Image, ch_Teki1_1_Px(i) + 5 + 10 + 2, ch_Teki1_1_Py(i) - 5 + 29, 20, 60)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak1_1_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 3, ch_Teki1_1_Py(i) + 5 - 5 * ch_Teki1_1_BkfCnt1_1(i)), New Size(3 + 30 + 3, 5 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(36, 40)), GraphicsUnit.Pixel)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak1_1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
 
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
-                                g = Graphics.FromImage(CanvasWork)
+                                g.Dispose() : g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
+                                g.Dispose() : h.Dispose() : h2.Dispose() : ptf.Dispose() : ptf2.Dispose()
                             End If
                         End If
 
