@@ -18,6 +18,7 @@ Partial Public Class Form1
         ' Py-47.
         CanvasWorkG.DrawImage(PicZak4_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(ti1_1) - 4, ch_Teki1_1_Py(ti1_1) - 37 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1)), New Size(38, 6 * ch_Teki1_1_BkfCnt1_1(ti1_1))), New Rectangle(New Point(0, 0), New Size(38, 58)), GraphicsUnit.Pixel)
 
+        CanvasWorkG.Dispose()
         CanvasWorkG = Graphics.FromImage(CanvasWork)
         CanvasWorkG.DrawImage(PicZak4_0.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 37, 50, 104)
 
@@ -27,6 +28,7 @@ Partial Public Class Form1
         Matrix1.RotateAt(KakuDo, New Point(ch_Teki1_1_Px(ti1_1) + 15, ch_Teki1_1_Py(ti1_1) + 15))
 
         ' 描画先とするImageオブジェクトのグラフィックスコンテキストを作成する
+        CanvasWorkG.Dispose()
         CanvasWorkG = Graphics.FromImage(CanvasWork)
 
         ' Only drawing after this point rotates; the exhaust and shadow above stay upright.
@@ -48,6 +50,7 @@ Partial Public Class Form1
         CanvasWorkG.DrawImage(PicZak2_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
         CanvasWorkG.DrawImage(PicZak2_1_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 12), ch_Teki1_1_Py(ti1_1) - 15 + 17 - 8 * ch_Teki1_1_BkfCnt1_1(ti1_1), 26, 8 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         CanvasWorkG.DrawImage(PicZak2_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
+        CanvasWorkG.Dispose()
 
     End Sub
 
