@@ -10,9 +10,11 @@ Partial Public Class Form1
             ' Blast height grows by 5 px per count, drawn upward so its bottom stays at Py-28;
             ' e.g. count 4 gives 20 px tall, top at Py-48.
             g1nn.DrawImage(PicSt4_Hou0_0_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 20 + 22, ch_Teki1_1_Py(ti1_1) - 10 - 29 + 11 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1), 26, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            g1nn.Dispose()
         End If
         Dim g1kk As Graphics = Graphics.FromImage(CanvasWork)
         g1kk.DrawImage(PicSt4_Hou0_0.Image, ch_Teki1_1_Px(ti1_1) - 20, ch_Teki1_1_Py(ti1_1) - 10 - 29, 70, 92)
+        g1kk.Dispose()
 
         Teki1_1_Kaihei2_5(ti1_1)
 
@@ -34,6 +36,8 @@ Partial Public Class Form1
         End If
 
         g.DrawImage(PicSt4_Hou0_2.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 10, 50, 50)
+        g.Dispose()
+        m.Dispose()
     End Sub
     ''' <summary>
     ''' Draws the same turret without the base or the blast.
@@ -55,6 +59,8 @@ Partial Public Class Form1
             g.DrawImage(PicSt4_Hou0_1.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5 + 40, 40, 56)
         End If
         g.DrawImage(PicSt4_Hou0_2.Image, ch_Teki1_1_Px(ti1_1) - 10, ch_Teki1_1_Py(ti1_1) - 10, 50, 50)
+        g.Dispose()
+        m.Dispose()
     End Sub
 
 End Class
