@@ -137,6 +137,7 @@ Partial Public Class Form1
     Sub DisplayTeki1_1_Bakuhatuen1_1_0(
         ByVal CanvasWork As Bitmap
     )
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         For i As Integer = 0 To 64
             For n As Integer = 0 To 64
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i, n) = 1 Then
@@ -149,13 +150,13 @@ Partial Public Class Form1
                             ' Slot n picks the tier: 0-15 draw 20 px, 16-31 draw 40 px, 32-47 draw
                             ' 60 px and 48-64 draw 80 px. Each tier copies an 80 x 80 cell from
                             ' row 0 and is centred on the particle point.
-                            If n >= 0 And n <= 15 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 10), New Size(20, 20)), New Rectangle(New Point(4 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 16 And n <= 31 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 20), New Size(40, 40)), New Rectangle(New Point(8 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 32 And n <= 47 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 30), New Size(60, 60)), New Rectangle(New Point(12 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 48 And n <= 55 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40), New Size(80, 80)), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 0 And n <= 15 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 10), New Size(20, 20)), New Rectangle(New Point(4 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 16 And n <= 31 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 20), New Size(40, 40)), New Rectangle(New Point(8 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 32 And n <= 47 Then g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 30), New Size(60, 60)), New Rectangle(New Point(12 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 48 And n <= 55 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40), New Size(80, 80)), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
                             ' Slots 56-64 use the same cell as 48-55 but take it from PicZbak5b
                             ' instead of PicZbak5b_y.
-                            If n >= 56 And n <= 64 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40), New Size(80, 80)), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 56 And n <= 64 Then g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40), New Size(80, 80)), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
                         End If
 
                         If ch_Teki1_1_BonBon_Cnt(i) >= 12 And ch_Teki1_1_BonBon_Cnt(i) <= 22 Then
@@ -163,16 +164,17 @@ Partial Public Class Form1
                             ' per step and its corner moves in by half that amount. It stays
                             ' centred and reaches size 0 at 22; the 40-pixel tier at counter 17 is
                             ' drawn 20 pixels wide at x - 10.
-                            If n >= 0 And n <= 15 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(20 - (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 20 - (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(4 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 16 And n <= 31 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(40 - (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 40 - (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(8 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 32 And n <= 47 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(60 - (6 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 60 - (6 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(12 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 48 And n <= 55 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
-                            If n >= 56 And n <= 64 Then Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 0 And n <= 15 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)), New Size(20 - (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 20 - (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(4 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 16 And n <= 31 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 20 + (2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(40 - (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 40 - (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(8 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 32 And n <= 47 Then g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 30 + (3 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(60 - (6 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 60 - (6 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(12 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 48 And n <= 55 Then g.DrawImage(PicZbak5b_y.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
+                            If n >= 56 And n <= 64 Then g.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) - 40 + (4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), New Size(80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), 80 - (8 * (ch_Teki1_1_BonBon_Cnt(i) - 12)))), New Rectangle(New Point(20 * 20, 0 * 20), New Size(4 * 20, 4 * 20)), GraphicsUnit.Pixel)
                         End If
                     End If
                 End If
             Next
         Next
+        End Using
     End Sub
 
     ''' <summary>
