@@ -315,8 +315,8 @@ Partial Public Class Form1
                     '追加コマンド4
                     'バンバン判定
                     If ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' The test runs when the player is active or not yet hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs when the player is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             '●1
                             If ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 50 Then
