@@ -33,6 +33,8 @@ Partial Public Class Form1
                             ' (0, 0), so only the top-left 20x36 of the image is used, with no
                             ' scaling.
                             gr.DrawImage(PicZak1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 10, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 18), New Size(20, 36)), New Rectangle(New Point(0, 0), New Size(20, 36)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             ' Only the value 10 is cleared back to 0, and only for slots that were
                             ' just drawn. Other stf values are left as they are.
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
@@ -56,6 +58,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 16x32 sprite, centred with offsets 8 and 16.
                             gr.DrawImage(PicSt1_Tg0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 8, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 16), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -77,6 +81,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 22x46 sprite, centred with offsets 11 and 23.
                             gr.DrawImage(PicSt1_Fbs0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 11, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 23), New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -100,6 +106,8 @@ Partial Public Class Form1
                             ' 26x36 sprite. The x offset of 13 is half of 26, and the y offset of
                             ' 18 is half of 36.
                             gr.DrawImage(PicSt2_Zak1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 13, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 18), New Size(26, 36)), New Rectangle(New Point(0, 0), New Size(26, 36)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -120,6 +128,8 @@ Partial Public Class Form1
                             Dim gr As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             gr.Transform = mtx
                             gr.DrawImage(PicSt2_Tg0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 8, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 16), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -138,6 +148,8 @@ Partial Public Class Form1
                             Dim gr As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             gr.Transform = mtx
                             gr.DrawImage(PicSt2_Tg1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 8, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 16), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -158,6 +170,8 @@ Partial Public Class Form1
                             Dim gr As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             gr.Transform = mtx
                             gr.DrawImage(PicSt2_Hou1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 21, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 30), New Size(42, 60)), New Rectangle(New Point(0, 0), New Size(42, 60)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -177,6 +191,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 26x42 sprite, centred with offsets 13 and 21.
                             gr.DrawImage(PicSt2_Fbs1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 13, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 21), New Size(26, 42)), New Rectangle(New Point(0, 0), New Size(26, 42)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -200,6 +216,8 @@ Partial Public Class Form1
                             ' 24x50 sprite, centred with offsets 12 and 25. Slots 50 to 54 below
                             ' use the same size with a different image.
                             gr.DrawImage(PicSt3_Zak1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 12, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 25), New Size(24, 50)), New Rectangle(New Point(0, 0), New Size(24, 50)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -218,6 +236,8 @@ Partial Public Class Form1
                             Dim gr As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             gr.Transform = mtx
                             gr.DrawImage(PicSt3_Tg0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 12, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 25), New Size(24, 50)), New Rectangle(New Point(0, 0), New Size(24, 50)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -237,6 +257,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 16x30 sprite, centred with offsets 8 and 15.
                             gr.DrawImage(PicSt3_Fbs2_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 8, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 15), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -259,6 +281,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 18x20 sprite, centred with offsets 9 and 10.
                             gr.DrawImage(PicSt4_Zak1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 9, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 10), New Size(18, 20)), New Rectangle(New Point(0, 0), New Size(18, 20)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -278,6 +302,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 22x28 sprite, centred with offsets 11 and 14.
                             gr.DrawImage(PicSt4_Zak2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 11, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 14), New Size(22, 28)), New Rectangle(New Point(0, 0), New Size(22, 28)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -297,6 +323,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' The narrowest sprite here, 8x24, centred with offsets 4 and 12.
                             gr.DrawImage(PicSt4_Tg1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 4, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 12), New Size(8, 24)), New Rectangle(New Point(0, 0), New Size(8, 24)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -317,6 +345,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 24x42 sprite, centred with offsets 12 and 21.
                             gr.DrawImage(PicSt4_Hou0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 12, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 21), New Size(24, 42)), New Rectangle(New Point(0, 0), New Size(24, 42)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
@@ -336,6 +366,8 @@ Partial Public Class Form1
                             gr.Transform = mtx
                             ' 10x34 sprite, centred with offsets 5 and 17.
                             gr.DrawImage(PicSt4_Fbs3_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(I, J) - 5, ch_Teki1_1_C_V1_Val0_0_0_y(I, J) - 17), New Size(10, 34)), New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mtx.Dispose()
                             If ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 10 Then
                                 ch_Teki1_1_C_V1_Val0_0_0_stf(I, J) = 0
                             End If
