@@ -81,6 +81,8 @@ Partial Public Class Form1
                             ' area is cropped.
                             gc.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15 + 30, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18 - 15), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
 
+                            gc.Dispose()
+                            mCv.Dispose()
                             ' stf at 10 is cleared to 0 only for enemies drawn in this call. An
                             ' enemy skipped by the active or bonbon test keeps its stf. Any value
                             ' other than 10 is left as it is.
@@ -119,6 +121,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15 + 30, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18 - 15), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -146,6 +150,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak3_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -171,6 +177,8 @@ Partial Public Class Form1
 
                             'º“¯Žq
                             gc.DrawImage(PicSt1_Tg0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 16, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 19), New Size(32, 38)), New Rectangle(New Point(0, 0), New Size(32, 38)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
 
@@ -197,6 +205,8 @@ Partial Public Class Form1
                             'Fºñ×è
                             gc.DrawImage(PicZak3_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -227,6 +237,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak4_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 24), New Size(30, 48)), New Rectangle(New Point(0, 0), New Size(30, 48)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -259,6 +271,8 @@ Partial Public Class Form1
                             ' This is the right copy of the pair. It is drawn second, so it covers
                             ' the left copy where they overlap, from x to x+30.
                             gc.DrawImage(PicZak2_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15 + 15, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
 
@@ -287,6 +301,8 @@ Partial Public Class Form1
                             gc.Transform = mCv
                             ' 22x38, centred on x,y: x-11, y-19.
                             gc.DrawImage(PicSt1_Fbs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 11, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 19), New Size(22, 38)), New Rectangle(New Point(0, 0), New Size(22, 38)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
                     End If
@@ -316,6 +332,8 @@ Partial Public Class Form1
 
                             'Fƒ…ÜÃ×°¼®
                             gc.DrawImage(PicSt2_Zak1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 6, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 15), New Size(12, 30)), New Rectangle(New Point(0, 0), New Size(12, 30)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -351,6 +369,8 @@ Partial Public Class Form1
                             ' 20 px above the body and overlaps the body's top 20 px. It is drawn
                             ' second and covers the body there.
                             gc.DrawImage(PicZak4_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20 - 24), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -384,6 +404,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak4_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20 - 24), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -418,6 +440,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak4_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20 - 24), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -448,6 +472,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak4_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20 - 24), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -479,6 +505,8 @@ Partial Public Class Form1
                             gc.DrawImage(PicZak4_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20 - 24), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -505,6 +533,8 @@ Partial Public Class Form1
 
                             'µÛ³ºþÀ
                             gc.DrawImage(PicSt2_Tg0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 12, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -531,6 +561,8 @@ Partial Public Class Form1
 
                             'ºº°¼®
                             gc.DrawImage(PicSt2_Tg1_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 17, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 21), New Size(34, 42)), New Rectangle(New Point(0, 0), New Size(34, 42)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
 
@@ -560,6 +592,8 @@ Partial Public Class Form1
 
                             'ºÊqŠÛ°ÄÞ
                             gc.DrawImage(PicSt2_Hou1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 14, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 19), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -591,6 +625,8 @@ Partial Public Class Form1
 
                             'Õ±ÆÃ×Ž©H¥
                             gc.DrawImage(PicSt2_Fbs1_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 14, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 32), New Size(28, 64)), New Rectangle(New Point(0, 0), New Size(28, 64)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -622,6 +658,8 @@ Partial Public Class Form1
 
                             'º—xÀ
                             gc.DrawImage(PicSt3_Zak1_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 15), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -648,6 +686,8 @@ Partial Public Class Form1
 
                             'ºžÂÏ°ÄÞ
                             gc.DrawImage(PicSt3_Tg1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 10, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -679,6 +719,8 @@ Partial Public Class Form1
 
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -708,6 +750,8 @@ Partial Public Class Form1
 
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
+                            gc.Dispose()
+                            mCv.Dispose()
                         End If
 
                     End If
@@ -736,6 +780,8 @@ Partial Public Class Form1
                             'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                             gc.DrawImage(PicZak2_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 12 - 15, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 16), New Size(24, 32)), New Rectangle(New Point(0, 0), New Size(24, 32)), GraphicsUnit.Pixel)
                             gc.DrawImage(PicZak2_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 12 + 15, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 16), New Size(24, 32)), New Rectangle(New Point(0, 0), New Size(24, 32)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -763,6 +809,8 @@ Partial Public Class Form1
 
                             'Ã×½Þ
                             gc.DrawImage(PicSt3_Tg0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -793,6 +841,8 @@ Partial Public Class Form1
 
                             'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                             gc.DrawImage(PicSt3_Fbs2_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 13, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 20), New Size(26, 40)), New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -826,6 +876,8 @@ Partial Public Class Form1
 
                             'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                             gc.DrawImage(PicSt4_Hou0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 9, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 16), New Size(18, 32)), New Rectangle(New Point(0, 0), New Size(18, 32)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -852,6 +904,8 @@ Partial Public Class Form1
 
                             'Fº—xÀ
                             gc.DrawImage(PicSt4_Zak1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 4, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 14), New Size(8, 28)), New Rectangle(New Point(0, 0), New Size(8, 28)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -879,6 +933,8 @@ Partial Public Class Form1
 
                             'µÛ³ºþÀ
                             gc.DrawImage(PicSt4_Tg0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 11, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 13), New Size(22, 26)), New Rectangle(New Point(0, 0), New Size(22, 26)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -905,6 +961,8 @@ Partial Public Class Form1
 
                             'Fº‚Ì×°¼®
                             gc.DrawImage(PicSt4_Zak2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 5, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 14), New Size(10, 28)), New Rectangle(New Point(0, 0), New Size(10, 28)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -931,6 +989,8 @@ Partial Public Class Form1
 
                             'ºÄÞž°¼®
                             gc.DrawImage(PicSt4_Tg1_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 6, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 13), New Size(12, 26)), New Rectangle(New Point(0, 0), New Size(12, 26)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -971,6 +1031,8 @@ Partial Public Class Form1
                             ' the inner pair, which ends 1 px short of it on each side.
                             gc.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15 - 60, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18 - 15), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
                             gc.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 15 + 60, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18 - 15), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -997,6 +1059,8 @@ Partial Public Class Form1
 
                             'ºÊqŠÛ°ÄÞ
                             gc.DrawImage(PicSt4_Hou0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 10, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 19), New Size(20, 38)), New Rectangle(New Point(0, 0), New Size(20, 38)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -1024,6 +1088,8 @@ Partial Public Class Form1
 
                             'ºÊqŠÛ°ÄÞ
                             gc.DrawImage(PicSt4_Hou0_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 12, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 27), New Size(24, 54)), New Rectangle(New Point(0, 0), New Size(24, 54)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
@@ -1053,6 +1119,8 @@ Partial Public Class Form1
 
                             'Õ±ÆÃ×Ž©H¥
                             gc.DrawImage(PicSt4_Fbs3_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val0_0_0_x(k1, k2) - 8, ch_Teki1_1_C_V2_Val0_0_0_y(k1, k2) - 18), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            gc.Dispose()
+                            mCv.Dispose()
 
                             If ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 10 Then ch_Teki1_1_C_V2_Val0_0_0_stf(k1, k2) = 0
                         End If
