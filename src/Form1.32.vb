@@ -55,6 +55,8 @@ Partial Public Class Form1
                             ' scaling. Every later block keeps this rule: for example, 40 x 48 at
                             ' row 56 gives offsets of 20 and 24.
                             g1.DrawImage(PicZak2_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 15.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 18.0#), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             ' A state of 10 lasts only until the entry has been drawn once, then
                             ' drops to 0. Entries skipped because active is not 1 or bonbon is not
                             ' 0 keep the value 10.
@@ -78,6 +80,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt1_Tg0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 12.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 16.0#), New Size(24, 32)), New Rectangle(New Point(0, 0), New Size(24, 32)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -95,6 +99,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicZak2_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 15.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 18.0#), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -114,6 +120,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt1_Fbs0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 20.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 24.0#), New Size(40, 48)), New Rectangle(New Point(0, 0), New Size(40, 48)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -136,6 +144,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicZak4_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 13.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 17.0#), New Size(26, 34)), New Rectangle(New Point(0, 0), New Size(26, 34)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -156,6 +166,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt2_Tg0_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 15.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 20.0#), New Size(30, 40)), New Rectangle(New Point(0, 0), New Size(30, 40)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -173,6 +185,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt2_Tg1_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 12.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 17.0#), New Size(24, 34)), New Rectangle(New Point(0, 0), New Size(24, 34)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -190,6 +204,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt2_Hou1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 10.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 18.0#), New Size(20, 36)), New Rectangle(New Point(0, 0), New Size(20, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -207,6 +223,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt2_Fbs1_9_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 13.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 22.0#), New Size(26, 44)), New Rectangle(New Point(0, 0), New Size(26, 44)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -227,6 +245,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt3_Tg1_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 13.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 23.0#), New Size(26, 46)), New Rectangle(New Point(0, 0), New Size(26, 46)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -244,6 +264,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt3_Tg0_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 11.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 16.0#), New Size(22, 32)), New Rectangle(New Point(0, 0), New Size(22, 32)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -265,6 +287,8 @@ Partial Public Class Form1
                             g1.Transform = g1_matrix
                             ' This image is only 8 pixels wide, so the horizontal offset is 4.
                             g1.DrawImage(PicSt4_Tg1_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 4.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 13.0#), New Size(8, 26)), New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -282,6 +306,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt4_Hou0_3_Val02.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 7.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 21.0#), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
@@ -299,6 +325,8 @@ Partial Public Class Form1
                             g1 = Graphics.FromImage(CanvasWork)
                             g1.Transform = g1_matrix
                             g1.DrawImage(PicSt4_Fbs3_11_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V2_Val1_0_0_x(ch_idx, ch_jdx) - 8.0#, ch_Teki1_1_C_V2_Val1_0_0_y(ch_idx, ch_jdx) - 19.0#), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            g1_matrix.Dispose()
                             If (ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 10) Then
                                 ch_Teki1_1_C_V2_Val1_0_0_stf(ch_idx, ch_jdx) = 0
                             End If
