@@ -37,6 +37,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 16 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 38 / 2)), New Size(16, 38)),
                                         New Rectangle(New Point(0, 0), New Size(16, 38)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             ' Only shots that were actually drawn have stf 10 cleared. Inactive or
                             ' bonbon shots keep their value.
@@ -76,6 +78,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 24 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 24 / 2)), New Size(24, 24)),
                                         New Rectangle(New Point(0, 0), New Size(24, 24)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -106,6 +110,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 28 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 40 / 2)), New Size(28, 40)),
                                         New Rectangle(New Point(0, 0), New Size(28, 40)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -141,6 +147,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 40 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 44 / 2)), New Size(40, 44)),
                                         New Rectangle(New Point(0, 0), New Size(40, 44)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -171,6 +179,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 26 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 42 / 2)), New Size(26, 42)),
                                         New Rectangle(New Point(0, 0), New Size(26, 42)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -206,6 +216,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 14 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 34 / 2)), New Size(14, 34)),
                                         New Rectangle(New Point(0, 0), New Size(14, 34)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -236,6 +248,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 18 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 36 / 2)), New Size(18, 36)),
                                         New Rectangle(New Point(0, 0), New Size(18, 36)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
@@ -266,6 +280,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(ch_Teki1_1_C_V2_Val2_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 30 / 2), CInt(ch_Teki1_1_C_V2_Val2_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) - 46 / 2)), New Size(30, 46)),
                                         New Rectangle(New Point(0, 0), New Size(30, 46)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             If ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 10 Then
                                 ch_Teki1_1_C_V2_Val2_0_0_stf(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
