@@ -244,6 +244,8 @@ Partial Public Class Form1
                                 CType(ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - (40 / 2), Integer)),
                                 New Size(24, 40)),
                                New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rotationMatrix.Dispose()
                             ' stf is reset only when it equals exactly 10; other values pass
                             ' through unchanged.
                             If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
@@ -271,6 +273,8 @@ Partial Public Class Form1
                                 CType(ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - (24 / 2), Integer)),
                                 New Size(24, 24)),
                                New Rectangle(New Point(0, 0), New Size(24, 24)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rotationMatrix.Dispose()
                             If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -297,6 +301,8 @@ Partial Public Class Form1
                                 CType(ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - (52 / 2), Integer)),
                                 New Size(36, 52)),
                                New Rectangle(New Point(0, 0), New Size(36, 52)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rotationMatrix.Dispose()
                             If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -322,6 +328,8 @@ Partial Public Class Form1
                                 CType(ch_Teki1_1_C_V2_Val3_0_0_y(i, j) - (34 / 2), Integer)),
                                 New Size(10, 34)),
                                New Rectangle(New Point(0, 0), New Size(10, 34)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            rotationMatrix.Dispose()
                             If ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 10 Then ch_Teki1_1_C_V2_Val3_0_0_stf(i, j) = 0
                         End If
                     End If
