@@ -24,6 +24,8 @@ Partial Public Class Form1
                             ' The 16x36 sprite is offset by half its size, so its centre sits on
                             ' the bullet position that the rotation pivots around.
                             g1.DrawImage(Me.PicSt2_Tg0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) - 18)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m1.Dispose()
                             ' Drawing clears stf when it has reached 10; Put sets it to 1.
                             If ch_Teki1_1_CLR_V3_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V3_Val0_0_0_stf(i, j) = 0
                         End If
@@ -44,6 +46,8 @@ Partial Public Class Form1
                             ' Enemy 56 uses a larger 34x50 sprite. It is offset by 17 and 25 to
                             ' keep it centred on the pivot.
                             g1.DrawImage(Me.PicSt2_Fbs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) - 17), CInt(ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) - 25)), New Size(34, 50)), New Rectangle(New Point(0, 0), New Size(34, 50)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m1.Dispose()
                             If ch_Teki1_1_CLR_V3_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_CLR_V3_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
@@ -238,6 +242,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = m1
                             g1.DrawImage(Me.PicSt2_Tg0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) - 8), CInt(ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) - 18)), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m1.Dispose()
                             If ch_Teki1_1_CLR_V3_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_CLR_V3_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
@@ -255,6 +261,8 @@ Partial Public Class Form1
                             Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                             g1.Transform = m1
                             g1.DrawImage(Me.PicSt2_Fbs1_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) - 17), CInt(ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) - 25)), New Size(34, 50)), New Rectangle(New Point(0, 0), New Size(34, 50)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m1.Dispose()
                             If ch_Teki1_1_CLR_V3_Val0_0_1_stf(i, j) = 10 Then ch_Teki1_1_CLR_V3_Val0_0_1_stf(i, j) = 0
                         End If
                     End If
@@ -411,6 +419,8 @@ Partial Public Class Form1
                             ' This sprite is 18x48, offset by 9 and 24 so that it stays centred on
                             ' the rotation pivot.
                             g1.DrawImage(Me.PicSt2_Fbs1_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) - 9), CInt(ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) - 24)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                            g1.Dispose()
+                            m1.Dispose()
                             If ch_Teki1_1_LRS_V3_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_LRS_V3_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
