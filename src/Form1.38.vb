@@ -113,6 +113,8 @@ Partial Public Class Form1
                             ' The 18x48 source image is drawn centred on (x, y), the same point
                             ' the rotation pivots on.
                             grap.DrawImage(PicSt2_Fbs1_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) - 18 / 2), CInt(ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) - 48 / 2)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                            grap.Dispose()
+                            mtrx.Dispose()
                             If ch_Teki1_1_LRS_V3_Val0_0_1_stf(K, I) = 10 Then
                                 ch_Teki1_1_LRS_V3_Val0_0_1_stf(K, I) = 0
                             End If
@@ -275,6 +277,8 @@ Partial Public Class Form1
                             grap = Graphics.FromImage(CanvasWork)
                             grap.Transform = mtrx
                             grap.DrawImage(PicSt2_Fbs1_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) - 18 / 2), CInt(ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) - 48 / 2)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                            grap.Dispose()
+                            mtrx.Dispose()
                             If ch_Teki1_1_LRS_V3_Val1_0_0_stf(K, I) = 10 Then
                                 ch_Teki1_1_LRS_V3_Val1_0_0_stf(K, I) = 0
                             End If
@@ -418,6 +422,8 @@ Partial Public Class Form1
                             grap = Graphics.FromImage(CanvasWork)
                             grap.Transform = mtrx
                             grap.DrawImage(PicSt2_Fbs1_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) - 18 / 2), CInt(ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) - 48 / 2)), New Size(18, 48)), New Rectangle(New Point(0, 0), New Size(18, 48)), GraphicsUnit.Pixel)
+                            grap.Dispose()
+                            mtrx.Dispose()
                             If ch_Teki1_1_LRS_V3_Val1_0_1_stf(K, I) = 10 Then
                                 ch_Teki1_1_LRS_V3_Val1_0_1_stf(K, I) = 0
                             End If
