@@ -122,6 +122,8 @@ Partial Public Class Form1
                             ' The 26 x 48 sprite is offset by half its size so it is centred on
                             ' the bullet, which is also the rotation pivot.
                             Gra3.DrawImage(PicSt1_Fbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) - 13, ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) - 24), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                            Gra3.Dispose()
+                            myMatrix2.Dispose()
                             If ch_Teki1_1_CLR_V4_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_CLR_V4_Val0_0_0_stf(i, j) = 0
                             End If
@@ -282,6 +284,8 @@ Partial Public Class Form1
                             Gra3 = Graphics.FromImage(CanvasWork)
                             Gra3.Transform = myMatrix2  'Graphicsオブジェクトに行列を適用 
                             Gra3.DrawImage(PicSt1_Fbs0_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) - 13, ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) - 24), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                            Gra3.Dispose()
+                            myMatrix2.Dispose()
                             If ch_Teki1_1_CLR_V4_Val0_0_1_stf(i, j) = 10 Then
                                 ch_Teki1_1_CLR_V4_Val0_0_1_stf(i, j) = 0
                             End If
@@ -359,7 +363,7 @@ Partial Public Class Form1
                         ch_Teki1_1_A_V5_Val0_0_0_dx(Kazu0, Kazu1) = 14
                         ch_Teki1_1_A_V5_Val0_0_0_dy(Kazu0, Kazu1) = 14
                     End If
-                    ch_Teki1_1_A_V5_Val0_0_1_dr(Kazu0, Kazu1) = 0.5 * PI
+                    ch_Teki1_1_A_V5_Val0_0_0_dr(Kazu0, Kazu1) = 0.5 * PI
                 End If
             End If
             ' Stage 3 has no object filter here; SetTeki1_1_A_V5_Val0_0_0 limits it to objects 50
