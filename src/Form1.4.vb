@@ -239,11 +239,13 @@ Partial Public Class Form1
             destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_0_Px + 320, y:=ch_Back0_0_0_Py + 360), size:=New Size(width:=320, height:=360)),
             srcRect:=New Rectangle(location:=New Point(x:=320, y:=360), size:=New Size(width:=320, height:=360)),
             srcUnit:=GraphicsUnit.Pixel)
+            gWork.Dispose()
         Else
             Dim gWork As Graphics
             gWork = Graphics.FromImage(CanvasWork)
             ' Covers the same area as the picture, from WG across B270 and down B480.
             gWork.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            gWork.Dispose()
         End If
     End Sub
 
@@ -274,6 +276,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 74) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=74, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=74, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
     ''' <summary>
     ''' The 134-pixel centre column. It also takes its position from layer 1, like the 74-pixel
@@ -299,6 +302,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 134) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=134, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=134, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
     ''' <summary>
     ''' Draws a pair of 58-pixel side walls scrolling with layer 2: Img1 on the left edge of the
@@ -344,6 +348,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 58, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=58, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
     ''' <summary>
     ''' Draws a 66-pixel pair of walls set 70 pixels in from each side. These scroll with layer
@@ -390,6 +395,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + B270 - 66 - 70, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=66, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
     ''' <summary>
     ''' Same layout as Ptn_DrawBack0_0_1_L_R_Bou, with 62-pixel walls on layer 2.
@@ -434,6 +440,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 62, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=62, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=62, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
     ''' <summary>
     ''' Same layout again, with 80-pixel walls on layer 2.
@@ -477,6 +484,7 @@ Partial Public Class Form1
         destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 80, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=80, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
+        gWork.Dispose()
     End Sub
 
 End Class
