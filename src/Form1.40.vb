@@ -91,6 +91,8 @@ Partial Public Class Form1
                             ' The destination is offset by half the sprite size (12 and 18 for 24
                             ' by 36), which centres it on x, y so it turns about its middle.
                             ParkingGra.DrawImage(PicSt1_Tg0_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 12, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 18), New Size(24, 36)), New Rectangle(New Point(0, 0), New Size(24, 36)), GraphicsUnit.Pixel)
+                            ParkingGra.Dispose()
+                            myMatrix.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
                         End If
                     End If
