@@ -47,6 +47,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_1_x(Kazu0, Kazu1) - 12, ch_Teki1_1_A_V5_Val0_0_1_y(Kazu0, Kazu1) - 18), New Size(24, 36)),
                                         New Rectangle(New Point(0, 0), New Size(24, 36)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 0
                             End If
@@ -69,6 +71,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_1_x(Kazu0, Kazu1) - 13, ch_Teki1_1_A_V5_Val0_0_1_y(Kazu0, Kazu1) - 19), New Size(26, 38)),
                                         New Rectangle(New Point(0, 0), New Size(26, 38)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 0
                             End If
@@ -89,6 +93,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_1_x(Kazu0, Kazu1) - 21, ch_Teki1_1_A_V5_Val0_0_1_y(Kazu0, Kazu1) - 29), New Size(42, 58)),
                                         New Rectangle(New Point(0, 0), New Size(42, 58)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 0
                             End If
@@ -111,6 +117,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_1_x(Kazu0, Kazu1) - 9, ch_Teki1_1_A_V5_Val0_0_1_y(Kazu0, Kazu1) - 18), New Size(18, 36)),
                                         New Rectangle(New Point(0, 0), New Size(18, 36)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 0
                             End If
@@ -131,6 +139,8 @@ Partial Public Class Form1
                                         New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_1_x(Kazu0, Kazu1) - 8, ch_Teki1_1_A_V5_Val0_0_1_y(Kazu0, Kazu1) - 21), New Size(16, 42)),
                                         New Rectangle(New Point(0, 0), New Size(16, 42)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
                             If ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 10 Then
                                 ch_Teki1_1_A_V5_Val0_0_1_stf(Kazu0, Kazu1) = 0
                             End If
