@@ -38,6 +38,8 @@ Partial Public Class Form1
                             ' The destination is offset by half the 16x30 size, so the sprite is
                             ' centred on (x, y), the same point the rotation pivots on.
                             DrawArea.DrawImage(PicSt3_Tg1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 15)), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                            DrawArea.Dispose()
+                            mtx.Dispose()
 
                         End If
                     End If
