@@ -48,6 +48,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt3_Tg1_5_Val01.Image,
                                         New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(cnt0, cnt1) - 16 / 2, ch_Teki1_1_V18_108_En_Val0_0_1_y(cnt0, cnt1) - 30 / 2), New Size(16, 30)),
                                         New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -71,6 +73,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt3_Fbs2_5_Val01.Image,
                                         New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(cnt0, cnt1) - 20 / 2, ch_Teki1_1_V18_108_En_Val0_0_1_y(cnt0, cnt1) - 42 / 2), New Size(20, 42)),
                                         New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -101,6 +105,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_Tg1_5_Val01.Image,
                                         New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(cnt0, cnt1) - 8 / 2, ch_Teki1_1_V18_108_En_Val0_0_1_y(cnt0, cnt1) - 30 / 2), New Size(8, 30)),
                                         New Rectangle(New Point(0, 0), New Size(8, 30)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
@@ -123,6 +129,8 @@ Partial Public Class Form1
                             g.DrawImage(PicSt4_Fbs3_11_Val02.Image,
                                         New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(cnt0, cnt1) - 16 / 2, ch_Teki1_1_V18_108_En_Val0_0_1_y(cnt0, cnt1) - 40 / 2), New Size(16, 40)),
                                         New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                     End If
                 Next
