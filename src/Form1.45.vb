@@ -144,6 +144,8 @@ Partial Public Class Form1
                             ' top-left corner without scaling. An image with no Image set makes
                             ' DrawImage throw.
                             g.DrawImage(PicSt1_Tg0_3_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 22 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 40 / 2)), New Size(22, 40)), New Rectangle(New System.Drawing.Point(0, 0), New Size(22, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -172,6 +174,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicZak1_1_Val01.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 16 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 34 / 2)), New Size(16, 34)), New Rectangle(New System.Drawing.Point(0, 0), New Size(16, 34)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -202,6 +206,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt1_Fbs0_3_Val00.Image, New Rectangle(New System.Drawing.Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 46 / 2)), New Size(24, 46)), New Rectangle(New System.Drawing.Point(0, 0), New Size(24, 46)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -237,6 +243,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt2_Zak1_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 16 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 26 / 2)), New Size(16, 26)), New Rectangle(New Point(0, 0), New Size(16, 26)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -265,6 +273,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt2_Tg0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 28 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 44 / 2)), New Size(28, 44)), New Rectangle(New Point(0, 0), New Size(28, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -293,6 +303,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt2_Tg1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 34 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 44 / 2)), New Size(34, 44)), New Rectangle(New Point(0, 0), New Size(34, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -321,6 +333,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt2_Hou1_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 38 / 2)), New Size(26, 38)), New Rectangle(New Point(0, 0), New Size(26, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -349,6 +363,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt2_Fbs1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 54 / 2)), New Size(24, 54)), New Rectangle(New Point(0, 0), New Size(24, 54)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -384,6 +400,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt3_Tg1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 50 / 2)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -412,6 +430,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt3_Hou1_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 18 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 36 / 2)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -441,6 +461,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt3_Hou1_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 18 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 36 / 2)), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -470,6 +492,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt3_Tg0_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 30 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 52 / 2)), New Size(30, 52)), New Rectangle(New Point(0, 0), New Size(30, 52)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -498,6 +522,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt3_Fbs2_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 26 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 48 / 2)), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -535,6 +561,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt4_Zak2_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 10 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 10 / 2)), New Size(10, 10)), New Rectangle(New Point(0, 0), New Size(10, 10)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -563,6 +591,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt4_Tg1_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 24 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 34 / 2)), New Size(24, 34)), New Rectangle(New Point(0, 0), New Size(24, 34)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -591,6 +621,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt4_Hou0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 14 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 42 / 2)), New Size(14, 42)), New Rectangle(New Point(0, 0), New Size(14, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
@@ -619,6 +651,8 @@ Partial Public Class Form1
                             g.Transform = gm
 
                             g.DrawImage(PicSt4_Fbs3_11_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(m, i) - 10 / 2), CInt(ch_Teki1_1_V36_Val0_0_1_y(m, i) - 40 / 2)), New Size(10, 40)), New Rectangle(New Point(0, 0), New Size(10, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            gm.Dispose()
 
 
                         End If
