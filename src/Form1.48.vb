@@ -38,6 +38,8 @@ Partial Public Class Form1
                             ' Source and target are both 20x48, so the image is not scaled, and
                             ' only its top-left 20x48 pixels are used.
                             gr.DrawImage(PicSt1_Fbs0_5_Val01.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 10), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 24)), New Size(20, 48))), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             ' A value of 10 is cleared only when the entry is actually drawn.
                             ' Entries that are skipped, and any other value, are left unchanged.
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
@@ -59,6 +61,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt2_Tg1_3_Val01.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 15), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 21)), New Size(30, 42))), New Rectangle(New Point(0, 0), New Size(30, 42)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -77,6 +81,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt2_Fbs1_1_Val01.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 10), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 27)), New Size(20, 54))), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -96,6 +102,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt3_Fbs2_5_Val02.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 18), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 23)), New Size(36, 46))), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -115,6 +123,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt4_Tg0_4_Val00.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 5), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 14)), New Size(10, 28))), New Rectangle(New Point(0, 0), New Size(10, 28)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -131,6 +141,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt4_Zak2_Val03.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 5), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 13)), New Size(10, 26))), New Rectangle(New Point(0, 0), New Size(10, 26)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -147,6 +159,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt4_Tg1_5_Val03.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 8), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 23)), New Size(16, 46))), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -163,6 +177,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt4_Hou0_3_Val04.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 6), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 21)), New Size(12, 42))), New Rectangle(New Point(0, 0), New Size(12, 42)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
@@ -181,6 +197,8 @@ Partial Public Class Form1
                             gr = Graphics.FromImage(CanvasWork)
                             gr.Transform = mx
                             gr.DrawImage(PicSt4_Fbs3_11_Val03.Image, (New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_0_x(k, j) - 33), CInt(ch_Teki1_1_YW_V2_Val0_0_0_y(k, j) - 24)), New Size(66, 48))), New Rectangle(New Point(0, 0), New Size(66, 48)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            mx.Dispose()
                             If ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_0_stf(k, j) = 0
                             End If
