@@ -19,18 +19,21 @@ Partial Public Class Form1
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35 - 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35 + 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
+		cvs.Dispose()
 	End Sub
 	Public Sub Ptn_DrawBack0_0_3_Wu0_0_0(ByVal CanvasWork As Bitmap, ByVal Img1 As Image)
 		Dim cvs As Graphics = Graphics.FromImage(CanvasWork)
 		' Drawn twice 720 px apart so the layer wraps while scrolling.
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_3_W0_Px + 186, ch_Back0_0_3_W0_Py - 720), New Size(268, 272)), New Rectangle(New Point(0, 0), New Size(268, 272)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_3_W0_Px + 186, ch_Back0_0_3_W0_Py), New Size(268, 272)), New Rectangle(New Point(0, 0), New Size(268, 272)), GraphicsUnit.Pixel)
+		cvs.Dispose()
 	End Sub
 	Public Sub Ptn_DrawBack0_0_3_Wd0_0_0(ByVal CanvasWork As Bitmap, ByVal Img1 As Image)
 		Dim cvs As Graphics = Graphics.FromImage(CanvasWork)
 		' Sits 66 px lower than the Wu layer drawn by DisplayBack1_2.
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_3_W0_Px + 186, ch_Back0_0_3_W0_Py - 720 + 66), New Size(268, 272)), New Rectangle(New Point(0, 0), New Size(268, 272)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_3_W0_Px + 186, ch_Back0_0_3_W0_Py + 66), New Size(268, 272)), New Rectangle(New Point(0, 0), New Size(268, 272)), GraphicsUnit.Pixel)
+		cvs.Dispose()
 	End Sub
 #End Region
 #End Region
