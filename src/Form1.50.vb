@@ -309,6 +309,8 @@ Partial Public Class Form1
                             ' follows this rule, so its offsets must stay at half its size to keep
                             ' it centred on the rotation point.
                             g.DrawImage(PicSt1_Fbs0_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 10), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 24)), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             ' A stf of 10 goes back to 0 once the sprite is drawn. Enemies that
                             ' are not drawn keep their value.
@@ -338,6 +340,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt2_Fbs1_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 10), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 27)), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 0
@@ -365,6 +369,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt3_Fbs2_5_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 18), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 23)), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 0
@@ -396,6 +402,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt4_Tg0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 5), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 14)), New Size(10, 28)), New Rectangle(New Point(0, 0), New Size(10, 28)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 0
@@ -420,6 +428,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt4_Tg1_5_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 8), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 23)), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 0
@@ -443,6 +453,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = m
                             g.DrawImage(PicSt4_Fbs3_11_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) - 8), CInt(ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 10 Then
                                 ch_Teki1_1_YW_V2_Val0_0_1_stf(tc1, tc2) = 0
