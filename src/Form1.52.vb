@@ -293,6 +293,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							' 10, y − 24. The source is the same size from the image's
 							' top-left, so the sprite is not scaled.
 							gr.DrawImage(PicSt1_Fbs0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 10, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 24), New Size(20, 48)), New Rectangle(New Point(0, 0), New Size(20, 48)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 							' stf wraps here, not in Move: a value of exactly 10 goes back to
 							' 0.
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
@@ -315,6 +317,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							gr = Graphics.FromImage(CanvasWork)
 							gr.Transform = ms
 							gr.DrawImage(PicSt2_Fbs1_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 10, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 27), New Size(20, 54)), New Rectangle(New Point(0, 0), New Size(20, 54)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
 								ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 0
 							End If
@@ -335,6 +339,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							gr = Graphics.FromImage(CanvasWork)
 							gr.Transform = ms
 							gr.DrawImage(PicSt3_Fbs2_5_Val02.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 18, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 23), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
 								ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 0
 							End If
@@ -357,6 +363,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							gr = Graphics.FromImage(CanvasWork)
 							gr.Transform = ms
 							gr.DrawImage(PicSt4_Tg0_4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 5, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 14), New Size(10, 28)), New Rectangle(New Point(0, 0), New Size(10, 28)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
 								ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 0
@@ -375,6 +383,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							gr = Graphics.FromImage(CanvasWork)
 							gr.Transform = ms
 							gr.DrawImage(PicSt4_Tg1_5_Val03.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 8, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 23), New Size(16, 46)), New Rectangle(New Point(0, 0), New Size(16, 46)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
 								ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 0
@@ -393,6 +403,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 							gr = Graphics.FromImage(CanvasWork)
 							gr.Transform = ms
 							gr.DrawImage(PicSt4_Fbs3_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) - 9, ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) - 22), New Size(18, 44)), New Rectangle(New Point(0, 0), New Size(18, 44)), GraphicsUnit.Pixel)
+							gr.Dispose()
+							ms.Dispose()
 							If ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 10 Then
 								ch_Teki1_1_YW_V2_Val0_0_2_stf(i, j) = 0
 							End If
