@@ -335,6 +335,8 @@ Partial Public Class Form1
                                                       New Size(20, 48)),
                                         New Rectangle(New Point(0, 0), New Size(20, 48)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            matrix.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 10 Then ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 0
                         End If
@@ -365,6 +367,8 @@ Partial Public Class Form1
                                                       New Size(14, 32)),
                                         New Rectangle(New Point(0, 0), New Size(14, 32)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            matrix.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 10 Then ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 0
                         End If
@@ -393,6 +397,8 @@ Partial Public Class Form1
                                                       New Size(18, 44)),
                                         New Rectangle(New Point(0, 0), New Size(18, 44)),
                                         GraphicsUnit.Pixel)
+                            g.Dispose()
+                            matrix.Dispose()
 
                             If ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 10 Then ch_Teki1_1_YW_V2_Val0_0_3_stf(i1, i2) = 0
                         End If
