@@ -40,6 +40,8 @@ Partial Public Class Form1
                             ' halves are exact because every size here is even. The source
                             ' rectangle takes only the top-left 28x38 of the image.
                             g.DrawImage(PicSt1_Tg0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (28 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (38 / 2)), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             ' A state of 10 is cleared only once this enemy has actually been
                             ' drawn. An inactive or exploding enemy keeps stf = 10 until it is
@@ -66,6 +68,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (30 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (36 / 2)), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -89,6 +93,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt1_Fbs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (18 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (50 / 2)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -123,6 +129,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt2_Zak1_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (32 / 2)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -144,6 +152,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt2_Tg0_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (36 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (42 / 2)), New Size(36, 42)), New Rectangle(New Point(0, 0), New Size(36, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -165,6 +175,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt2_Tg1_3_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (40 / 2)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -186,6 +198,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt2_Hou1_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (22 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (30 / 2)), New Size(22, 30)), New Rectangle(New Point(0, 0), New Size(22, 30)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -207,6 +221,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt2_Fbs1_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (36 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (52 / 2)), New Size(36, 52)), New Rectangle(New Point(0, 0), New Size(36, 52)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -239,6 +255,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt3_Tg1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (34 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (54 / 2)), New Size(34, 54)), New Rectangle(New Point(0, 0), New Size(34, 54)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -262,6 +280,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt3_Zak1_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (18 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (32 / 2)), New Size(18, 32)), New Rectangle(New Point(0, 0), New Size(18, 32)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -283,6 +303,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt3_Tg0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (24 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (40 / 2)), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -317,6 +339,8 @@ Partial Public Class Form1
                             ' This is the narrowest sprite, 8 pixels wide, so its box starts 4
                             ' pixels left of x.
                             g.DrawImage(PicSt4_Tg0_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (8 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (26 / 2)), New Size(8, 26)), New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -338,6 +362,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt4_Zak2_Val04.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (12 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (30 / 2)), New Size(12, 30)), New Rectangle(New Point(0, 0), New Size(12, 30)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -359,6 +385,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt4_Tg1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (44 / 2)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -380,6 +408,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = poitRotation
                             g.DrawImage(PicSt4_Hou0_3_Val05.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (14 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (44 / 2)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            poitRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
