@@ -462,7 +462,7 @@ Partial Public Class Form1
 
 
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The test runs while the ship is active or not yet hit. The box spans
                             ' x from Px + 20 to Px + 50 inclusive, which is 30 wide.
                             If ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) <= ch_Jiki1_1_Px + 50 Then

@@ -492,9 +492,8 @@ Partial Public Class Form1
 
                     ' Only shots to the right of x 0 are tested against the player.
                     If ch_Teki1_1_C_V2_Val1_0_0_x(m, i) > 0 Then
-                        ' With Or, the test runs when the ship is active or not yet hit. It is
-                        ' skipped only when the ship is both inactive and already marked hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test runs only when the ship is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide and 40 tall, offset (20, 30) from the player
                             ' position. It spans x from Px+20 to Px+50 and y from Py+30 to Py+70,
                             ' edges included.

@@ -325,8 +325,8 @@ Partial Public Class Form1
                     If ch_Teki1_1_C_V2_Val2_0_0_x(I, j) > 0 Then
                         ' This test runs on the same frame as parking, so it sees the parked
                         ' position. Enemies at x 0 or further left never hit. The check passes
-                        ' while the ship is active or not yet hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' only while the ship is active and not yet hit.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Only the enemy's single point is tested, against a box 30 wide
                             ' (Px+20 to Px+50) and 40 tall (Py+30 to Py+70) measured from the ship
                             ' position. The enemy's own size is not counted. The flag is only set

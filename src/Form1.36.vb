@@ -195,8 +195,8 @@ Partial Public Class Form1
                     End If
                     'ジキ-------------------------
                     If ch_Teki1_1_C_V2_Val3_0_0_x(i, j) > 0 Then
-                        ' The player is hittable if either condition holds; both are not required.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then '本体がアクティブか
+                        ' The player is hittable only while both conditions hold.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then '本体がアクティブか
                             ' The hit box is the 30 by 40 region from Px + 20 to Px + 50 and Py +
                             ' 30 to Py + 70. Only the bullet's centre point is tested, so sprite
                             ' size does not matter.
@@ -494,7 +494,7 @@ Partial Public Class Form1
                     End If
                     'ジキ-------------------------
                     If ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then '本体がアクティブか
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then '本体がアクティブか
                             If ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And
                              ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And

@@ -205,9 +205,9 @@ Partial Public Class Form1
                         ' Bullets at x <= 0 are skipped. The test runs after the off-screen reset,
                         ' so a slot removed this pass is checked at its parking position.
                         If ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) > 0 Then
-                            ' The test runs when the ship is active or when it has not yet been
+                            ' The test runs when the ship is active and has not yet been
                             ' hit.
-                            If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                            If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                                 ' The hit box covers x from Px + 20 to Px + 50 and y from Py + 30
                                 ' to Py + 70. A hit only sets ch_Jiki1_1_BonBon; the bullet stays
                                 ' active and keeps moving.
@@ -387,7 +387,7 @@ Partial Public Class Form1
                             ch_Teki1_1_LRS_V3_Val0_0_0_active(i, j) = 0
                         End If
                         If ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) > 0 Then
-                            If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                            If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                                 If ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 30 + 20 Then
                                     If ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 30 + 40 Then
                                         ch_Jiki1_1_BonBon = 1

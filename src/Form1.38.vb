@@ -78,9 +78,9 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) > 0 Then
-                        ' The test runs when either flag holds. It only ever sets
+                        ' The test runs when both flags hold. It only ever sets
                         ' ch_Jiki1_1_BonBon to 1 and never clears it.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is a 30x40 area offset from the player's origin: x from
                             ' Px+20 to Px+50, y from Py+30 to Py+70.
                             If ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) <= ch_Jiki1_1_Px + 50 Then
@@ -251,7 +251,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -396,7 +396,7 @@ Partial Public Class Form1
                     End If
 
                     If ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

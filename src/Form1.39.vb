@@ -88,7 +88,7 @@ Partial Public Class Form1
                         ' The hit box is 30 wide and 40 tall, at offsets 20 to 50 and 30 to 70
                         ' from the ship's position. A hit only raises ch_Jiki1_1_BonBon; the
                         ' bullet stays active.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) >= (ch_Jiki1_1_Px + 20) And ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) >= (ch_Jiki1_1_Py + 30) And ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) <= (ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1
@@ -257,7 +257,7 @@ Partial Public Class Form1
                         ch_Teki1_1_CLR_V4_Val0_0_1_active(i, j) = 0
                     End If
                     If ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) >= (ch_Jiki1_1_Px + 20) And ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) >= (ch_Jiki1_1_Py + 30) And ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) <= (ch_Jiki1_1_Py + 70) Then
                                     ch_Jiki1_1_BonBon = 1

@@ -54,10 +54,10 @@ Partial Public Class Form1
                     End If
                     'Conflict jiki
                     If ch_Teki1_1_A_V5_Val0_0_0_x(i, j) > 0 Then
-                        ' Either condition enables the test. The ship's hit box spans Px + 20 to
+                        ' Both conditions are needed for the test. The ship's hit box spans Px + 20 to
                         ' Px + 50 and Py + 30 to Py + 70, a 30 by 40 box. This code only sets
                         ' BonBon to 1, so several hits in one frame count once.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_A_V5_Val0_0_0_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_A_V5_Val0_0_0_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_A_V5_Val0_0_0_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_A_V5_Val0_0_0_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1
@@ -372,7 +372,7 @@ Partial Public Class Form1
                     End If
                     'Conflict jiki
                     If ch_Teki1_1_A_V5_Val0_0_1_x(i, j) > 0 Then
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             If ch_Teki1_1_A_V5_Val0_0_1_x(i, j) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_A_V5_Val0_0_1_x(i, j) <= ch_Jiki1_1_Px + 50 Then
                                 If ch_Teki1_1_A_V5_Val0_0_1_y(i, j) >= ch_Jiki1_1_Py + 30 And ch_Teki1_1_A_V5_Val0_0_1_y(i, j) <= ch_Jiki1_1_Py + 70 Then
                                     ch_Jiki1_1_BonBon = 1

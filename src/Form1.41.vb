@@ -387,8 +387,8 @@ Partial Public Class Form1
                     End If
                     ' 敵の移動した座標と自機の位置が重なる？
                     If ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) > 0 Then
-                        ' A hit is tested when the player is active or BonBon is still 0.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' A hit is tested when the player is active and BonBon is still 0.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The player hit box spans Px + 20 to Px + 50 across and Py + 30 to Py
                             ' + 70 down, edges included. For example, with Px = 100 a shot point
                             ' at 150 still counts. The shot stays active after a hit.

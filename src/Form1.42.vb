@@ -399,9 +399,9 @@ Partial Public Class Form1
                     ' This test runs in the same pass even for a bullet just parked above, using
                     ' its parked position.
                     If ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) > 0 Then 'Not <= 0
-                        ' Hits are tested while either the ship is active or it is not yet
+                        ' Hits are tested while the ship is both active and not yet
                         ' flagged.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The bullet's centre (x+5, y+5) must lie in the box from Px+20 to
                             ' Px+50 across and from Py+30 to Py+70 down.
                             If ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) + 5 >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) + 5 <= ch_Jiki1_1_Px + 50 Then

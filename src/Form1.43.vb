@@ -467,7 +467,7 @@ Partial Public Class Form1
                         '弾が画面内にある時
 
                         '自機の存在チェック
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 
                             'キャラとのx座標当たり判定
                             If ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) >= ch_Jiki1_1_Px + 10 * 2 And

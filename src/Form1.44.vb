@@ -207,9 +207,9 @@ Partial Public Class Form1
                     ' A shot retired just above is still tested here at its parked position in the
                     ' same frame.
                     If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) > 0 Then
-                        ' The hit test runs when the ship is controllable, or when it has not been
+                        ' The hit test runs when the ship is controllable and has not been
                         ' hit yet.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 10 px wide (Px + 20 to Px + 30) and 40 px tall (Py +
                             ' 30 to Py + 70), measured from the ship's top-left position.
                             If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= ch_Jiki1_1_Px + 30 Then

@@ -331,7 +331,7 @@ Partial Public Class Form1
                     ' Bullets with x at 0 or less are never tested against the player.
                     If ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) > 0 Then
 
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is inclusive, 30 units wide (Px + 20 to Px + 50) and 40
                             ' tall (Py + 30 to Py + 70). Only the bullet's single position point
                             ' is tested against it.

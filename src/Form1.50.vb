@@ -258,10 +258,10 @@ Partial Public Class Form1
                     ' above 0 are tested.
                     If (ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) > 0) Then
 
-                        ' The test runs while the player is active or not yet marked destroyed. A
+                        ' The test runs while the player is active and not yet marked destroyed. A
                         ' hit only sets ch_Jiki1_1_BonBon. The enemy stays active and keeps
                         ' moving, and several hits in one tick just set the same flag.
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
                             ' The hit box is 30 pixels wide, from Px + 20 to Px + 50, and 40
                             ' pixels tall, from Py + 30 to Py + 70, edges included. It is tested
                             ' against the enemy's single point (x, y), not its sprite.

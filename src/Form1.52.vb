@@ -246,9 +246,9 @@ Partial Public Class Form1
 
 					'//絵（デモ）
 					If ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) > 0 Then
-						' Either condition is enough: an active player, or one not already
+						' Both conditions are needed: an active player, and one not already
 						' hit.
-						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+						If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
 							' The hit test uses only the enemy's centre point. It checks
 							' against a 30 by 40 box lying 20 to 50 right of and 30 to 70
 							' below the player's origin. A hit only sets the player flag; the

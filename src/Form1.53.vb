@@ -289,10 +289,9 @@ Partial Public Class Form1
                     ' The x > 0 check skips hits while a shot is left of the canvas origin, which
                     ' includes part of the 330 px off-screen margin.
                     If ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) > 0 Then
-                        ' Because this uses Or, the test passes whenever ch_Jiki1_1_Active = 1,
-                        ' even if ch_Jiki1_1_BonBon is already 1. Setting it to 1 again has no
-                        ' further effect.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        ' The test passes only while ch_Jiki1_1_Active = 1 and ch_Jiki1_1_BonBon
+                        ' is still 0.
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 px wide (Px + 20 to Px + 50) and 40 px tall (Py +
                             ' 30 to Py + 70). The shot is not deactivated on a hit, so it keeps
                             ' flying.

@@ -597,9 +597,9 @@ Partial Public Class Form1
                     ' The hit test still runs this frame even when the projectile was just
                     ' retired, and it uses the parked position. Only x greater than 0 is tested.
                     If ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) > 0 Then
-                        ' Either condition alone is enough: the ship being active, or no hit
+                        ' Both conditions are needed: the ship being active, and no hit
                         ' recorded yet.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' Only the projectile's point position is tested, against a box offset
                             ' from the ship's corner. The box spans x from Px+20 to Px+50, 30
                             ' wide, and y from Py+30 to Py+70, 40 tall.

@@ -263,10 +263,10 @@ Partial Public Class Form1
                     ' This test runs after the clearing step and does not re-check active. A
                     ' bullet cleared this frame is therefore tested at its parked position.
                     If ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) > 0 Then
-                        ' The box is tested when the player is active or not yet hit. VB's Or
+                        ' The box is tested when the player is active and not yet hit. VB's And
                         ' evaluates both sides.
                         If ch_Jiki1_1_Active = 1 _
-                    Or ch_Jiki1_1_BonBon = 0 Then
+                    And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box spans Px+20 to Px+50 and Py+30 to Py+70, edges included:
                             ' 30 wide and 40 tall.
                             If ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) <= ch_Jiki1_1_Px + 50 Then

@@ -247,7 +247,7 @@ Partial Public Class Form1
                         ch_Teki1_1_BW_V2_Val0_0_3_active(j, i) = 0
                     End If
                     If ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) > 0 Then
-                        If (ch_Jiki1_1_Active = 1) Or (ch_Jiki1_1_BonBon = 0) Then
+                        If (ch_Jiki1_1_Active = 1) And (ch_Jiki1_1_BonBon = 0) Then
                             ' The player's box runs from Px+20 to Px+50 across and Py+30 to Py+70
                             ' down, 30 by 40 px. A hit only sets BonBon, and the bullet stays
                             ' active.

@@ -176,9 +176,9 @@ Partial Public Class Form1
 
                     ' Only bullets with positive x are tested for contact.
                     If ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) > 0 Then
-                        ' A hit registers while the player is active, or while it has not yet been
+                        ' A hit registers while the player is active and has not yet been
                         ' hit.
-                        If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
+                        If ch_Jiki1_1_Active = 1 And ch_Jiki1_1_BonBon = 0 Then
                             ' The hit box is 30 wide (Px+20 to Px+50) and 40 tall (Py+30 to
                             ' Py+70), inclusive at both ends.
                             If ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) >= ch_Jiki1_1_Px + 20 And ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) <= ch_Jiki1_1_Px + 50 Then
