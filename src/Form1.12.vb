@@ -164,5 +164,13 @@ Partial Public Class Form1
 		Gra7.Dispose()
 		Gra8.Dispose()
 		
+		Mat1.Dispose()
+		Mat2.Dispose()
+		Mat3.Dispose()
+		Mat4.Dispose()
+		Mat5.Dispose()
+		Mat6.Dispose()
+		Mat7.Dispose()
+		Mat8.Dispose()
 	End Sub
 End Class

@@ -64,6 +64,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
                                 g.DrawImage(PicZak2_1_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i) + 7, Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i) + 10 - 10 * ch_Teki1_1_BkfCnt1_1(i), Integer), 3 + 30 + 3, 10 * ch_Teki1_1_BkfCnt1_1(i))
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
+                                ptf.Dispose()
+                                g.Dispose()
                             End If
                         End If
                         '［戦艦３］
@@ -80,6 +82,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
                                 g.DrawImage(PicZak2_1_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i) + 7, Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i) + 10 - 10 * ch_Teki1_1_BkfCnt1_1(i), Integer), 3 + 30 + 3, 10 * ch_Teki1_1_BkfCnt1_1(i))
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
+                                ptf.Dispose()
+                                g.Dispose()
                             End If
                         End If
                         '［戦艦４］
@@ -103,6 +107,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
                                 g.DrawImage(PicZak2_1_Bkf00.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i) + 7, Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i) + 10 - 10 * ch_Teki1_1_BkfCnt1_1(i), Integer), 3 + 30 + 3, 10 * ch_Teki1_1_BkfCnt1_1(i))
                                 g.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
+                                ptf.Dispose()
+                                g.Dispose()
                             End If
                         End If
 
@@ -338,6 +344,7 @@ Partial Public Class Form1
                                 ' The flame's bottom is at Py - 29, which is 8 px below the body's
                                 ' top at Py - 37. Drawing the body afterward hides that strip.
                                 g.DrawImage(PicZak4_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 4, ch_Teki1_1_Py(i) - 37 + 8 - 6 * ch_Teki1_1_BkfCnt1_1(i)), New Size(38, 6 * ch_Teki1_1_BkfCnt1_1(i))), New Rectangle(New Point(0, 0), New Size(38, 58)), GraphicsUnit.Pixel)
+                                g.Dispose()
                                 g = Graphics.FromImage(CanvasWork)
                                 g.DrawImage(PicZak4_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 37, 50, 104)
 
@@ -365,6 +372,9 @@ Partial Public Class Form1
                                 g5.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 15, 50, (20 + 30 + 10))
                                 g5.DrawImage(PicZak2_1_Bkf01.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i) + 12, Integer), ch_Teki1_1_Py(i) - 15 + 17 - 8 * ch_Teki1_1_BkfCnt1_1(i), 26, 8 * ch_Teki1_1_BkfCnt1_1(i))
                                 g5.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), ch_Teki1_1_Py(i) - 15, 50, (20 + 30 + 10))
+                                g.Dispose()
+                                ptf5.Dispose()
+                                g5.Dispose()
                             End If
                         End If
 
@@ -396,6 +406,8 @@ Partial Public Class Form1
                                 h.DrawImage(PicZak1_1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5, 40, 40)
                                 h.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
                                 h.DrawImage(PicZak2_1.Image, CType(ch_Teki1_1_Px(i) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(i), Integer), CType(ch_Teki1_1_Py(i) - 15 - 2.8 * ch_Teki1_1_Rt1_3(i), Integer), 50, 60)
+                                ptf.Dispose()
+                                h.Dispose()
                             End If
                         End If
 

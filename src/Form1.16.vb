@@ -52,6 +52,7 @@ Partial Public Class Form1
         CanvasWorkG.DrawImage(PicZak2_1.Image, CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 15, 50, 60)
         CanvasWorkG.Dispose()
 
+        Matrix1.Dispose()
     End Sub
 
 End Class

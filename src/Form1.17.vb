@@ -4,6 +4,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     	
 	Public Sub DisplayTeki_0_56_St2(ByVal CanvasWork As Bitmap)
+		Using gw As Graphics = Graphics.FromImage(CanvasWork)
 		
 		' Nothing is drawn or updated unless the second stage's background is showing; on other
 		' stages this method does nothing.
@@ -39,6 +40,8 @@ Partial Public Class Form1
 								' The body is drawn after the flame so it covers the flame's base.
 								G.DrawImage(PicSt2_Zak1_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 10, 50, 50)
 								
+								Mtx2.Dispose()
+								G.Dispose()
 							End If
 						End If
 						If i = 6 Or i = 11 Then
@@ -92,37 +95,37 @@ Partial Public Class Form1
 								
 								' The PicSt2_Tg0_1 copies go first, so every later part is drawn
 								' over them.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 + 16, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 + 16, 50, 60)
 								
 								' The side parts sit 25 + 0.5 * Rt1_2 to each side of the centre.
 								' For Rt1_2 = 10 that is 30 pixels left and right.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
 								' This flame is 4 * BkfCnt1_1 high, and its lower edge stays at
 								' Py.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 5, ch_Teki1_1_Py(i) - 15 + 15 - (4) * ch_Teki1_1_BkfCnt1_1(i), 20, (4) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg0_0_Bkf00.Image, ch_Teki1_1_Px(i) + 5, ch_Teki1_1_Py(i) - 15 + 15 - (4) * ch_Teki1_1_BkfCnt1_1(i), 20, (4) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 15 + 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 15 + 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 15 - 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg0_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 15 - 10), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 20, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
 								' The outer parts spread by 40 + 0.5 * Rt1_2 + 2.8 * Rt1_3. Each
 								' flame is drawn just before its body so the body covers it.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								gw.DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg0_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 20), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (13) * ch_Teki1_1_BkfCnt1_1(i), 40, (13) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								gw.DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
 							End If
 						End If
@@ -130,37 +133,37 @@ Partial Public Class Form1
 							If m_Back_No = 2 Then
 								Teki1_1_Kaihei2_6(i)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 + 16, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15 + 16, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_1.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 + 16 + 29, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 6, ch_Teki1_1_Py(i) - 15 + 15 - (6) * ch_Teki1_1_BkfCnt1_1(i), 18, (6) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 6, ch_Teki1_1_Py(i) - 15 + 15 - (6) * ch_Teki1_1_BkfCnt1_1(i), 18, (6) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 17 + 11), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i) + 17 + 11), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 17 - 9), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i) + 17 - 9), ch_Teki1_1_Py(i) - 15 - 25 + 9 - (8) * ch_Teki1_1_BkfCnt1_1(i), 16, (8) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
+								gw.DrawImage(PicSt2_Tg0_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 25 + 0.5 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 25, 50, 60)
 								
 								' Tg0_3 and Tg0_4 mirror each other: the same offset is subtracted
 								' on one side and added on the other.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_3.Image, CInt(ch_Teki1_1_Px(i) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) - 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
+								gw.DrawImage(PicSt2_Tg0_3.Image, CInt(ch_Teki1_1_Px(i) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) - 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_4.Image, CInt(ch_Teki1_1_Px(i) - 75 + 90 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
+								gw.DrawImage(PicSt2_Tg0_4.Image, CInt(ch_Teki1_1_Px(i) - 75 + 90 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 3.3 * ch_Teki1_1_Rt1_4(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 68, 180, 70)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								gw.DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(i) - 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Tg1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i) + 15), ch_Teki1_1_Py(i) - 15 - 25 - 49 + 29 - (18) * ch_Teki1_1_BkfCnt1_1(i), 50, (18) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
+								gw.DrawImage(PicSt2_Tg0_2.Image, CInt(ch_Teki1_1_Px(i) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(i) + 2.8 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 25 - 49, 80, 120)
 								
 							End If
 						End If
@@ -171,7 +174,7 @@ Partial Public Class Form1
 								Dim Mtx4 As New System.Drawing.Drawing2D.Matrix
 								Teki1_1_Kaihei2_6(i)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								Dim G As System.Drawing.Graphics
 								' The pivot is the flame's lower centre: its left edge plus 12,
@@ -192,9 +195,9 @@ Partial Public Class Form1
 								G1.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' This is the straight copy of the flame, drawn with no transform.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								Dim Mtx3 As New System.Drawing.Drawing2D.Matrix
 								
@@ -212,9 +215,9 @@ Partial Public Class Form1
 								G2.Transform = Mtx2
 								G2.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								' The barrel image jitters upward by 0 to 11 pixels only while Py
 								' lies between 120 and B480 - 120. Outside that band it is drawn
@@ -222,13 +225,21 @@ Partial Public Class Form1
 								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
 									
 									Dim Rnd As New System.Random
-									System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
+									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
 								Else
-									System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31, 42, 74)
+									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31, 42, 74)
 								End If
 								' The main body is drawn last, over the barrel image.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
+								Mtx4.Dispose()
+								G.Dispose()
+								Mtx1.Dispose()
+								G1.Dispose()
+								Mtx3.Dispose()
+								G3.Dispose()
+								Mtx2.Dispose()
+								G2.Dispose()
 							End If
 						End If
 						
@@ -238,35 +249,35 @@ Partial Public Class Form1
 								
 								Teki1_1_Kaihei2_6(i)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' The two Hou1_3 parts sit 15 + 0.3 * Rt1_2 to each side of Px.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
 								
 								' The outer flames follow their bodies' spread of 30 + 0.6 * Rt1_2
 								' + 2.7 * Rt1_3, shifted 3 pixels in.
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
 									
 									Dim Rnd As New System.Random
-									System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
+									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
 								Else
-									System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31, 42, 74)
+									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31, 42, 74)
 								End If
-								System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, ch_Teki1_1_Px(i) - 10, ch_Teki1_1_Py(i) - 15, 50, 60)
 								
 							End If
 						End If
@@ -330,5 +341,6 @@ Partial Public Class Form1
 			
 		End If
 		
+		End Using
 	End Sub
 End Class

@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' front. It also advances explosions and resets slots that have finished exploding.
     ''' </summary>
     Sub DisplayTeki_0_56_St3(CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Nothing is drawn or counted down unless m_Back_No is 3, including explosions in
         ' progress.
@@ -45,6 +46,8 @@ Partial Public Class Form1
 
                                 g1.DrawImage(PicSt3_Zak1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
 
+                                matrix.Dispose()
+                                g1.Dispose()
                             End If
                         End If
                         If (i >= 6 And i <= 8) Then
@@ -61,6 +64,8 @@ Partial Public Class Form1
                                 g1.DrawImage(PicSt3_Zak1_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i), (ch_Teki1_1_Py(i) - 10 + 6 - (6 * ch_Teki1_1_BkfCnt1_1(i)))), New Size(30, (6 * ch_Teki1_1_BkfCnt1_1(i)))), New Rectangle(0, 0, 30, 50), GraphicsUnit.Pixel)
                                 g1.DrawImage(PicSt3_Zak1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
 
+                                matrix.Dispose()
+                                g1.Dispose()
                             End If
                         End If
                         If (i >= 9 And i <= 11) Then
@@ -69,49 +74,49 @@ Partial Public Class Form1
                                 ' The twin parts mirror around Px - 2 at ±(17 + 0.4 * Rt1_2), so
                                 ' they spread apart as Rt1_2 grows. For example, Rt1_2 = 10 puts
                                 ' them 21 px each side.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 - 17 - (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 + 17 + (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_3.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 - 24), 50, 50)
+                                g.DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 - 17 - (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
+                                g.DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 + 17 + (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
+                                g.DrawImage(PicSt3_Tg1_3.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 - 24), 50, 50)
                                 ' The flame jitters only while Py is between 120 and B480 - 120.
                                 ' Random.Next(12) returns 0 to 11, which lifts the sprite by up to
                                 ' 11 px. Outside that band the flame is drawn at its fixed offset.
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33 - Wrk1.Next(12)), 50, 156)
+                                    g.DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33 - Wrk1.Next(12)), 50, 156)
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33), 50, 156)
+                                    g.DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33), 50, 156)
                                 End If
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
+                                g.DrawImage(PicSt3_Tg1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
+                                g.DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
+                                g.DrawImage(PicSt3_Tg1_4.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.8 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39), 50, 60)
                                 ' The outer pods sit 35 + 0.8 * Rt1_2 + 3.2 * Rt1_3 from the
                                 ' centre. Their flames (+22) and pod bodies (+10) below repeat
                                 ' this x expression, so all three must change together to stay
                                 ' attached.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
+                                g.DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
+                                g.DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
+                                    g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
+                                    g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
 
                                 End If
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
+                                    g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
+                                    g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
 
                                 End If
                                 ' The pod bodies are drawn after their flames so each body covers
                                 ' the top of its flame.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
+                                g.DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
+                                g.DrawImage(PicSt3_Tg1_0.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56), 50, 50)
+                                g.DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
+                                g.DrawImage(PicSt3_Tg1_7.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.2 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 98), 50, 122)
 
                             End If
                         End If
@@ -119,14 +124,14 @@ Partial Public Class Form1
                         If ((i >= 12 And i <= 14) Or (i >= 25 And i <= 36)) Then
                             If (m_Back_No = 3) Then
                                 Teki1_1_Kaihei2_6(i)
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 33), 50, 96)
+                                g.DrawImage(PicSt3_Hou1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 33), 50, 96)
                                 If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
                                     Dim Wrk1 As Random = New Random()
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou1_1.Image, (ch_Teki1_1_Px(i) + 2), (ch_Teki1_1_Py(i) - 15 + 31 - Wrk1.Next(12)), 26, 64)
+                                    g.DrawImage(PicSt3_Hou1_1.Image, (ch_Teki1_1_Px(i) + 2), (ch_Teki1_1_Py(i) - 15 + 31 - Wrk1.Next(12)), 26, 64)
                                 Else
-                                    Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou1_1.Image, (ch_Teki1_1_Px(i) + 2), (ch_Teki1_1_Py(i) - 15 + 31), 26, 64)
+                                    g.DrawImage(PicSt3_Hou1_1.Image, (ch_Teki1_1_Px(i) + 2), (ch_Teki1_1_Py(i) - 15 + 31), 26, 64)
                                 End If
-                                Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Hou1_2.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
+                                g.DrawImage(PicSt3_Hou1_2.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10), 50, 50)
 
                             End If
                         End If
@@ -160,6 +165,8 @@ Partial Public Class Form1
                                 g1.DrawImage(PicZak2_1.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)))), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)))), 50, 60)
                                 g1.DrawImage(PicZak2_1.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)))), CInt((ch_Teki1_1_Py(i) - 15 - (2.8 * ch_Teki1_1_Rt1_3(i)))), 50, 60)
 
+                                matrix.Dispose()
+                                g1.Dispose()
                             End If
                         End If
                         If (i >= 50 And i <= 54) Then
@@ -168,21 +175,21 @@ Partial Public Class Form1
                             ' The chain's sideways shift grows down its length (factors 0.1 up to
                             ' 4.3 of Rt1_10), so the tail bends more than the head. For example,
                             ' Rt1_10 = 10 shifts the links by about 1, 3, 7, 13, 21, 31 and 43 px.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 32), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.7 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 64), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (1.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 96), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (3.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 160), 30, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (4.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 32), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.7 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 64), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (1.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 96), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (3.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 160), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (4.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 30, 30)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + (4.6 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_1.Image, (ch_Teki1_1_Px(i) - 7), (ch_Teki1_1_Py(i) - 15 - 74), 44, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 15), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) - (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
+                            g.DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + (4.6 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 50, 60)
+                            g.DrawImage(PicSt3_Tg0_1.Image, (ch_Teki1_1_Px(i) - 7), (ch_Teki1_1_Py(i) - 15 - 74), 44, 120)
+                            g.DrawImage(PicSt3_Tg0_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 15), 50, 60)
+                            g.DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
+                            g.DrawImage(PicSt3_Tg0_0.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 15 - 22), 50, 60)
+                            g.DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 - 25 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)) - (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
+                            g.DrawImage(PicSt3_Tg0_3.Image, CInt((ch_Teki1_1_Px(i) - 10 + 25 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)) + (1.5 * ch_Teki1_1_Rt1_4(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30 - 80), 50, 120)
 
                             ' The six arms fan out from one pivot per side: 25 px right of each
                             ' 50-wide arm's left edge, at its top edge. The left side turns by 2,
@@ -228,9 +235,21 @@ Partial Public Class Form1
                             ' Graphics.FromImage starts with an identity transform, so these root
                             ' plates are drawn unrotated. Drawing them last puts them over the
                             ' roots of the arms.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
+                            g.DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 - 60 - (0.7 * ch_Teki1_1_Rt1_2(i)) - (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
+                            g.DrawImage(PicSt3_Tg0_2.Image, CInt((ch_Teki1_1_Px(i) - 45 + 60 + (0.7 * ch_Teki1_1_Rt1_2(i)) + (0.4 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 15 - 22 - 30), 120, 60)
 
+                            matrix1.Dispose()
+                            g1.Dispose()
+                            matrix2.Dispose()
+                            g2.Dispose()
+                            matrix3.Dispose()
+                            g3.Dispose()
+                            matrix4.Dispose()
+                            g4.Dispose()
+                            matrix5.Dispose()
+                            g5.Dispose()
+                            matrix6.Dispose()
+                            g6.Dispose()
                         End If
                         ' Slot 56 alone is drawn by Display_Ptn_Teki_56_No3.
                         If (i = 56) Then
@@ -283,6 +302,7 @@ Partial Public Class Form1
         End If
 
 
+        End Using
     End Sub
 
 #End Region

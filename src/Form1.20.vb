@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' it comes out of.
     ''' </summary>
     Public Sub DisplayTeki_0_56_St4(ByVal CanvasWork As Bitmap)
+        Using gw As Graphics = Graphics.FromImage(CanvasWork)
 
         ' On other stages this method does nothing, so the explosion countdown below also advances
         ' only while m_Back_No is 4.
@@ -27,14 +28,14 @@ Partial Public Class Form1
                         ' Both sprites for these slots sit at Px - 32, Py - 42 at 94 by 114, so
                         ' the left and right images line up.
                         If i阿 >= 0 And i阿 <= 9 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBack3_0_0_L_Obj.Image _
+                            gw.DrawImage(PicBack3_0_0_L_Obj.Image _
                                          , ch_Teki1_1_Px(i阿) - 32, ch_Teki1_1_Py(i阿) - 42, 94, 114)
                             DisplayPtnKaitenHouObj0_0_0_St4(CanvasWork, i阿, -90)
                         End If
                         ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX, not a fixed number. If
                         ' it reaches 20 or more, those slots are also drawn by the later branches.
                         If i阿 >= 10 And i阿 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBack3_0_0_R_Obj.Image _
+                            gw.DrawImage(PicBack3_0_0_R_Obj.Image _
                                          , ch_Teki1_1_Px(i阿) - 32, ch_Teki1_1_Py(i阿) - 42, 94, 114)
                             ' Slots 0 to 9 pass -90 and these pass +90 to the same routine; apart
                             ' from the sprite, that is the only difference.
@@ -47,10 +48,10 @@ Partial Public Class Form1
                             ' a count of 3 it is 15 high, from Py - 8 to Py + 7. At Px + 3 and 24
                             ' wide, it is centred on Px + 15, the centre of the 40-wide body at Px
                             ' - 5.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Zak1_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Zak1_Bkf00.Image _
                                          , ch_Teki1_1_Px(i阿) + 3, ch_Teki1_1_Py(i阿) - 5 + 12 - 5 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                             , 24, 5 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Zak1.Image _
+                            gw.DrawImage(PicSt4_Zak1.Image _
                                          , ch_Teki1_1_Px(i阿) - 5, ch_Teki1_1_Py(i阿) - 5 _
                                             , 40, 40)
                         End If
@@ -68,60 +69,60 @@ Partial Public Class Form1
                             ' BkfCnt1_1. The body drawn next spans Py + 3 to Py + 83, so its last
                             ' 21 pixels hide the top of the flame. The + 8 centres the 24-wide
                             ' flame on the 40-wide body.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg0_6_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 + 59 _
                                         , 24, 9 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6.Image _
+                            gw.DrawImage(PicSt4_Tg0_6.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 _
                                         , 40, 80)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg0_6_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 8) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 + 59 _
                                         , 24, 9 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_6.Image _
+                            gw.DrawImage(PicSt4_Tg0_6.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 + 25 _
                                         , 40, 80)
 
                             ' Tg0_1 (36 wide at Px - 3) and the core Tg0_0 (40 wide at Px - 5)
                             ' both centre on Px + 15.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_1.Image _
+                            gw.DrawImage(PicSt4_Tg0_1.Image _
                                  , ch_Teki1_1_Px(i阿) - 3, ch_Teki1_1_Py(i阿) - 5 - 54 _
                                     , 36, 80)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_0.Image _
+                            gw.DrawImage(PicSt4_Tg0_0.Image _
                                  , ch_Teki1_1_Px(i阿) - 5, ch_Teki1_1_Py(i阿) - 5 _
                                     , 40, 40)
 
                             ' Outer parts carry larger multipliers, so they spread further as the
                             ' Rt values grow. With Rt1_2 = 10 the Tg0_6 pieces move 4 pixels each
                             ' way, but Tg0_2 moves 12.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_2.Image _
+                            gw.DrawImage(PicSt4_Tg0_2.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 5 - 17 _
                                     , 40, 40)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_2.Image _
+                            gw.DrawImage(PicSt4_Tg0_2.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 5 - 17 _
                                    , 40, 40)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_4.Image _
+                            gw.DrawImage(PicSt4_Tg0_4.Image _
                                  , CInt((ch_Teki1_1_Px(i阿) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿))) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 + 14 _
                                      , 80, 40)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_5.Image _
+                            gw.DrawImage(PicSt4_Tg0_5.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 + 14 _
                                      , 80, 40)
 
                             ' Tg0_3 is drawn last, so it lies on top of the other parts.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_3.Image _
+                            gw.DrawImage(PicSt4_Tg0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 2.9 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 _
                                      , 40, 80)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg0_3.Image _
+                            gw.DrawImage(PicSt4_Tg0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 5 + 20 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 2.9 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 5 - 17 - 20 _
                                      , 40, 80)
@@ -132,10 +133,10 @@ Partial Public Class Form1
                             ' Same pattern as slots 20 to 25, at 6 pixels per count. The lower
                             ' edge stays at Py + 7, and the 22-wide flame at Px + 4 centres on Px
                             ' + 15, as does the 50-wide body at Px - 10.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Zak2_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Zak2_Bkf00.Image _
                                          , ch_Teki1_1_Px(i阿) + 4, ch_Teki1_1_Py(i阿) - 5 + 12 - 6 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                             , 22, 6 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Zak2.Image _
+                            gw.DrawImage(PicSt4_Zak2.Image _
                                          , ch_Teki1_1_Px(i阿) - 10, ch_Teki1_1_Py(i阿) - 10 _
                                             , 50, 50)
                         End If
@@ -151,36 +152,36 @@ Partial Public Class Form1
                             ' Their x multipliers rise by 0.2, 0.4, 0.6 and so on, so the chain
                             ' bends into a curve. With Rt1_10 = 10 the segments shift 1, 3, 7, 13,
                             ' 21, 31 and 43 pixels.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 30 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 60 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 0.7 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 90 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 1.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 120 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 2.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 150 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 3.1 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 180 _
                                     , 16, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_9.Image _
+                            gw.DrawImage(PicSt4_Tg1_9.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) + 7 + 4.3 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 _
                                     , 16, 30)
 
                             ' The tip sits directly on the last segment, from Py - 270 to Py -
                             ' 220, and is shifted by 4.6 * Rt1_10.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
+                            gw.DrawImage(PicSt4_Tg1_0.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 4.6 * ch_Teki1_1_Rt1_10(i阿)), ch_Teki1_1_Py(i阿) - 10 - 210 - 50 _
                                     , 50, 50)
                             ' The 50 by 50 core at Px - 10, Py - 10 is centred on (Px + 15, Py +
                             ' 15). The side pods mirror around the same x.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
+                            gw.DrawImage(PicSt4_Tg1_0.Image _
                                  , ch_Teki1_1_Px(i阿) - 10, ch_Teki1_1_Py(i阿) - 10 _
                                     , 50, 50)
 
@@ -188,50 +189,50 @@ Partial Public Class Form1
                             ' BkfCnt1_1. The pod drawn next spans Py - 35 to Py + 15, so it hides
                             ' the flame's lowest 15 pixels. The + 16 centres the 18-wide flame on
                             ' the 50-wide pod.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg1_0_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
+                            gw.DrawImage(PicSt4_Tg1_0.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg1_0_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 16), ch_Teki1_1_Py(i阿) - 10 - 25 + 15 - 7 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 18, 7 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_0.Image _
+                            gw.DrawImage(PicSt4_Tg1_0.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 - 25 _
                                     , 50, 50)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_1.Image _
+                            gw.DrawImage(PicSt4_Tg1_1.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_1.Image _
+                            gw.DrawImage(PicSt4_Tg1_1.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 0.3 * ch_Teki1_1_Rt1_2(i阿)), ch_Teki1_1_Py(i阿) - 10 + 33 _
                                     , 50, 50)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_2.Image _
+                            gw.DrawImage(PicSt4_Tg1_2.Image _
                                  , CInt((ch_Teki1_1_Px(i阿) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(i阿) - 1.5 * ch_Teki1_1_Rt1_3(i阿))) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_3.Image _
+                            gw.DrawImage(PicSt4_Tg1_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.3 * ch_Teki1_1_Rt1_2(i阿) + 1.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 33 + 38 _
                                      , 100, 44)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_7.Image _
+                            gw.DrawImage(PicSt4_Tg1_7.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿) - 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_8.Image _
+                            gw.DrawImage(PicSt4_Tg1_8.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 28 + 43 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿) + 0.8 * ch_Teki1_1_Rt1_5(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 - 40 _
                                      , 86, 86)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_5.Image _
+                            gw.DrawImage(PicSt4_Tg1_5.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 4.5 * ch_Teki1_1_Rt1_3(i阿) - 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_6.Image _
+                            gw.DrawImage(PicSt4_Tg1_6.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 60 + 75 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 4.5 * ch_Teki1_1_Rt1_3(i阿) + 2.1 * ch_Teki1_1_Rt1_4(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 34 _
                                      , 150, 50)
@@ -240,20 +241,20 @@ Partial Public Class Form1
                             ' The flame's lower edge stays at Py - 62, which is 38 pixels inside
                             ' the 150-high Tg1_4 starting at Py - 100, so that part covers it. The
                             ' + 13 centres the 24-wide flame on the 50-wide part.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg1_4_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4.Image _
+                            gw.DrawImage(PicSt4_Tg1_4.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(i阿) - 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4_Bkf00.Image _
+                            gw.DrawImage(PicSt4_Tg1_4_Bkf00.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿) + 13) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 + 38 - 16 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                     , 24, 16 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Tg1_4.Image _
+                            gw.DrawImage(PicSt4_Tg1_4.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(i阿) + 3.5 * ch_Teki1_1_Rt1_3(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
@@ -380,6 +381,8 @@ Partial Public Class Form1
                                     , ch_Teki1_1_Py(i阿) - 10 - 25 - 65 _
                                     , 50, 150)
 
+                            m.Dispose()
+                            g.Dispose()
                         End If
 
                         If i阿 >= 50 And i阿 <= 52 Then
@@ -397,20 +400,20 @@ Partial Public Class Form1
                             ' one sits at Px + 15 + 0.4 * Rt1_2, mirrored around Px + 15. The + 23
                             ' centres the 24-wide flame. Its lower edge stays at Py - 77, 18
                             ' pixels inside the body that begins at Py - 95.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
+                            gw.DrawImage(PicSt4_Hou0_3_Bkf01.Image _
                                  , CInt((ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 + 18 - 10 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 10 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
+                            gw.DrawImage(PicSt4_Hou0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 _
                                      , 70, 92)
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
+                            gw.DrawImage(PicSt4_Hou0_3_Bkf01.Image _
                                  , CInt((ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿) + 23)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 + 18 - 10 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 10 * ch_Teki1_1_BkfCnt1_1(i阿))
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
+                            gw.DrawImage(PicSt4_Hou0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.4 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 85 _
                                      , 70, 92)
@@ -421,11 +424,11 @@ Partial Public Class Form1
 
                         If i阿 = 55 Then
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
+                            gw.DrawImage(PicSt4_Hou0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 _
                                      , 70, 92)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3.Image _
+                            gw.DrawImage(PicSt4_Hou0_3.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 _
                                      , 70, 92)
@@ -433,11 +436,11 @@ Partial Public Class Form1
                             ' This part starts at Py + 119, 20 pixels above the end of the Hou0_3
                             ' above it at Py + 139. It is drawn after that part, so it covers the
                             ' overlap.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_5.Image _
+                            gw.DrawImage(PicSt4_Hou0_5.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 - 35 - 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 + 72 _
                                      , 70, 200)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_5.Image _
+                            gw.DrawImage(PicSt4_Hou0_5.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 20 + 35 + 0.2 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 + 57 + 72 _
                                      , 70, 200)
@@ -445,23 +448,23 @@ Partial Public Class Form1
                             ' The flame's lower edge stays at Py - 39, 23 pixels inside the
                             ' 100-high Hou0_4 that starts at Py - 62. The + 38 centres the 24-wide
                             ' flame on that 100-wide part, which mirrors around Px + 15.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
+                            gw.DrawImage(PicSt4_Hou0_3_Bkf01.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 + 23 - 12 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 12 * ch_Teki1_1_BkfCnt1_1(i阿))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_4.Image _
+                            gw.DrawImage(PicSt4_Hou0_4.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 _
                                      , 100, 100)
 
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_3_Bkf01.Image _
+                            gw.DrawImage(PicSt4_Hou0_3_Bkf01.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿) + 38) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 + 23 - 12 * ch_Teki1_1_BkfCnt1_1(i阿) _
                                      , 24, 12 * ch_Teki1_1_BkfCnt1_1(i阿))
 
-                            Graphics.FromImage(CanvasWork).DrawImage(PicSt4_Hou0_4.Image _
+                            gw.DrawImage(PicSt4_Hou0_4.Image _
                                  , CInt(ch_Teki1_1_Px(i阿) - 35 + 50 + 0.7 * ch_Teki1_1_Rt1_2(i阿)) _
                                     , ch_Teki1_1_Py(i阿) - 10 - 52 _
                                      , 100, 100)
@@ -533,6 +536,7 @@ Partial Public Class Form1
 
         End If
 
+        End Using
     End Sub
 
 

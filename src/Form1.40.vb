@@ -112,6 +112,8 @@ Partial Public Class Form1
                             ParkingGra.Transform = myMatrix
                             ParkingGra.DrawImage(PicSt2_Tg1_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 13, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 19), New Size(26, 38)), New Rectangle(New Point(0, 0), New Size(26, 38)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
+                            myMatrix.Dispose()
+                            ParkingGra.Dispose()
                         End If
                     End If
                 Next
@@ -128,6 +130,8 @@ Partial Public Class Form1
                             ParkingGra.Transform = myMatrix
                             ParkingGra.DrawImage(PicSt2_Fbs1_8_Val00.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 21, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 29), New Size(42, 58)), New Rectangle(New Point(0, 0), New Size(42, 58)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
+                            myMatrix.Dispose()
+                            ParkingGra.Dispose()
                         End If
                     End If
                 Next
@@ -146,6 +150,8 @@ Partial Public Class Form1
                             ParkingGra.Transform = myMatrix
                             ParkingGra.DrawImage(PicSt3_Tg0_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 11, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 23), New Size(22, 46)), New Rectangle(New Point(0, 0), New Size(22, 46)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
+                            myMatrix.Dispose()
+                            ParkingGra.Dispose()
                         End If
                     End If
                 Next
@@ -164,6 +170,8 @@ Partial Public Class Form1
                             ParkingGra.Transform = myMatrix
                             ParkingGra.DrawImage(PicSt4_Tg1_5_Val02.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 9, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 18), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
+                            myMatrix.Dispose()
+                            ParkingGra.Dispose()
                         End If
                     End If
                 Next
@@ -180,6 +188,8 @@ Partial Public Class Form1
                             ParkingGra.Transform = myMatrix
                             ParkingGra.DrawImage(PicSt4_Fbs3_6_Val00.Image, New Rectangle(New Point(ch_Teki1_1_A_V5_Val0_0_0_x(i, j) - 8, ch_Teki1_1_A_V5_Val0_0_0_y(i, j) - 21), New Size(16, 42)), New Rectangle(New Point(0, 0), New Size(16, 42)), GraphicsUnit.Pixel)
                             If ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 10 Then ch_Teki1_1_A_V5_Val0_0_0_stf(i, j) = 0
+                            myMatrix.Dispose()
+                            ParkingGra.Dispose()
                         End If
                     End If
                 Next

@@ -61,6 +61,8 @@ Partial Public Class Form1
 
                             DrawArea.DrawImage(PicSt3_Hou1_2_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 15)), New Size(16, 30)), New Rectangle(New Point(0, 0), New Size(16, 30)), GraphicsUnit.Pixel)
 
+                            mtx.Dispose()
+                            DrawArea.Dispose()
                         End If
                     End If
                 Next
@@ -82,6 +84,8 @@ Partial Public Class Form1
                             ' This sprite is 20x42, so the centring offsets are 10 and 21.
                             DrawArea.DrawImage(PicSt3_Fbs2_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 10), CInt(ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 21)), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
 
+                            mtx.Dispose()
+                            DrawArea.Dispose()
                         End If
                     End If
                 Next
@@ -107,6 +111,8 @@ Partial Public Class Form1
                             ' This sprite is 8x30, so the centring offsets are 4 and 15.
                             DrawArea.DrawImage(PicSt4_Tg1_5_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 4), CInt(ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 15)), New Size(8, 30)), New Rectangle(New Point(0, 0), New Size(8, 30)), GraphicsUnit.Pixel)
 
+                            mtx.Dispose()
+                            DrawArea.Dispose()
                         End If
                     End If
                 Next
@@ -128,6 +134,8 @@ Partial Public Class Form1
                             ' This sprite is 16x40, so the centring offsets are 8 and 20.
                             DrawArea.DrawImage(PicSt4_Fbs3_11_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) - 8), CInt(ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
 
+                            mtx.Dispose()
+                            DrawArea.Dispose()
                         End If
                     End If
                 Next

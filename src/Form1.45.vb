@@ -74,6 +74,8 @@ Partial Public Class Form1
 
                         g.DrawImage(img, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(m, i) - w / 2), CInt(ch_Teki1_1_V36_Val0_0_0_y(m, i) - h / 2)), New Size(w, h)), New Rectangle(New Point(0, 0), New Size(w, h)), GraphicsUnit.Pixel)
 
+                        gm.Dispose()
+                        g.Dispose()
                     End If
 
                 Next

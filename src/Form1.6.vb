@@ -58,6 +58,10 @@ Partial Public Class Form1
                         New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn),
                             New Size(25, 60)),
                         GraphicsUnit.Pixel)
+                g6.Dispose()
+                g7.Dispose()
+                g4.Dispose()
+                g5.Dispose()
             Else
                 ' Unsplit mode draws both flame columns starting 46 px below Py, then the whole
                 ' 50x60 frame on top.
@@ -80,6 +84,9 @@ Partial Public Class Form1
                     New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn),
                     New Size(50, 60)),
                     GraphicsUnit.Pixel)
+                g1.Dispose()
+                g2.Dispose()
+                g3.Dispose()
             End If
         End If
 
@@ -120,6 +127,10 @@ Partial Public Class Form1
                         New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn),
                             New Size(25, 60)),
                         GraphicsUnit.Pixel)
+                g6.Dispose()
+                g7.Dispose()
+                g4.Dispose()
+                g5.Dispose()
             Else
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicJiki2_Bkf1_1.Image,
@@ -140,6 +151,9 @@ Partial Public Class Form1
                     New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn),
                     New Size(50, 60)),
                     GraphicsUnit.Pixel)
+                g1.Dispose()
+                g2.Dispose()
+                g3.Dispose()
             End If
         End If
 
@@ -177,6 +191,10 @@ Partial Public Class Form1
                         New Rectangle(New Point(25, 60 * ch_Jiki1_1_Acn),
                             New Size(25, 60)),
                         GraphicsUnit.Pixel)
+                g6.Dispose()
+                g7.Dispose()
+                g4.Dispose()
+                g5.Dispose()
             Else
                 Dim g1 As Graphics = Graphics.FromImage(CanvasWork)
                 g1.DrawImage(PicJiki3_Bkf1_1.Image,
@@ -197,6 +215,9 @@ Partial Public Class Form1
                     New Rectangle(New Point(0, 60 * ch_Jiki1_1_Acn),
                     New Size(50, 60)),
                     GraphicsUnit.Pixel)
+                g1.Dispose()
+                g2.Dispose()
+                g3.Dispose()
             End If
         End If
 
@@ -297,34 +318,42 @@ Partial Public Class Form1
                         If i >= 0 And i <= 15 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 16 And i <= 31 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 32 And i <= 47 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 48 And i <= 64 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 65 And i <= 79 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 80 And i <= 96 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 98 And i <= 109 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                         If i >= 110 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g7.Dispose()
                         End If
                     End If
                 End If

@@ -50,6 +50,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -88,6 +90,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -119,6 +123,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -155,6 +161,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -186,6 +194,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -222,6 +232,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 
@@ -253,6 +265,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
+                            myMatrix.Dispose()
+                            g.Dispose()
                         End If
                     End If
 

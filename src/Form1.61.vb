@@ -290,6 +290,8 @@ Partial Public Class Form1
                         If ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 10 Then
                             ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 0
                         End If
+                        mt.Dispose()
+                        gra.Dispose()
                     End If
                 End If
             Next
@@ -316,6 +318,8 @@ Partial Public Class Form1
                             If ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 0
                             End If
+                            mt.Dispose()
+                            gra.Dispose()
                         End If
                     End If
                 Next

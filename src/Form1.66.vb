@@ -1,6 +1,7 @@
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 	Public Sub DrawStaffRoll1_1_1(CanvasWork As Bitmap)
+		Using g As Graphics = Graphics.FromImage(CanvasWork)
 		' For any other m_Back_No the roll neither draws nor moves.
 		If m_Back_No = 5 Then
 			' Setup runs one frame before the first draw, so frame 2100 starts from a known place.
@@ -37,105 +38,105 @@ Partial Public Class Form1
 						' the most likely (1 in 10) and each of ±9 the least (1 in 100), so the
 						' text trembles around its true place with a new offset every frame.
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					Else
 						' Outside the band the line is drawn at its exact place, with no offset.
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					End If
 					' Both ends are inclusive, so on a boundary frame two neighbouring lines shake
 					' together. At Py = 0 this line is at Y 160 and the CG line at Y 320.
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 160) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					End If
 					' Example: at Py = -100 the CG line is at Y 220, inside the band, while the
 					' line above it is at Y 60 and stays still.
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 320) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 480) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 640) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 800) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 960) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1120) + NewRandom.Next(10) - NewRandom.Next(10))
 						' The three site lines and the two after them follow the same 160 px step;
 						' inserting a line means shifting every later offset and both band bounds
 						' by 160.
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1280) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1440) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1600) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1760) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 					' The last line is 1920 px below the heading. It passes through the band while
 					' Py runs from -1600 down to -1760, so it shakes only if Py gets that low
 					' before frame 3100 ends.
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1920) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 				End If
 				' Same layout as ship 1; only the brush colour changes.
@@ -145,94 +146,94 @@ Partial Public Class Form1
 					Dim drawBrush As New System.Drawing.SolidBrush(Color.OrangeRed)
 					If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 160) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 320) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 480) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 640) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 800) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 960) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1120) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1280) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1440) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1600) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1760) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1920) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 				End If
 				' Same layout as ship 1; only the brush colour changes.
@@ -242,94 +243,94 @@ Partial Public Class Form1
 					Dim drawBrush As New System.Drawing.SolidBrush(Color.Cyan)
 					If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-						Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
+						g.DrawString("STAFF ROLL", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 160) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-						Graphics.FromImage(CanvasWork).DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("Programing   J. Example", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 320) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-						Graphics.FromImage(CanvasWork).DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
+						g.DrawString("CG   Jiro Example", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 480) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-						Graphics.FromImage(CanvasWork).DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
+						g.DrawString("BGM  Mika Sample", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 640) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-						Graphics.FromImage(CanvasWork).DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
+						g.DrawString("Produce  Ken Demo", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 800) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-						Graphics.FromImage(CanvasWork).DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
+						g.DrawString("Text  Ruki", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 960) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-						Graphics.FromImage(CanvasWork).DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
+						g.DrawString("Test Play   Nao Tester", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1120) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON PLAY LAND", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1280) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  SKYFALCON SHOOTER NET", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1440) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-						Graphics.FromImage(CanvasWork).DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
+						g.DrawString("Hp  NET BEAT PLAZA", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1600) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-						Graphics.FromImage(CanvasWork).DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
+						g.DrawString("Blog  SKYFALCON DIARY", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1760) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-						Graphics.FromImage(CanvasWork).DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("Ci-en  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 					If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
 						Dim drawPoint As New Point((ch_StaffRoll1_1_Px) + NewRandom.Next(10) - NewRandom.Next(10), (ch_StaffRoll1_1_Py + 1920) + NewRandom.Next(10) - NewRandom.Next(10))
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					Else
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-						Graphics.FromImage(CanvasWork).DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
+						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
 				End If
 				' X never changes, so every line keeps the left edge set at frame 2099.
@@ -340,5 +341,6 @@ Partial Public Class Form1
 				ch_StaffRoll1_1_Py -= 4
 			End If
 		End If
+		End Using
 	End Sub
 End Class

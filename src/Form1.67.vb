@@ -7,25 +7,27 @@ Partial Public Class Form1
     ''' Its horizontal offset comes only from m_GameTime. Outside 201..1600 nothing is drawn.
     ''' </summary>
     Sub DisplayPtnLayerImage1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image) 'ペラップ矢印No5_06
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Slides in from the right at 2 px per tick. At 201 it sits 400 px right of its resting x;
         ' at 400 it is 2 px off. The 401..1200 hold then draws it exactly at rest.
         If (m_GameTime >= 201 And m_GameTime <= 400) Then
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - 201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         If (m_GameTime >= 401 And m_GameTime <= 1200) Then
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         ' Slides left from rest at 2 px per tick. At 1600 it is 798 px left of its resting x, and
         ' the next tick draws nothing.
         If (m_GameTime >= 1201 And m_GameTime <= 1600) Then
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - 1201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -34,6 +36,7 @@ Partial Public Class Form1
     ''' painted over the one before.
     ''' </summary>
     Sub DrawScoreRanking1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         If (m_Back_No = 5) Then
 
@@ -75,7 +78,7 @@ Partial Public Class Form1
                 ' The title appears 20 ticks before row 1 and leaves 10 ticks after it. It frames
                 ' the rows on both sides.
                 If (m_GameTime >= 221 + ScR_TimeLag And m_GameTime <= 1120 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                     .DrawString("SCORE RANKING", my_Font120, myBrush120, myPoint120)
                 End If
 
@@ -125,7 +128,7 @@ Partial Public Class Form1
                 ' build top-down and vanish bottom-up, and no hide time falls before its show time
                 ' while ScR_Time stays at or under 820.
                 If (m_GameTime >= 241 + ScR_TimeLag And m_GameTime <= 1110 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_01 : " + Str(m_Score), my_Font146, myBrush146, myPoint146)
                 End If
 
@@ -143,7 +146,7 @@ Partial Public Class Form1
                 ' row 12 is 6458. Below 3542, the lower rows print negative numbers. Str puts a
                 ' leading space before non-negative values.
                 If (m_GameTime >= 261 + ScR_TimeLag And m_GameTime <= 1100 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_02 : " + Str(m_Score - (64 * 5 + 2)), my_Font146, myBrush146, myPoint147)
                 End If
 
@@ -157,7 +160,7 @@ Partial Public Class Form1
                 End If
 
                 If (m_GameTime >= 281 + ScR_TimeLag And m_GameTime <= 1090 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_03 : " + Str(m_Score - (64 * 5 + 2) * 2), my_Font146, myBrush146, myPoint148)
                 End If
 
@@ -171,7 +174,7 @@ Partial Public Class Form1
                 End If
 
                 If (m_GameTime >= 301 + ScR_TimeLag And m_GameTime <= 1080 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_04 : " + Str(m_Score - (64 * 5 + 2) * 3), my_Font146, myBrush146, myPoint149)
                 End If
 
@@ -185,7 +188,7 @@ Partial Public Class Form1
                 End If
 
                 If (m_GameTime >= 321 + ScR_TimeLag And m_GameTime <= 1070 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_05 : " + Str(m_Score - (64 * 5 + 2) * 4), my_Font146, myBrush146, myPoint150)
                 End If
 
@@ -199,7 +202,7 @@ Partial Public Class Form1
                 End If
 
                 If (m_GameTime >= 341 + ScR_TimeLag And m_GameTime <= 1060 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_06 : " + Str(m_Score - (64 * 5 + 2) * 5), my_Font146, myBrush146, myPoint151)
                 End If
 
@@ -213,35 +216,35 @@ Partial Public Class Form1
                 End If
 
                 If (m_GameTime >= 361 + ScR_TimeLag And m_GameTime <= 1050 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_07 : " + Str(m_Score - (64 * 5 + 2) * 6), my_Font146, myBrush146, myPoint152)
                 End If
 
                 ' Rows 8..12 keep the same 20-tick start and 10-tick end spacing, so the two
                 ' groups join without a gap.
                 If (m_GameTime >= 381 + ScR_TimeLag And m_GameTime <= 1040 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_08 : " + Str(m_Score - (64 * 5 + 2) * 7), my_Font146, myBrush146, myPoint153)
                 End If
 
                 If (m_GameTime >= 401 + ScR_TimeLag And m_GameTime <= 1030 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_09 : " + Str(m_Score - (64 * 5 + 2) * 8), my_Font146, myBrush146, myPoint154)
                 End If
 
                 If (m_GameTime >= 421 + ScR_TimeLag And m_GameTime <= 1020 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_10 : " + Str(m_Score - (64 * 5 + 2) * 9), my_Font146, myBrush146, myPoint155)
                 End If
 
 
                 If (m_GameTime >= 441 + ScR_TimeLag And m_GameTime <= 1010 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                .DrawString("SC_NO_11 : " + Str(m_Score - (64 * 5 + 2) * 10), my_Font146, myBrush146, myPoint156)
                 End If
 
                 If (m_GameTime >= 461 + ScR_TimeLag And m_GameTime <= 1000 - ScR_Time + ScR_TimeLag) Then
-                    Graphics.FromImage(CanvasWork) _
+                    g _
                      .DrawString("SC_NO_12 : " + Str(m_Score - (64 * 5 + 2) * 11), my_Font146, myBrush146, myPoint157)
                 End If
 
@@ -289,6 +292,7 @@ Partial Public Class Form1
 
         End If
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -296,22 +300,23 @@ Partial Public Class Form1
     ''' 1..40 draw nothing, which acts as a pause before it appears.
     ''' </summary>
     Sub DisplayGameOverCG_Ptn1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         ' With n = count - 41, size is 10n x 5n. The offsets subtract half of that, so the centre
         ' stays fixed. At count 80 it is 390x195. CInt rounds the odd half-pixel y values to even,
         ' so y can shift by 1 px between ticks.
         If (ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80) Then 'じょじょに大
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 200 - (5 * (ch_GameOver_Scnt - 41))), CInt((B480 - 200) / 2 + 100 - (2.5 * (ch_GameOver_Scnt - 41)))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
         ' Full size for 60 ticks, at the same centre the grow and shrink steps use.
         If (ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140) Then
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG), CInt((B480 - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
 
         ' Mirror of the grow step. At count 141 it is 400x200, and at 180 it is 10x5.
         If (ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180) Then 'じょじょに小
-            Graphics.FromImage(CanvasWork) _
+            g _
                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + (5 * (ch_GameOver_Scnt - 141))), CInt((B480 - 200) / 2 + (2.5 * (ch_GameOver_Scnt - 141)))), New Size(400 - (10 * (ch_GameOver_Scnt - 141)), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
         ' Ends the sequence. The counter is cleared, ch_Jiki1_1_Active drops to 1 so the caller
@@ -322,6 +327,7 @@ Partial Public Class Form1
             m_Jiki_Suu = 10
         End If
 
+        End Using
     End Sub
 
 
@@ -361,6 +367,7 @@ Partial Public Class Form1
     ''' shrinks while turning back, always centred on (320 + WG, 360).
     ''' </summary>
     Sub Draw_Text_2dCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         'タイトルペラップをゆっくり回転する
         If (m_GameTime >= 1 + (Suu200) And m_GameTime <= 36 + Suu200) Then
 
@@ -375,6 +382,8 @@ Partial Public Class Form1
             Graphic22.Transform = Matrix22
             Graphic22.DrawImage(ImageCg, CInt(320 + WG - (3.3 * (m_GameTime - (1 + Suu200)))), CInt((360 - (1.1 * (m_GameTime - (1 + Suu200))))), CInt(6.6 * (m_GameTime - (1 + Suu200))), CInt(2.2 * (m_GameTime - (1 + Suu200))))
 
+            Matrix22.Dispose()
+            Graphic22.Dispose()
         End If
 
         ' 127 ticks at full 240x80. (200, 320) is the top-left that puts the centre at (320, 360),
@@ -382,7 +391,7 @@ Partial Public Class Form1
         If (m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200) Then
 
 
-            Graphics.FromImage(CanvasWork) _
+            g _
                    .DrawImage(ImageCg, 200 + WG, 320, 240, 80)
 
         End If
@@ -396,9 +405,12 @@ Partial Public Class Form1
             Graphic22.Transform = Matrix22
             Graphic22.DrawImage(ImageCg, CInt(200 + WG + (3.3 * (m_GameTime - (164 + Suu200)))), CInt((320 + (1.1 * (m_GameTime - (164 + Suu200))))), CInt(240 - (6.6 * (m_GameTime - (164 + Suu200)))), CInt(80 - (2.2 * (m_GameTime - (164 + Suu200)))))
 
+            Matrix22.Dispose()
+            Graphic22.Dispose()
         End If
 
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -406,6 +418,7 @@ Partial Public Class Form1
     ''' 40, hold 50, spin 60, hold 40, shrink 40 ticks.
     ''' </summary>
     Sub DisplayNextStage1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         'NextStage
         If (m_Back_No >= 1 And m_Back_No <= 3) Then
@@ -413,12 +426,12 @@ Partial Public Class Form1
             ' With t = time - 5410, size is 6t x 2t, centred on (B270/2 + WG, B480/2). At t = 39
             ' it is 234x78.
             If (m_GameTime >= 5410 And m_GameTime <= 5449) Then 'じょじょに大
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5410))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 5410)))), New Size((6 * (m_GameTime - 5410)), (2 * (m_GameTime - 5410)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 5450 And m_GameTime <= 5499) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
@@ -435,11 +448,13 @@ Partial Public Class Form1
                 Graphic15.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
 
+                Matrix15.Dispose()
+                Graphic15.Dispose()
             End If
 
 
             If (m_GameTime >= 5560 And m_GameTime <= 5599) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
@@ -447,12 +462,13 @@ Partial Public Class Form1
             ' Shrinks around the same centre. At t = 39 it is 6x2, and after 5639 nothing is
             ' drawn.
             If (m_GameTime >= 5600 And m_GameTime <= 5639) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 5600))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 5600)))), New Size(240 - (6 * (m_GameTime - 5600)), 80 - (2 * (m_GameTime - 5600)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
         End If
 
+        End Using
     End Sub
 
 
@@ -462,17 +478,18 @@ Partial Public Class Form1
     ''' The two never overlap.
     ''' </summary>
     Sub DisplayGameClear1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         'GameClear
         If (m_Back_No >= 1 And m_Back_No <= 3) Then
 
             If (m_GameTime >= 5010 And m_GameTime <= 5049) Then 'じょじょに大
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5010))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 5010)))), New Size((6 * (m_GameTime - 5010)), (2 * (m_GameTime - 5010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 5050 And m_GameTime <= 5099) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
@@ -486,17 +503,19 @@ Partial Public Class Form1
                 Graphic15.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
 
+                Matrix15.Dispose()
+                Graphic15.Dispose()
             End If
 
 
             If (m_GameTime >= 5160 And m_GameTime <= 5199) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
 
             If (m_GameTime >= 5200 And m_GameTime <= 5239) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 5200))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 5200)))), New Size(240 - (6 * (m_GameTime - 5200)), 80 - (2 * (m_GameTime - 5200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
             End If
@@ -504,6 +523,7 @@ Partial Public Class Form1
         End If
 
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -511,16 +531,17 @@ Partial Public Class Form1
     ''' 3010..3239 with the same phase lengths as the other banners.
     ''' </summary>
     Sub DisplayWarning1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         If (m_Back_No >= 1 And m_Back_No <= 4) Then
 
             If (m_GameTime >= 3010 And m_GameTime <= 3049) Then 'じょじょに大
-                Graphics.FromImage(CanvasWork) _
+                g _
                        .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 3010))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 3010)))), New Size((6 * (m_GameTime - 3010)), (2 * (m_GameTime - 3010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 3050 And m_GameTime <= 3099) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
@@ -533,16 +554,18 @@ Partial Public Class Form1
 
                 Graphic15.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
+                Matrix15.Dispose()
+                Graphic15.Dispose()
             End If
 
 
             If (m_GameTime >= 3160 And m_GameTime <= 3199) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 3200 And m_GameTime <= 3239) Then
-                Graphics.FromImage(CanvasWork) _
+                g _
                    .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 3200))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 3200)))), New Size(240 - (6 * (m_GameTime - 3200)), 80 - (2 * (m_GameTime - 3200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
             End If
@@ -550,5 +573,6 @@ Partial Public Class Form1
         End If
 
 
+        End Using
     End Sub
 End Class

@@ -11,12 +11,13 @@ Partial Public Class Form1
 
     'スコア表示
     Public Sub DisplayScore1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Score_On = 1 Then
             If m_Back_No >= 1 And m_Back_No <= 5 Then
                 If m_GameTime >= 201 Then
                     ' Each ship has a 48 × 28 cell in the strip: ship 1 reads from x 0, ship 2
                     ' from x 48 and ship 3 from x 96. The cell is always drawn at (2 + WG, 2).
-                    Graphics.FromImage(CanvasWork).DrawImage(PicScoreLineCg123.Image, New Rectangle(New Point(2 + WG, 2), New Size(48, 28)), New Rectangle(New Point(48 * (m_Jiki_No - 1), 0), New Size(48, 28)), GraphicsUnit.Pixel)
+                    g.DrawImage(PicScoreLineCg123.Image, New Rectangle(New Point(2 + WG, 2), New Size(48, 28)), New Rectangle(New Point(48 * (m_Jiki_No - 1), 0), New Size(48, 28)), GraphicsUnit.Pixel)
 
                     If m_Jiki_No = 1 Then
                         Dim ScoreFont As New Font("Geneva", 6, FontStyle.Bold)
@@ -24,70 +25,74 @@ Partial Public Class Form1
                         Dim ScorePoint As New Point(52 + WG, 13)
                         ' Str puts a leading space before a non-negative number, so a score of 500
                         ' shows with two spaces after the colon.
-                        Graphics.FromImage(CanvasWork).DrawString("1P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
+                        g.DrawString("1P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.Yellow)
                         Dim HiScorePoint As New Point(185 + WG, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
                     End If
 
                     If m_Jiki_No = 2 Then
                         Dim ScoreFont As New Font("Geneva", 6, FontStyle.Bold)
                         Dim ScoreBrush As New SolidBrush(Color.OrangeRed)
                         Dim ScorePoint As New Point(52 + WG, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("2P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
+                        g.DrawString("2P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.OrangeRed)
                         Dim HiScorePoint As New Point(185 + WG, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
                     End If
 
                     If m_Jiki_No = 3 Then
                         Dim ScoreFont As New Font("Geneva", 6, FontStyle.Bold)
                         Dim ScoreBrush As New SolidBrush(Color.Cyan)
                         Dim ScorePoint As New Point(52 + WG, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("3P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
+                        g.DrawString("3P SCORE : " & Str(m_Score), ScoreFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.Cyan)
                         Dim HiScorePoint As New Point(185 + WG, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
                     End If
                 End If
             End If
         End If
+        End Using
     End Sub
 
     '自機選択表示
     'game122
     Public Sub DisplayJikiSelect1_1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' The selection image shows for clock 1 to 200, but the ship keys only take effect from
         ' 101. For the first 100 ticks the current choice is shown and cannot be changed.
         If m_GameTime >= 1 And m_GameTime <= 200 Then
 
             If m_Jiki_No = 1 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
             End If
 
             If m_Jiki_No = 2 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
             End If
 
             If m_Jiki_No = 3 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
             End If
 
             '                                          ↓数値
             Draw_Text_2dCg1_1_1(CanvasWork, PicGoodLuck_1_1.Image, 1)
         End If
 
+        End Using
     End Sub
 
     'タイトル表示（2枚）
     'game134
     Sub DislayTitle1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img02 As Image)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         '640*480→640*360にサイズ変更
         'タイトル文字は、1枚の画像ファイルを２つに分ける
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             'タイトル文字の背景を描画
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 1280, B480)
+            g.FillRectangle(Brushes.Black, 0, 0, 1280, B480)
         End If
 
         'タイトル文字の上半分が内側から出現
@@ -108,18 +113,20 @@ Partial Public Class Form1
             'タイトル名（上）
             '                                                      ↓数値
             gr.DrawImage(Img00, CInt(640 - 17.7 / 2 * (m_GameTime + 1200)), CInt(360 - 10 * (m_GameTime + 1200)), CInt(17.7 * (m_GameTime + 1200)), 20 * (m_GameTime + 1200))
+            m.Dispose()
+            gr.Dispose()
         End If
         '                          ↓数値
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             '                                          ↓数値
-            Graphics.FromImage(CanvasWork).DrawImage(Img00, 320, 0, B270, B480)
+            g.DrawImage(Img00, 320, 0, B270, B480)
         End If
 
         'タイトル文字の下半分が内側から出現
         '                               ↓数値
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             '                                          ↓数値
-            Graphics.FromImage(CanvasWork).DrawImage(Img02, 320, 200, B270, 320)
+            g.DrawImage(Img02, 320, 200, B270, 320)
         End If
         '                        ↓数値
         If m_GameTime = -1000 Then
@@ -128,17 +135,20 @@ Partial Public Class Form1
             m_GameTime = 1
         End If
 
+        End Using
     End Sub
 
     '壁紙表示
     'game135
     Public Sub DisplayTitle00_Kabegami00(ByVal CanvasWork As Bitmap, ByVal Img00 As Image)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         ' The source and destination rectangles are the same, so the wallpaper is drawn unscaled
         ' and only its left WG columns show. The next line shows the right strip starting at WG +
         ' B270.
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        g.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
 
+        End Using
     End Sub
 
     'Bgm再生 1-1
@@ -352,8 +362,10 @@ Partial Public Class Form1
         Else
             ' The black bars use the fixed values 320 and 960 rather than WG and B270, so they
             ' line up with the play area only when WG is 320 and B270 is 640.
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, 320, B480)
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 960, 0, 320, B480)
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
+            g.FillRectangle(Brushes.Black, 0, 0, 320, B480)
+            g.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+            End Using
         End If
 
 GL_Exit:

@@ -9,6 +9,7 @@ Partial Public Class Form1
     ''' this routine changes game state as well as drawing.
     ''' </summary>
     Sub DisplayJiki1_1Shot1_1(ByVal CanvasWork As Bitmap)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         ' The shot slots are 0 to 99, so every per-shot array read below must reach index 99.
         For a = 0 To 99
             ' Only slots marked 1 are drawn or hit-tested. Any other value, zero included, skips
@@ -52,7 +53,7 @@ Partial Public Class Form1
                             ' shot's. With the ship at (100, 400) it covers x 95..155 and y
                             ' 366..410.
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_Stf1_1.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_Stf1_1.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ' Clearing the flag limits the flash to one drawing per shot. When
                                 ' no branch above draws it (unknown ship or level below 1), the
                                 ' flag stays at 1.
@@ -67,7 +68,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -79,7 +80,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -91,7 +92,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -103,7 +104,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -115,7 +116,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -127,7 +128,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -139,7 +140,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -152,12 +153,14 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot1_2_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot1_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
+                                g.DrawImage(PicShot1_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 34, 60, 44)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
                     ' Ship 2 follows the same pattern with a 22 by 46 shot and a 10 by 46 narrow
                     ' layer, both centred on the shot point.
+                        hm.Dispose()
+                        cv.Dispose()
                     Case 2
                         Dim hm As New Matrix
                         hm.RotateAt(90 + (ch_Jiki1_1_Shot1_1_Dr(a) * 180 / Math.PI), New Point(ch_Jiki1_1_Shot1_1_Px(a), ch_Jiki1_1_Shot1_1_Py(a)))
@@ -174,7 +177,7 @@ Partial Public Class Form1
                                 ' The ship 2 flash is 38 by 24 and starts at Px + 6, Py - 24. That
                                 ' puts it above and to the right of the ship point, with its
                                 ' bottom edge on the ship's Py.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_Stf1_1.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_Stf1_1.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -186,7 +189,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -198,7 +201,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -210,7 +213,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -222,7 +225,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -234,7 +237,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -246,7 +249,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -258,7 +261,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -270,11 +273,13 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot2_2_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 10, 46)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot2_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
+                                g.DrawImage(PicShot2_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px + 6, ch_Jiki1_1_Py - 24, 38, 24)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
                     ' Ship 3 uses an 18 by 40 shot and an 8 by 40 narrow layer centred at Px - 4.
+                        hm.Dispose()
+                        cv.Dispose()
                     Case 3
                         Dim hm As New Matrix
                         hm.RotateAt(90 + (ch_Jiki1_1_Shot1_1_Dr(a) * 180 / Math.PI), New Point(ch_Jiki1_1_Shot1_1_Px(a), ch_Jiki1_1_Shot1_1_Py(a)))
@@ -291,7 +296,7 @@ Partial Public Class Form1
                                 ' The ship 3 flash is 66 by 36 from Px - 8, so its bottom edge
                                 ' sits on the ship's Py. With the ship at (100, 400) it covers x
                                 ' 92..158 and y 364..400.
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_Stf1_1.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_Stf1_1.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -303,7 +308,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_2_Stf1_1_2.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -315,7 +320,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_3_Stf1_1_3.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -327,7 +332,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_4_Stf1_1_4.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -339,7 +344,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_5_Stf1_1_5.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -351,7 +356,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_6_Stf1_1_6.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -363,7 +368,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_7_Stf1_1_7.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -375,7 +380,7 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_8_Stf1_1_8.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
@@ -387,10 +392,12 @@ Partial Public Class Form1
                                 cv.DrawImage(PicShot3_2_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 4), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 8, 40)
                             End If
                             If ch_Jiki1_1_Shot1_1_Stf(a) = 1 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicShot3_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
+                                g.DrawImage(PicShot3_1_9_Stf1_1_9.Image, ch_Jiki1_1_Px - 8, ch_Jiki1_1_Py - 36, 66, 36)
                                 ch_Jiki1_1_Shot1_1_Stf(a) = 0
                             End If
                         End If
+                        hm.Dispose()
+                        cv.Dispose()
                 End Select
                 ' Enemy slots are 0 to 64. A shot and enemy pair is only tested when
                 ' ch_Jiki1_1_Shot1_1_Stb(a, b) is 1.
@@ -425,11 +432,14 @@ Partial Public Class Form1
                             ' Only the flag for this enemy is cleared. The flags the shot holds
                             ' for other enemies keep their values.
                             ch_Jiki1_1_Shot1_1_Stb(a, b) = 0
+                            hm.Dispose()
+                            cv.Dispose()
                         End If
                     End If
                 Next b
             End If
         Next a
+        End Using
     End Sub
 
 End Class

@@ -106,6 +106,7 @@ Partial Public Class Form1
                         ' 31. The -4 centres the tile on Px/Py, so Px 100 draws from 96 to 103.
                         gra.DrawImage(Me.PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Jiki1_1_Stb1, ch_Jiki1_1_Shot1, ch_Jiki1_1_Shot_Cnt1) - 4, _
                         ch_Jiki1_1_Stb1_1_Shot1_1_Py(ch_Jiki1_1_Stb1, ch_Jiki1_1_Shot1, ch_Jiki1_1_Shot_Cnt1) - 4), New Size(8, 8)), New Rectangle(New Point(8 * ch_Jiki1_1_Shot_Cnt1, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+                        gra.Dispose()
                     End If
                 Next ch_Jiki1_1_Shot_Cnt1
             Next ch_Jiki1_1_Shot1

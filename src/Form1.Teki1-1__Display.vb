@@ -26,6 +26,7 @@ Partial Public Class Form1
                     50, 100)
 
         '戦車（右　車輪）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_2.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -33,6 +34,7 @@ Partial Public Class Form1
                     50, 100)
 
         '戦車（左　履帯）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_1.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -40,6 +42,7 @@ Partial Public Class Form1
                     50, 50)
 
         '戦車（右　履帯）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_1.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -47,6 +50,7 @@ Partial Public Class Form1
                     50, 50)
 
         '戦車（左　アーム）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Arms add 3.3 per Rt1_3 on top of the tread spread, so they stay outside the treads as
         ' both values grow.
@@ -56,6 +60,7 @@ Partial Public Class Form1
                     50, 100)
 
         '戦車（右　アーム）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_3.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 3.3 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -63,6 +68,7 @@ Partial Public Class Form1
                     50, 100)
 
         '戦車（左　マフラー）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Y grows by 4 * Rt1_2 here and by 2 * Rt1_2 for the rear lights, so spreading also pushes
         ' these parts down.
@@ -72,6 +78,7 @@ Partial Public Class Form1
                     110, 172)
 
         '戦車（右　マフラー）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_7.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 40 + 55 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 2.1 * ch_Teki1_1_Rt1_4(ti1_1) + 1.9 * ch_Teki1_1_Rt1_5(ti1_1)), _
@@ -79,6 +86,7 @@ Partial Public Class Form1
                     110, 172)
 
         '戦車（左　リアライト）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_4.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - 3.3 * ch_Teki1_1_Rt1_3(ti1_1) - 2.1 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -86,6 +94,7 @@ Partial Public Class Form1
                     80, 100)
 
         '戦車（右　リアライト）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_4.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 3.3 * ch_Teki1_1_Rt1_3(ti1_1) + 2.1 * ch_Teki1_1_Rt1_4(ti1_1)), _
@@ -93,6 +102,7 @@ Partial Public Class Form1
                     80, 100)
 
         '戦車（左　リアキャタピラ）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_5.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - 0.5 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -100,6 +110,7 @@ Partial Public Class Form1
                     80, 160)
 
         '戦車（右　リアキャタピラ）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_5.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 0.5 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -107,6 +118,7 @@ Partial Public Class Form1
                     80, 160)
 
         '戦車（車体）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Parts are painted in order, so the body covers the running gear drawn before it.
         g.DrawImage(PicSt4_Fbs3_0.Image, _
@@ -116,6 +128,7 @@ Partial Public Class Form1
                     100)
 
         '戦車（砲台）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_8.Image, _
                     ch_Teki1_1_Px(ti1_1) - 55, _
@@ -123,6 +136,7 @@ Partial Public Class Form1
                     140, 90)
 
         '戦車（砲身：１）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Top is base minus height, so the bottom edge stays at Py - 167 and the flash grows
         ' upward. A count of 3 gives an 18-pixel flash spanning Py - 185 to Py - 167.
@@ -132,6 +146,7 @@ Partial Public Class Form1
                     24, _
                     6 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Drawn after the flash so the barrel sprite lies on top wherever they overlap.
         g.DrawImage(PicSt4_Fbs3_13.Image, _
@@ -141,6 +156,7 @@ Partial Public Class Form1
                     200)
 
         '戦車（砲塔：左）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_8.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 3.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -148,6 +164,7 @@ Partial Public Class Form1
                     140, 90)
 
         '戦車（砲塔：右）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_8.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 3.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -155,6 +172,7 @@ Partial Public Class Form1
                     140, 90)
 
         '戦車（砲：左）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Gun x is turret x + 40. With widths 60 and 140, both centres fall at turret x + 70.
         g.DrawImage(PicSt4_Fbs3_9.Image, _
@@ -163,6 +181,7 @@ Partial Public Class Form1
                     60, 120)
 
         '戦車（砲：右）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_9.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 3.2 * ch_Teki1_1_Rt1_2(ti1_1) + 40), _
@@ -170,6 +189,7 @@ Partial Public Class Form1
                     60, 120)
 
         '戦車（砲塔：左）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Drawing the turrets a second time puts them above the guns drawn just before.
         g.DrawImage(PicSt4_Fbs3_8.Image, _
@@ -178,6 +198,7 @@ Partial Public Class Form1
                     140, 90)
 
         '戦車（砲塔：右）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_8.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 3.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
@@ -185,6 +206,7 @@ Partial Public Class Form1
                     140, 90)
 
         '戦車（後部座席：左）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' Seats move 11.3 per Rt1_3, more than any other part.
         g.DrawImage(PicSt4_Fbs3_11.Image, _
@@ -193,6 +215,7 @@ Partial Public Class Form1
                     90, 200)
 
         '戦車（後部座席：右）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_12.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 30 + 45 + 3.2 * ch_Teki1_1_Rt1_2(ti1_1) + 11.3 * ch_Teki1_1_Rt1_3(ti1_1)), _
@@ -232,6 +255,7 @@ Partial Public Class Form1
                         8 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '戦車（砲弾：左１：一直線）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' The cannon sprite is 200 wide, so its centre is Px - 85 - 1.2 * Rt1_2. This 72-wide
         ' flash at cannon x + 64 is centred there, and the tilted flashes sit 71 to either side of
@@ -243,6 +267,7 @@ Partial Public Class Form1
                     12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '戦車（砲弾：左１：カーブ）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         ' The cannon is drawn after its three flashes so it covers their bases.
         g.DrawImage(PicSt4_Fbs3_10.Image, _
@@ -279,6 +304,7 @@ Partial Public Class Form1
                         8 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '戦車（砲弾：右１：一直線）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_10_Bkf00.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 85 + 100 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 64), _
@@ -287,12 +313,22 @@ Partial Public Class Form1
                     12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '戦車（砲弾：右１：カーブ）
+        g.Dispose()
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_10.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 85 + 100 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1)), _
                     ch_Teki1_1_Py(ti1_1) - 35 - 65 - 46 - 85 - 39, _
                     200, 90)
 
+        RotateMatrix_1.Dispose()
+        g_Rotate_1.Dispose()
+        RotateMatrix_2.Dispose()
+        g_Rotate_2.Dispose()
+        RotateMatrix_3.Dispose()
+        g_Rotate_3.Dispose()
+        RotateMatrix_4.Dispose()
+        g_Rotate_4.Dispose()
+        g.Dispose()
     End Sub
 
 End Class

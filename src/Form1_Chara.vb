@@ -229,6 +229,8 @@ Partial Public Class Form1
 
 
                         If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
+                        m.Dispose()
+                        gr.Dispose()
                     End If
                 End If
             Next
@@ -257,6 +259,8 @@ Partial Public Class Form1
 
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
+                            m.Dispose()
+                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -279,6 +283,8 @@ Partial Public Class Form1
                              New Rectangle(New Point(0, 0), New Size(40, 58)), GraphicsUnit.Pixel)
 
                         If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
+                        m.Dispose()
+                        gr.Dispose()
                     End If
                 End If
             Next
@@ -302,6 +308,8 @@ Partial Public Class Form1
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
 
+                            m.Dispose()
+                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -326,6 +334,8 @@ Partial Public Class Form1
                              New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
+                            m.Dispose()
+                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -345,6 +355,8 @@ Partial Public Class Form1
                              New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
+                            m.Dispose()
+                            gr.Dispose()
                         End If
                     End If
                 Next
