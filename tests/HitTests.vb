@@ -94,7 +94,11 @@ Public Class HitTests
             g.Tick(20)
             Assert.Equal(0, g("m_Jiki_Suu"))
             Assert.Equal(2, g("ch_Jiki1_1_Active"))
-            g.Tick(181)
+            ' The shot still lies on the ship, but the game-over ship can't be hit.
+            g.Tick(30)
+            Assert.Equal(0, g("ch_Jiki1_1_BonBon"))
+            Assert.Equal(0, g("m_Jiki_Suu"))
+            g.Tick(151)
             Assert.Equal(1, g("ch_Jiki1_1_Active"))
             Assert.Equal(10, g("m_Jiki_Suu"))
         End Using
