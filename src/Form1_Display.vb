@@ -163,9 +163,9 @@ Partial Public Class Form1
 
     '自機ゲージ表示(1)
     Public Sub Display_Gage1_1_1(ByVal CanvasWork As Bitmap)
-        Using g As Graphics = Graphics.FromImage(CanvasWork)
         '////////////////////////////////////////////////////////////////////////////
         If m_GameTime < 201 Then Exit Sub
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         '
         If m_Gage_On = 1 Then
             ' No gauge appears before tick 201. An m_Jiki_No outside 1..3 skips the ring panel,
