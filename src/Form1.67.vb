@@ -367,7 +367,6 @@ Partial Public Class Form1
     ''' shrinks while turning back, always centred on (320 + WG, 360).
     ''' </summary>
     Sub Draw_Text_2dCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer)
-        Using g As Graphics = Graphics.FromImage(CanvasWork)
         'タイトルペラップをゆっくり回転する
         If (m_GameTime >= 1 + (Suu200) And m_GameTime <= 36 + Suu200) Then
 
@@ -391,9 +390,11 @@ Partial Public Class Form1
         If (m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200) Then
 
 
+            Using g As Graphics = Graphics.FromImage(CanvasWork)
             g _
                    .DrawImage(ImageCg, 200 + WG, 320, 240, 80)
 
+            End Using
         End If
 
         If (m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200) Then
@@ -410,7 +411,6 @@ Partial Public Class Form1
         End If
 
 
-        End Using
     End Sub
 
     ''' <summary>
