@@ -44,14 +44,14 @@ Partial Public Class Form1
                             ' and 25, so it is centred on (x, y) and turns about its centre.
                             ' Source and destination are the same size, so there is no scaling.
                             g.DrawImage(PicSt1_Fbs0_5_Val00.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 9), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 25)), New System.Drawing.Size(18, 50)), New System.Drawing.Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -84,14 +84,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt2_Tg1_3_Val02.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 8), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 20)), New System.Drawing.Size(16, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -117,14 +117,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt2_Hou1_3_Val00.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 11), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 19)), New System.Drawing.Size(22, 38)), New System.Drawing.Rectangle(New Point(0, 0), New Size(22, 38)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -155,14 +155,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt3_Tg1_5_Val02.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 18), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 21)), New System.Drawing.Size(36, 42)), New System.Drawing.Rectangle(New Point(0, 0), New Size(36, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -188,14 +188,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt3_Tg0_2_Val02.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 11), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 20)), New System.Drawing.Size(22, 40)), New System.Drawing.Rectangle(New Point(0, 0), New Size(22, 40)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -226,14 +226,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt4_Tg0_3_Val01.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 4), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 13)), New System.Drawing.Size(8, 26)), New System.Drawing.Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
@@ -259,14 +259,14 @@ Partial Public Class Form1
                             g.Transform = myMatrix
 
                             g.DrawImage(PicSt4_Tg1_7_Val00.Image, New System.Drawing.Rectangle(New Point((ch_Teki1_1_BW_V2_Val0_0_1_x(k0, k1) - 8), (ch_Teki1_1_BW_V2_Val0_0_1_y(k0, k1) - 22)), New System.Drawing.Size(16, 44)), New System.Drawing.Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            myMatrix.Dispose()
 
                             '移動制御
                             If ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_1_stf(k0, k1) = 0
                             End If
 
-                            myMatrix.Dispose()
-                            g.Dispose()
                         End If
                     End If
 
