@@ -287,11 +287,11 @@ Partial Public Class Form1
                         ' The 18 by 50 sprite is offset by -9 and -25 so its centre sits on (x,
                         ' y), the rotation point.
                         gra.DrawImage(PicSt1_Fbs0_5_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) - 25)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                        gra.Dispose()
+                        mt.Dispose()
                         If ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 10 Then
                             ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 0
                         End If
-                        mt.Dispose()
-                        gra.Dispose()
                     End If
                 End If
             Next
@@ -315,11 +315,11 @@ Partial Public Class Form1
                             ' The 16 by 40 sprite is centred the same way, with offsets -8 and
                             ' -20.
                             gra.DrawImage(PicSt2_Tg1_3_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) - 20)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            gra.Dispose()
+                            mt.Dispose()
                             If ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_3_stf(j, i) = 0
                             End If
-                            mt.Dispose()
-                            gra.Dispose()
                         End If
                     End If
                 Next
