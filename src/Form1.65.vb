@@ -457,10 +457,12 @@ Partial Public Class Form1
 
 
         '160   120
-        For x = 0 To 12
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01,
-            ch_StaffRoll1_1_Px - 56, ch_StaffRoll1_1_Py + 160 * x - 50, 180, 120)
-        Next x
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            For x = 0 To 12
+                g.DrawImage(Img01,
+                ch_StaffRoll1_1_Px - 56, ch_StaffRoll1_1_Py + 160 * x - 50, 180, 120)
+            Next x
+        End Using
     End Sub
     ''' <summary>
     ''' Same 13-row column as J1, but scaled to 240 × 120 with the left edge 106 left of
@@ -472,10 +474,12 @@ Partial Public Class Form1
 
 
         '160   120
-        For x = 0 To 12
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01,
-            ch_StaffRoll1_1_Px - 106, ch_StaffRoll1_1_Py + 160 * x - 50, 240, 120)
-        Next x
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            For x = 0 To 12
+                g.DrawImage(Img01,
+                ch_StaffRoll1_1_Px - 106, ch_StaffRoll1_1_Py + 160 * x - 50, 240, 120)
+            Next x
+        End Using
     End Sub
 
     ''' <summary>
@@ -487,10 +491,12 @@ Partial Public Class Form1
         If m_Kz_Stfr_On <> 1 Then Exit Sub
 
 
-        For x = 0 To 12
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01,
-            ch_StaffRoll1_1_Px - 108, ch_StaffRoll1_1_Py + 160 * x - 65, 160, 150)
-        Next x
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+            For x = 0 To 12
+                g.DrawImage(Img01,
+                ch_StaffRoll1_1_Px - 108, ch_StaffRoll1_1_Py + 160 * x - 65, 160, 150)
+            Next x
+        End Using
     End Sub
 
 End Class
