@@ -226,11 +226,11 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt1_Fbs0_5_Val00.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 9), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 25)), New Size(18, 50)),
                              New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        m.Dispose()
 
 
                         If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
-                        m.Dispose()
-                        gr.Dispose()
                     End If
                 End If
             Next
@@ -256,11 +256,11 @@ Partial Public Class Form1
                             gr.DrawImage(PicSt2_Tg1_3_Val02.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 20)), New Size(16, 40)),
                              New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            m.Dispose()
 
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
-                            m.Dispose()
-                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -281,10 +281,10 @@ Partial Public Class Form1
                         gr.DrawImage(PicSt2_Fbs1_10_Val02.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 20), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 29)), New Size(40, 58)),
                              New Rectangle(New Point(0, 0), New Size(40, 58)), GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        m.Dispose()
 
                         If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
-                        m.Dispose()
-                        gr.Dispose()
                     End If
                 End If
             Next
@@ -305,11 +305,11 @@ Partial Public Class Form1
                             gr.DrawImage(PicSt3_Tg0_2_Val03.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 13), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 20)), New Size(26, 40)),
                              New Rectangle(New Point(0, 0), New Size(26, 40)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
 
-                            m.Dispose()
-                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -332,10 +332,10 @@ Partial Public Class Form1
                             gr.DrawImage(PicSt4_Tg0_3_Val01.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 4), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 13)), New Size(8, 26)),
                              New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
-                            m.Dispose()
-                            gr.Dispose()
                         End If
                     End If
                 Next
@@ -353,10 +353,10 @@ Partial Public Class Form1
                             gr.DrawImage(PicSt4_Tg1_7_Val00.Image,
                              New Rectangle(New Point(CInt(ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) - 8), CInt(ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) - 22)), New Size(16, 44)),
                              New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
+                            gr.Dispose()
+                            m.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 10 Then ch_Teki1_1_BW_V2_Val0_0_2_stf(e, f) = 0
-                            m.Dispose()
-                            gr.Dispose()
                         End If
                     End If
                 Next
