@@ -140,7 +140,7 @@ Partial Public Class Form1
                     New Size(18, 62)), GraphicsUnit.Pixel)
                 Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                 g2.DrawImage(PicJiki2_Bkf1_1.Image,
-                    New Rectangle(New Point(ch_Jiki1_1_Px + 3.5 - 27, ch_Jiki1_1_Py + 46),
+                    New Rectangle(New Point(ch_Jiki1_1_Px + 3.5 - 2, ch_Jiki1_1_Py + 46),
                     New Size(18, 8 + 6 * ch_Jiki1_1_BkfCnt1_1)),
                     New Rectangle(New Point(18, 0),
                     New Size(18, 62)), GraphicsUnit.Pixel)
@@ -345,7 +345,7 @@ Partial Public Class Form1
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             g7.Dispose()
                         End If
-                        If i >= 98 And i <= 109 Then
+                        If i >= 97 And i <= 109 Then
                             Dim g7 As Graphics = Graphics.FromImage(CanvasWork)
                             g7.DrawImage(PicZbak5bb.Image, New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                             g7.Dispose()
