@@ -138,6 +138,7 @@ Partial Public Class Form1
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
 						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
+					drawFont.Dispose() : drawFont2.Dispose() : drawBrush.Dispose()
 				End If
 				' Same layout as ship 1; only the brush colour changes.
 				If m_Jiki_No = 2 Then
@@ -235,6 +236,7 @@ Partial Public Class Form1
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
 						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
+					drawFont.Dispose() : drawFont2.Dispose() : drawBrush.Dispose()
 				End If
 				' Same layout as ship 1; only the brush colour changes.
 				If m_Jiki_No = 3 Then
@@ -332,6 +334,7 @@ Partial Public Class Form1
 						Dim drawPoint As New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
 						g.DrawString("(c)2025  SKYFALCON", drawFont, drawBrush, drawPoint)
 					End If
+					drawFont.Dispose() : drawFont2.Dispose() : drawBrush.Dispose()
 				End If
 				' X never changes, so every line keeps the left edge set at frame 2099.
 				ch_StaffRoll1_1_Px += 0

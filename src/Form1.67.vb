@@ -247,6 +247,7 @@ Partial Public Class Form1
                     g _
                      .DrawString("SC_NO_12 : " + Str(m_Score - (64 * 5 + 2) * 11), my_Font146, myBrush146, myPoint157)
                 End If
+                my_Font120.Dispose() : myBrush120.Dispose() : my_Font146.Dispose() : my_Font147.Dispose() : myBrush146.Dispose()
 
 
                 ' Picks the layer picture by m_Jiki_No. Any value other than 1..3 draws no

@@ -29,6 +29,7 @@ Partial Public Class Form1
                         Dim HiScoreBrush As New SolidBrush(Color.Yellow)
                         Dim HiScorePoint As New Point(185 + WG, 13)
                         g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        ScoreFont.Dispose() : ScoreBrush.Dispose() : HiScoreBrush.Dispose()
                     End If
 
                     If m_Jiki_No = 2 Then
@@ -39,6 +40,7 @@ Partial Public Class Form1
                         Dim HiScoreBrush As New SolidBrush(Color.OrangeRed)
                         Dim HiScorePoint As New Point(185 + WG, 13)
                         g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        ScoreFont.Dispose() : ScoreBrush.Dispose() : HiScoreBrush.Dispose()
                     End If
 
                     If m_Jiki_No = 3 Then
@@ -49,6 +51,7 @@ Partial Public Class Form1
                         Dim HiScoreBrush As New SolidBrush(Color.Cyan)
                         Dim HiScorePoint As New Point(185 + WG, 13)
                         g.DrawString("HISCORE : " & Str(m_HiScore), ScoreFont, HiScoreBrush, HiScorePoint)
+                        ScoreFont.Dispose() : ScoreBrush.Dispose() : HiScoreBrush.Dispose()
                     End If
                 End If
             End If

@@ -158,6 +158,8 @@ Partial Public Class Form1
         Dim sb14 As New SolidBrush(Cl1)
         Dim pt14 As New Point(330 + WG, 90 + Pos_Y)
         g.DrawString("PROCESS", f14, sb14, pt14)
+        g1.Dispose() : g2.Dispose() : g0.Dispose() : g01.Dispose() : g00.Dispose() : g001.Dispose()
+        f11.Dispose() : sb11.Dispose() : f13.Dispose() : sb13.Dispose() : f14.Dispose() : sb14.Dispose()
         End Using
     End Sub
 
@@ -228,6 +230,8 @@ Partial Public Class Form1
                     g.DrawLine(g4, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), B480 - 40)
                 End If
             Next i
+            f1.Dispose() : sb1.Dispose() : g1.Dispose() : g11.Dispose() : f2.Dispose() : sb2.Dispose()
+            g2.Dispose() : g21.Dispose() : f3.Dispose() : sb3.Dispose() : g3.Dispose() : g4.Dispose()
         End If
         End Using
     End Sub
@@ -241,18 +245,21 @@ Partial Public Class Form1
             Dim sb6 As New SolidBrush(Color.Yellow)
             Dim pt6 As New Point(52 + WG, 24)
             g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), f6, sb6, pt6)
+            f6.Dispose() : sb6.Dispose()
         End If
         If m_Jiki_No = 2 Then '
             Dim f6 As New Font("Geneva", 6, FontStyle.Bold)
             Dim sb6 As New SolidBrush(Color.OrangeRed)
             Dim pt6 As New Point(52 + WG, 24)
             g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), f6, sb6, pt6)
+            f6.Dispose() : sb6.Dispose()
         End If
         If m_Jiki_No = 3 Then '
             Dim f6 As New Font("Geneva", 6, FontStyle.Bold)
             Dim sb6 As New SolidBrush(Color.Cyan)
             Dim pt6 As New Point(52 + WG, 24)
             g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), f6, sb6, pt6)
+            f6.Dispose() : sb6.Dispose()
         End If
         End Using
     End Sub
@@ -434,6 +441,7 @@ Partial Public Class Form1
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                         g.DrawString("JIKI SUU : ", f6, sb6, pt6)
                     End If
+                    f6.Dispose() : sb6.Dispose()
                 End If
                 If m_Jiki_No = 2 Then '
                     Dim f6 As New Font("Geneva", 6, FontStyle.Bold)
@@ -442,6 +450,7 @@ Partial Public Class Form1
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                         g.DrawString("JIKI SUU : ", f6, sb6, pt6)
                     End If
+                    f6.Dispose() : sb6.Dispose()
                 End If
                 If m_Jiki_No = 3 Then '
                     Dim f6 As New Font("Geneva", 6, FontStyle.Bold)
@@ -450,6 +459,7 @@ Partial Public Class Form1
                     If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then
                         g.DrawString("JIKI SUU : ", f6, sb6, pt6)
                     End If
+                    f6.Dispose() : sb6.Dispose()
                 End If
             End If
         End If
