@@ -374,7 +374,9 @@ Partial Public Class Form1
 GL_Exit:
 
         'CanvasWorkをフォームのイメージに設定
+        Dim OldCanvas As Image = Me.BackgroundImage
         Me.BackgroundImage = CanvasWork
+        If OldCanvas IsNot Nothing Then OldCanvas.Dispose()
         ' Stretch scales the 1280-wide canvas to the form's client area. Everything below runs
         ' after Refresh, so each frame shows positions from before this tick's moves.
         Me.BackgroundImageLayout = ImageLayout.Stretch

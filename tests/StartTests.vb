@@ -26,6 +26,10 @@ Public Class StartTests
             g.Tick()
             Assert.Equal(201, g("m_GameTime"))
             Assert.Equal(0, g("m_Score"))
+            ' Each tick's new frame releases the one it replaces.
+            Dim frame = g.Form.BackgroundImage
+            g.Tick()
+            Assert.Throws(Of ArgumentException)(Function() frame.Width)
         End Using
     End Sub
 
