@@ -89,7 +89,7 @@ Partial Public Class Form1
 
     'タイトル表示（2枚）
     'game134
-    Sub DislayTitle1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img02 As Image)
+    Sub DisplayTitle1_1(ByVal CanvasWork As Bitmap, ByVal Img00 As Image, ByVal Img02 As Image)
         Using g As Graphics = Graphics.FromImage(CanvasWork)
         '640*480→640*360にサイズ変更
         'タイトル文字は、1枚の画像ファイルを２つに分ける
@@ -354,7 +354,7 @@ Partial Public Class Form1
         DisplayJikiSelect1_1_1(CanvasWork)
 
         'タイトル表示
-        DislayTitle1_1(CanvasWork, PicTitle00_Ptn01.Image, PicTitle02_Ptn01.Image)
+        DisplayTitle1_1(CanvasWork, PicTitle00_Ptn01.Image, PicTitle02_Ptn01.Image)
 
         '一番先に描画 背景面の描画　数値(黒)
         If m_Kabegami00_On = 1 Then
