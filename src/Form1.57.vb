@@ -16,7 +16,7 @@ Partial Public Class Form1
             Dim i As Integer
             Dim j As Integer
             Dim g As Graphics
-            Dim poitRotation As Drawing2D.Matrix
+            Dim pointRotation As Drawing2D.Matrix
 
             ' The first row comes from another table's MAX value. If that value is above 22, this
             ' loop runs zero times and no row of this range is drawn.
@@ -24,24 +24,24 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
+                            pointRotation = New Drawing2D.Matrix()
                             ' dr is a heading in radians, converted to degrees, minus 90 to line
                             ' up the sprite art. CInt rounds to whole degrees. For example, dr =
                             ' 0.8 gives 45.84 - 90 = -44.16, which rounds to -44. dr = pi/2 gives
                             ' 0, so the sprite is drawn unrotated. The turn is about the enemy's
                             ' own x, y, so the sprite spins in place.
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             ' A new Graphics is made for every enemy, so one enemy's Transform
                             ' never carries over to the next.
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             ' The destination is centred on x, y by subtracting half the size. For
                             ' example, x = 100, y = 200 puts the 28x38 box at (86, 181). The
                             ' halves are exact because every size here is even. The source
                             ' rectangle takes only the top-left 28x38 of the image.
                             g.DrawImage(PicSt1_Tg0_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (28 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (38 / 2)), New Size(28, 38)), New Rectangle(New Point(0, 0), New Size(28, 38)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             ' A state of 10 is cleared only once this enemy has actually been
                             ' drawn. An inactive or exploding enemy keeps stf = 10 until it is
@@ -63,13 +63,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicZak2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (30 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (36 / 2)), New Size(30, 36)), New Rectangle(New Point(0, 0), New Size(30, 36)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -88,13 +88,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt1_Fbs0_5_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (18 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (50 / 2)), New Size(18, 50)), New Rectangle(New Point(0, 0), New Size(18, 50)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -116,7 +116,7 @@ Partial Public Class Form1
             Dim i As Integer
             Dim j As Integer
             Dim g As Graphics
-            Dim poitRotation As Drawing2D.Matrix
+            Dim pointRotation As Drawing2D.Matrix
 
             ' The stage 2 ranges are 0 to 5, 37 to 40, 41 to 44, 45 to 54 and 56. Rows 6 to 36 and
             ' row 55 are not drawn in this stage.
@@ -124,13 +124,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt2_Zak1_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (32 / 2)), New Size(16, 32)), New Rectangle(New Point(0, 0), New Size(16, 32)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -147,13 +147,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt2_Tg0_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (36 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (42 / 2)), New Size(36, 42)), New Rectangle(New Point(0, 0), New Size(36, 42)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -170,13 +170,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt2_Tg1_3_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (40 / 2)), New Size(16, 40)), New Rectangle(New Point(0, 0), New Size(16, 40)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -193,13 +193,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt2_Hou1_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (22 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (30 / 2)), New Size(22, 30)), New Rectangle(New Point(0, 0), New Size(22, 30)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -216,13 +216,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt2_Fbs1_10_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (36 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (52 / 2)), New Size(36, 52)), New Rectangle(New Point(0, 0), New Size(36, 52)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -244,19 +244,19 @@ Partial Public Class Form1
             Dim i As Integer
             Dim j As Integer
             Dim g As Graphics
-            Dim poitRotation As Drawing2D.Matrix
+            Dim pointRotation As Drawing2D.Matrix
 
             For i = 9 To 11
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt3_Tg1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (34 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (54 / 2)), New Size(34, 54)), New Rectangle(New Point(0, 0), New Size(34, 54)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -275,13 +275,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt3_Zak1_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (18 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (32 / 2)), New Size(18, 32)), New Rectangle(New Point(0, 0), New Size(18, 32)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -298,13 +298,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt3_Tg0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (24 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (40 / 2)), New Size(24, 40)), New Rectangle(New Point(0, 0), New Size(24, 40)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -326,21 +326,21 @@ Partial Public Class Form1
             Dim i As Integer
             Dim j As Integer
             Dim g As Graphics
-            Dim poitRotation As Drawing2D.Matrix
+            Dim pointRotation As Drawing2D.Matrix
 
             For i = 26 To 28
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             ' This is the narrowest sprite, 8 pixels wide, so its box starts 4
                             ' pixels left of x.
                             g.DrawImage(PicSt4_Tg0_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (8 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (26 / 2)), New Size(8, 26)), New Rectangle(New Point(0, 0), New Size(8, 26)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -357,13 +357,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt4_Zak2_Val04.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (12 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (30 / 2)), New Size(12, 30)), New Rectangle(New Point(0, 0), New Size(12, 30)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -380,13 +380,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt4_Tg1_7_Val00.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (16 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (44 / 2)), New Size(16, 44)), New Rectangle(New Point(0, 0), New Size(16, 44)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
@@ -403,13 +403,13 @@ Partial Public Class Form1
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
-                            poitRotation = New Drawing2D.Matrix()
-                            poitRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
+                            pointRotation = New Drawing2D.Matrix()
+                            pointRotation.RotateAt(CInt(-90.0 + (ch_Teki1_1_BW_V2_Val0_0_0_dr(i, j) * 180.0) / Math.PI), New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j)))
                             g = Graphics.FromImage(CanvasWork)
-                            g.Transform = poitRotation
+                            g.Transform = pointRotation
                             g.DrawImage(PicSt4_Hou0_3_Val05.Image, New Rectangle(New Point(ch_Teki1_1_BW_V2_Val0_0_0_x(i, j) - (14 / 2), ch_Teki1_1_BW_V2_Val0_0_0_y(i, j) - (44 / 2)), New Size(14, 44)), New Rectangle(New Point(0, 0), New Size(14, 44)), GraphicsUnit.Pixel)
                             g.Dispose()
-                            poitRotation.Dispose()
+                            pointRotation.Dispose()
 
                             If ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 10 Then
                                 ch_Teki1_1_BW_V2_Val0_0_0_stf(i, j) = 0
