@@ -8,9 +8,9 @@ Partial Public Class Form1
         ' m_Back_No.
         If ch_Teki1_1_Active(ti1_1) = 1 Then
             'Teki1_1 BkfCt1_1
-            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= B480 + 300 Then
+            If ch_Teki1_1_Py(ti1_1) >= 30 And ch_Teki1_1_Py(ti1_1) <= Field_Height + 300 Then
                 ' The counter runs 1..20 and then resets, a 20-frame cycle. It advances only while
-                ' Py is from 30 to B480 + 300.
+                ' Py is from 30 to Field_Height + 300.
                 If ch_Teki1_1_BkfCt1_1(ti1_1) >= 0 And ch_Teki1_1_BkfCt1_1(ti1_1) <= 20 Then : ch_Teki1_1_BkfCt1_1(ti1_1) += 1 : End If
                 ' BkfCnt rises by 1 per frame to +10 over frames 1–10 and falls back over frames
                 ' 11–20, netting 0 per cycle.
@@ -41,12 +41,12 @@ Partial Public Class Form1
                     If ti1_1 >= 126 And ti1_1 <= 145 Then
                         ' X is not stepped but recomputed every frame from the ship, so it moves
                         ' opposite to the ship one for one. With the ship at Px = 100 this gives
-                        ' exactly (B270 − 30) / 2. The 146–165 group is always 300 to the right of
+                        ' exactly (Field_Width − 30) / 2. The 146–165 group is always 300 to the right of
                         ' this group.
-                        ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2) - 150 - ch_Jiki1_1_Px + 250)
+                        ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2) - 150 - ch_Jiki1_1_Px + 250)
                     End If
                     If ti1_1 >= 146 And ti1_1 <= 165 Then
-                        ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2) + 150 - ch_Jiki1_1_Px + 250)
+                        ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2) + 150 - ch_Jiki1_1_Px + 250)
                     End If
                     ' In this branch only y is stepped, by Dy.
                     ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
@@ -123,8 +123,8 @@ Partial Public Class Form1
             'Teki1_1 
             If ti1_1 >= 329 And ti1_1 <= 334 Then
                 'Mrt1_1
-                If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 + 200 Then
-                    ' This runs only while Py is from 80 to B480 + 200; outside that range the
+                If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= Field_Height + 200 Then
+                    ' This runs only while Py is from 80 to Field_Height + 200; outside that range the
                     ' counter and angle freeze. In the 41-frame cycle the angle goes +10 over
                     ' frames 1–10, holds, goes −10 over frames 21–30, and holds, netting 0.
                     If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 40 + 1 Then : ch_Teki1_1_Mrt1_1(ti1_1) += 1 : End If
@@ -159,13 +159,13 @@ Partial Public Class Form1
             If ti1_1 >= 1660 And ti1_1 <= 1800 Then
                 If m_Back_No >= 1 And m_Back_No <= 7 Then '--100--
                     If ti1_1 >= 166 And ti1_1 <= 170 Then
-                        ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2) - ch_Jiki1_1_Px + 250)
+                        ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2) - ch_Jiki1_1_Px + 250)
                     End If
                     If ti1_1 >= 171 And ti1_1 <= 175 Then
-                        ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2) - 30 - ch_Jiki1_1_Px + 250)
+                        ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2) - 30 - ch_Jiki1_1_Px + 250)
                     End If
                     If ti1_1 >= 176 And ti1_1 <= 180 Then
-                        ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2) + 30 - ch_Jiki1_1_Px + 250)
+                        ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2) + 30 - ch_Jiki1_1_Px + 250)
                     End If
                     ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
                 End If
@@ -754,12 +754,12 @@ Partial Public Class Form1
                 End If
             End If
 
-            ' Any one of these bounds deactivates the enemy and parks it at x = (B270 − 30) / 2, y
+            ' Any one of these bounds deactivates the enemy and parks it at x = (Field_Width − 30) / 2, y
             ' = Er6550. The margins are wide: 600 beyond either side, down to −2600 above, and 470
-            ' past B480 below. An enemy must therefore be spawned with Py greater than −2600, or
+            ' past Field_Height below. An enemy must therefore be spawned with Py greater than −2600, or
             ' it is dropped on its first move.
-            If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 470 Then
-                ch_Teki1_1_Px(ti1_1) = CInt(((B270 - 30) / 2))
+            If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= Field_Width + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= Field_Height + 470 Then
+                ch_Teki1_1_Px(ti1_1) = CInt(((Field_Width - 30) / 2))
                 ch_Teki1_1_Py(ti1_1) = Er6550
                 ch_Teki1_1_Active(ti1_1) = 0
             End If

@@ -224,9 +224,9 @@ Partial Public Class Form1
         End If
     End Sub
     Sub Tama1_1_KakuDo2(ti1_1 As Integer)
-        ' The upper bound follows B480 rather than a fixed 860. Outside the band both Rot1
+        ' The upper bound follows Field_Height rather than a fixed 860. Outside the band both Rot1
         ' counters hold their values.
-        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= B480 + 60 Then
+        If ch_Teki1_1_Py(ti1_1) >= 60 And ch_Teki1_1_Py(ti1_1) <= Field_Height + 60 Then
             '角度
             ch_Teki1_1_Rot1_1(ti1_1) += 1
             ' Rot1_2 climbs for 90 calls, falls for 180, then climbs for 90. It reaches +90 and

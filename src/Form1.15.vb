@@ -357,7 +357,7 @@ Partial Public Class Form1
                                 g5.Transform = ptf5
                                 '（（（ランダム浮き
                                 'ランダム数値生成
-                                If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
+                                If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= Field_Height - 120 Then
                                     Dim rd2 As Random = New Random()
                                     g5.DrawImage(PicZak4_1.Image, ch_Teki1_1_Px(i) - 5, ch_Teki1_1_Py(i) - 5 + 26 - rd2.Next(12), 40, 80)
                                 Else
@@ -433,7 +433,7 @@ Partial Public Class Form1
                         If ch_Teki1_1_BonBon_Cnt(i) >= 22 Then
                             '再配置
                             ch_Teki1_1_Px(i) = 3550
-                            ch_Teki1_1_Py(i) = (B270 - 30) / 2 + WG
+                            ch_Teki1_1_Py(i) = (Field_Width - 30) / 2 + WG
                             If m_Back_No >= 1 And m_Back_No <= 7 Then
                                 ' Only slots 0 to 9 have Mrt1_1 and Mr1_1 cleared; all other slots
                                 ' keep their turn state across the reset.

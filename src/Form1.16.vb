@@ -34,8 +34,8 @@ Partial Public Class Form1
         ' Only drawing after this point rotates; the exhaust and shadow above stay upright.
         CanvasWorkG.Transform = Matrix1
 
-        ' The flame flickers only while Py lies between 120 and B480-120.
-        If (ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= B480 - 120) Then
+        ' The flame flickers only while Py lies between 120 and Field_Height-120.
+        If (ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= Field_Height - 120) Then
             Dim r As System.Random = New System.Random
             ' Next(12) lifts the flame 0 to 11 pixels each frame.
             CanvasWorkG.DrawImage(PicZak4_1.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5 + 26 - r.Next(12), 40, 80)

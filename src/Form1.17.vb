@@ -220,9 +220,9 @@ Partial Public Class Form1
 								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
 								' The barrel image jitters upward by 0 to 11 pixels only while Py
-								' lies between 120 and B480 - 120. Outside that band it is drawn
+								' lies between 120 and Field_Height - 120. Outside that band it is drawn
 								' steady.
-								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
+								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= Field_Height - 120 Then
 									
 									Dim Rnd As New System.Random
 									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
@@ -270,7 +270,7 @@ Partial Public Class Form1
 								
 								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
 								
-								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= B480 - 120 Then
+								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= Field_Height - 120 Then
 									
 									Dim Rnd As New System.Random
 									gw.DrawImage(PicSt2_Hou1_1.Image, ch_Teki1_1_Px(i) - 6, ch_Teki1_1_Py(i) - 15 + 31 - Rnd.Next(12), 42, 74)
@@ -309,7 +309,7 @@ Partial Public Class Form1
 						If ch_Teki1_1_BonBon_Cnt(i) >= 22 Then
 							
 							ch_Teki1_1_Px(i) = 3550
-							ch_Teki1_1_Py(i) = (B270 - 30) / 2 + WG
+							ch_Teki1_1_Py(i) = (Field_Width - 30) / 2 + WG
 							
 							If m_Back_No >= 1 And m_Back_No <= 7 Then
 								' Slots 0 to 9 have their rotation values cleared, so a reused

@@ -77,10 +77,10 @@ Partial Public Class Form1
                                 g.DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 - 17 - (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
                                 g.DrawImage(PicSt3_Tg1_6.Image, CInt((ch_Teki1_1_Px(i) - 2 + 17 + (0.4 * ch_Teki1_1_Rt1_2(i)))), (ch_Teki1_1_Py(i) - 10 - 39 + 43), 34, 122)
                                 g.DrawImage(PicSt3_Tg1_3.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 - 24), 50, 50)
-                                ' The flame jitters only while Py is between 120 and B480 - 120.
+                                ' The flame jitters only while Py is between 120 and Field_Height - 120.
                                 ' Random.Next(12) returns 0 to 11, which lifts the sprite by up to
                                 ' 11 px. Outside that band the flame is drawn at its fixed offset.
-                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
+                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (Field_Height - 120)) Then
                                     Dim Wrk1 As Random = New Random()
                                     g.DrawImage(PicSt3_Tg1_1.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 10 + 33 - Wrk1.Next(12)), 50, 156)
                                 Else
@@ -95,7 +95,7 @@ Partial Public Class Form1
                                 ' attached.
                                 g.DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
                                 g.DrawImage(PicSt3_Tg1_5.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)))), (ch_Teki1_1_Py(i) - 10 - 39 - 41), 70, 140)
-                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
+                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (Field_Height - 120)) Then
                                     Dim Wrk1 As Random = New Random()
                                     g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
@@ -103,7 +103,7 @@ Partial Public Class Form1
                                     g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 - 35 - (0.8 * ch_Teki1_1_Rt1_2(i)) - (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29), 26, 64)
 
                                 End If
-                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
+                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (Field_Height - 120)) Then
                                     Dim Wrk1 As Random = New Random()
                                     g.DrawImage(PicSt3_Tg1_2.Image, CInt((ch_Teki1_1_Px(i) - 20 + 35 + (0.8 * ch_Teki1_1_Rt1_2(i)) + (3.2 * ch_Teki1_1_Rt1_3(i)) + 10 + 12)), (ch_Teki1_1_Py(i) - 10 - 39 - 41 + 56 + 29 - Wrk1.Next(12)), 26, 64)
 
@@ -125,7 +125,7 @@ Partial Public Class Form1
                             If (m_Back_No = 3) Then
                                 Teki1_1_Kaihei2_6(i)
                                 g.DrawImage(PicSt3_Hou1_0.Image, (ch_Teki1_1_Px(i) - 10), (ch_Teki1_1_Py(i) - 33), 50, 96)
-                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (B480 - 120)) Then
+                                If (ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= (Field_Height - 120)) Then
                                     Dim Wrk1 As Random = New Random()
                                     g.DrawImage(PicSt3_Hou1_1.Image, (ch_Teki1_1_Px(i) + 2), (ch_Teki1_1_Py(i) - 15 + 31 - Wrk1.Next(12)), 26, 64)
                                 Else
@@ -274,7 +274,7 @@ Partial Public Class Form1
                         ' sets it to 1 again.
                         If (ch_Teki1_1_BonBon_Cnt(i) >= 22) Then
                             ch_Teki1_1_Px(i) = 3550
-                            ch_Teki1_1_Py(i) = (B270 - 30) / 2 + WG
+                            ch_Teki1_1_Py(i) = (Field_Width - 30) / 2 + WG
                             ' The turn angle and its counter are reset only for slots 0-9 and only
                             ' when m_Back_No is between 1 and 7.
                             If (m_Back_No >= 1 And m_Back_No <= 7) Then

@@ -26,9 +26,9 @@ Partial Public Class Form1
         Dim g = Graphics.FromImage(CanvasWork)
         g.Transform = m
 
-        ' Shake applies only at least 120 px from the top and from B480; Next(12) lifts the barrel
+        ' Shake applies only at least 120 px from the top and from Field_Height; Next(12) lifts the barrel
         ' 0 to 11 px.
-        If ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= B480 - 120 Then '//w171206
+        If ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= Field_Height - 120 Then '//w171206
             Dim r As New System.Random()
             g.DrawImage(PicSt4_Hou0_1.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5 + 40 - r.Next(12), 40, 56)
         Else
@@ -52,7 +52,7 @@ Partial Public Class Form1
         Dim g = Graphics.FromImage(CanvasWork)
         g.Transform = m
 
-        If ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= B480 - 120 Then '//w171206
+        If ch_Teki1_1_Py(ti1_1) >= 120 And ch_Teki1_1_Py(ti1_1) <= Field_Height - 120 Then '//w171206
             Dim r As New System.Random()
             g.DrawImage(PicSt4_Hou0_1.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5 + 40 - r.Next(12), 40, 56)
         Else

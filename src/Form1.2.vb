@@ -36,8 +36,8 @@ Partial Public Class Form1
     ''' </summary>
     Dim WG1366 As Integer = 1366
     Dim HG768 As Integer = 768
-    Dim B270 As Integer = 640
-    Dim B480 As Integer = 720
+    Dim Field_Width As Integer = 640
+    Dim Field_Height As Integer = 720
     ''' <summary>
     ''' WG must stay declared above the ch_Back fields. Field initializers run top to bottom, and
     ''' the ch_Back Dx fields copy WG as they initialize. If WG were declared below them, they would

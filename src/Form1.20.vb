@@ -502,7 +502,7 @@ Partial Public Class Form1
                         If ch_Teki1_1_BonBon_Cnt(i) >= 22 Then
                             ' Parks the slot at x = 3550 with a fixed y.
                             ch_Teki1_1_Px(i) = 3550
-                            ch_Teki1_1_Py(i) = (B270 - 30) / 2 + WG
+                            ch_Teki1_1_Py(i) = (Field_Width - 30) / 2 + WG
                             If m_Back_No >= 1 And m_Back_No <= 7 Then
 
                                 ' Only slots 0 to 9 have their angles cleared.

@@ -122,7 +122,7 @@ Partial Public Class Form1
 
 
                     '/// 画面外
-                    If ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) <= -100 + WG Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) >= B270 + 100 + WG Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) >= B480 + 100 Then
+                    If ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) <= -100 + WG Or ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) >= Field_Width + 100 + WG Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) <= -100 Or ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) >= Field_Height + 100 Then
                         ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) = -2550
                         ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) = -3550
                         ch_Teki1_1_Bakuhatuen1_1_0_active(i, n) = 0
@@ -185,84 +185,84 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
 
-            ' B270 / 2 + WG - 30 / 2 centres an object 30 pixels wide on the field. The other
+            ' Field_Width / 2 + WG - 30 / 2 centres an object 30 pixels wide on the field. The other
             ' lines add signed offsets from that centre.
-            If m_GameTime = 600 Then PutTeki1_1p(0, B270 / 2 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 630 Then PutTeki1_1p(1, B270 / 2 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 660 Then PutTeki1_1p(2, B270 / 2 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 700 Then PutTeki1_1p(3, B270 / 2 + WG - 30 / 2 - 160, -300, 4, 4)
-            If m_GameTime = 730 Then PutTeki1_1p(4, B270 / 2 + WG - 30 / 2 - 160, -300, 4, 4)
-            If m_GameTime = 760 Then PutTeki1_1p(5, B270 / 2 + WG - 30 / 2 - 160, -300, 4, 4)
-            If m_GameTime = 800 Then PutTeki1_1p(6, B270 / 2 + WG - 30 / 2 + 160, -300, 4, 4)
-            If m_GameTime = 830 Then PutTeki1_1p(7, B270 / 2 + WG - 30 / 2 + 160, -300, 4, 4)
-            If m_GameTime = 860 Then PutTeki1_1p(8, B270 / 2 + WG - 30 / 2 + 160, -300, 4, 4)
+            If m_GameTime = 600 Then PutTeki1_1p(0, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 630 Then PutTeki1_1p(1, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 660 Then PutTeki1_1p(2, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 700 Then PutTeki1_1p(3, Field_Width / 2 + WG - 30 / 2 - 160, -300, 4, 4)
+            If m_GameTime = 730 Then PutTeki1_1p(4, Field_Width / 2 + WG - 30 / 2 - 160, -300, 4, 4)
+            If m_GameTime = 760 Then PutTeki1_1p(5, Field_Width / 2 + WG - 30 / 2 - 160, -300, 4, 4)
+            If m_GameTime = 800 Then PutTeki1_1p(6, Field_Width / 2 + WG - 30 / 2 + 160, -300, 4, 4)
+            If m_GameTime = 830 Then PutTeki1_1p(7, Field_Width / 2 + WG - 30 / 2 + 160, -300, 4, 4)
+            If m_GameTime = 860 Then PutTeki1_1p(8, Field_Width / 2 + WG - 30 / 2 + 160, -300, 4, 4)
 
-            If m_GameTime = 800 Then PutTeki1_1p(9, B270 / 2 + WG - 30 / 2 - 370, 300, 4, 4)
-            If m_GameTime = 850 Then PutTeki1_1p(10, B270 / 2 + WG - 30 / 2 - 370, 300, 4, 4)
-            If m_GameTime = 900 Then PutTeki1_1p(11, B270 / 2 + WG - 30 / 2 - 370, 300, 4, 4)
-            If m_GameTime = 950 Then PutTeki1_1p(12, B270 / 2 + WG - 30 / 2 + 370, 300, 4, 4)
-            If m_GameTime = 1000 Then PutTeki1_1p(13, B270 / 2 + WG - 30 / 2 + 370, 300, 4, 4)
-            If m_GameTime = 1050 Then PutTeki1_1p(14, B270 / 2 + WG - 30 / 2 + 370, 300, 4, 4)
+            If m_GameTime = 800 Then PutTeki1_1p(9, Field_Width / 2 + WG - 30 / 2 - 370, 300, 4, 4)
+            If m_GameTime = 850 Then PutTeki1_1p(10, Field_Width / 2 + WG - 30 / 2 - 370, 300, 4, 4)
+            If m_GameTime = 900 Then PutTeki1_1p(11, Field_Width / 2 + WG - 30 / 2 - 370, 300, 4, 4)
+            If m_GameTime = 950 Then PutTeki1_1p(12, Field_Width / 2 + WG - 30 / 2 + 370, 300, 4, 4)
+            If m_GameTime = 1000 Then PutTeki1_1p(13, Field_Width / 2 + WG - 30 / 2 + 370, 300, 4, 4)
+            If m_GameTime = 1050 Then PutTeki1_1p(14, Field_Width / 2 + WG - 30 / 2 + 370, 300, 4, 4)
 
-            If m_GameTime = 1150 Then PutTeki1_1p(15, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1150 Then PutTeki1_1p(15, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 1250 Then PutTeki1_1p(16, B270 / 2 - 180 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 1250 Then PutTeki1_1p(17, B270 / 2 + 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1250 Then PutTeki1_1p(16, Field_Width / 2 - 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1250 Then PutTeki1_1p(17, Field_Width / 2 + 180 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 1400 Then PutTeki1_1p(18, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1400 Then PutTeki1_1p(18, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
             ' The constant is 19, so this line fills slot 19 in sequence.
-            If m_GameTime = 1550 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1550 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 1750 Then PutTeki1_1p(20, B270 / 2 - 180 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 1850 Then PutTeki1_1p(21, B270 / 2 + 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1750 Then PutTeki1_1p(20, Field_Width / 2 - 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1850 Then PutTeki1_1p(21, Field_Width / 2 + 180 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2000 Then PutTeki1_1p(22, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2000 Then PutTeki1_1p(22, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2200 Then PutTeki1_1p(23, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2200 Then PutTeki1_1p(23, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2350 Then PutTeki1_1p(24, B270 / 2 - 120 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 2350 Then PutTeki1_1p(25, B270 / 2 + 120 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2350 Then PutTeki1_1p(24, Field_Width / 2 - 120 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2350 Then PutTeki1_1p(25, Field_Width / 2 + 120 + WG - 30 / 2, -300, 4, 4)
 
             ' Slots 24 and 25 are placed a second time here, 150 ticks after the 2350 entries.
-            If m_GameTime = 2500 Then PutTeki1_1p(24, B270 / 2 - 160 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 2500 Then PutTeki1_1p(25, B270 / 2 + 160 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2500 Then PutTeki1_1p(24, Field_Width / 2 - 160 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2500 Then PutTeki1_1p(25, Field_Width / 2 + 160 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2700 Then PutTeki1_1p(26, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2700 Then PutTeki1_1p(26, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
 
-            If m_GameTime = 2850 Then PutTeki1_1p(27, B270 / 2 - 180 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 2850 Then PutTeki1_1p(28, B270 / 2 + 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2850 Then PutTeki1_1p(27, Field_Width / 2 - 180 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2850 Then PutTeki1_1p(28, Field_Width / 2 + 180 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 3050 Then PutTeki1_1p(29, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 3050 Then PutTeki1_1p(29, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
 
             ' Entries need not be in time order, because each check stands on its own.
-            If m_GameTime = 2500 Then PutTeki1_1p(30, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2500 Then PutTeki1_1p(30, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2600 Then PutTeki1_1p(31, B270 / 2 - 120 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 2600 Then PutTeki1_1p(32, B270 / 2 + 120 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2600 Then PutTeki1_1p(31, Field_Width / 2 - 120 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2600 Then PutTeki1_1p(32, Field_Width / 2 + 120 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2700 Then PutTeki1_1p(33, B270 / 2 - 170 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 2700 Then PutTeki1_1p(34, B270 / 2 + 170 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2700 Then PutTeki1_1p(33, Field_Width / 2 - 170 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2700 Then PutTeki1_1p(34, Field_Width / 2 + 170 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2800 Then PutTeki1_1p(35, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2800 Then PutTeki1_1p(35, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 3050 Then PutTeki1_1p(40, B270 / 2 - 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3150 Then PutTeki1_1p(41, B270 / 2 - 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3250 Then PutTeki1_1p(42, B270 / 2 - 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3350 Then PutTeki1_1p(43, B270 / 2 - 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3450 Then PutTeki1_1p(44, B270 / 2 - 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3050 Then PutTeki1_1p(40, Field_Width / 2 - 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3150 Then PutTeki1_1p(41, Field_Width / 2 - 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3250 Then PutTeki1_1p(42, Field_Width / 2 - 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3350 Then PutTeki1_1p(43, Field_Width / 2 - 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3450 Then PutTeki1_1p(44, Field_Width / 2 - 403 + WG - 30 / 2, 300, 4, 4)
 
-            If m_GameTime = 3050 Then PutTeki1_1p(45, B270 / 2 + 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3150 Then PutTeki1_1p(46, B270 / 2 + 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3250 Then PutTeki1_1p(47, B270 / 2 + 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3350 Then PutTeki1_1p(48, B270 / 2 + 403 + WG - 30 / 2, 300, 4, 4)
-            If m_GameTime = 3450 Then PutTeki1_1p(49, B270 / 2 + 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3050 Then PutTeki1_1p(45, Field_Width / 2 + 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3150 Then PutTeki1_1p(46, Field_Width / 2 + 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3250 Then PutTeki1_1p(47, Field_Width / 2 + 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3350 Then PutTeki1_1p(48, Field_Width / 2 + 403 + WG - 30 / 2, 300, 4, 4)
+            If m_GameTime = 3450 Then PutTeki1_1p(49, Field_Width / 2 + 403 + WG - 30 / 2, 300, 4, 4)
 
             ' Slot 56 starts at y = -510, further above the field than the -300 used by the other
             ' entries, and with 2, 2 instead of 4, 4.
-            If m_GameTime = 3330 Then PutTeki1_1p(56, B270 / 2 + WG - 30 / 2 + 40, -30 - 480, 2, 2)
+            If m_GameTime = 3330 Then PutTeki1_1p(56, Field_Width / 2 + WG - 30 / 2 + 40, -30 - 480, 2, 2)
 
         End If
 
@@ -276,113 +276,113 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
 
-            If m_GameTime = 600 Then PutTeki1_1p(0, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 600 Then PutTeki1_1p(0, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 650 Then PutTeki1_1p(1, B270 / 2 + WG - 30 / 2 - 170, -300, 4, 4)
-            If m_GameTime = 650 Then PutTeki1_1p(2, B270 / 2 + WG - 30 / 2 + 170, -300, 4, 4)
+            If m_GameTime = 650 Then PutTeki1_1p(1, Field_Width / 2 + WG - 30 / 2 - 170, -300, 4, 4)
+            If m_GameTime = 650 Then PutTeki1_1p(2, Field_Width / 2 + WG - 30 / 2 + 170, -300, 4, 4)
 
-            If m_GameTime = 700 Then PutTeki1_1p(3, B270 / 2 + WG - 30 / 2 - 80, -300, 4, 4)
-            If m_GameTime = 700 Then PutTeki1_1p(4, B270 / 2 + WG - 30 / 2 + 80, -300, 4, 4)
+            If m_GameTime = 700 Then PutTeki1_1p(3, Field_Width / 2 + WG - 30 / 2 - 80, -300, 4, 4)
+            If m_GameTime = 700 Then PutTeki1_1p(4, Field_Width / 2 + WG - 30 / 2 + 80, -300, 4, 4)
 
-            If m_GameTime = 750 Then PutTeki1_1p(5, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 750 Then PutTeki1_1p(5, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 850 Then PutTeki1_1p(6, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 850 Then PutTeki1_1p(6, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 950 Then PutTeki1_1p(7, B270 / 2 + WG - 30 / 2 - 140, -300, 4, 4)
-            If m_GameTime = 950 Then PutTeki1_1p(8, B270 / 2 + WG - 30 / 2 + 140, -300, 4, 4)
+            If m_GameTime = 950 Then PutTeki1_1p(7, Field_Width / 2 + WG - 30 / 2 - 140, -300, 4, 4)
+            If m_GameTime = 950 Then PutTeki1_1p(8, Field_Width / 2 + WG - 30 / 2 + 140, -300, 4, 4)
 
-            If m_GameTime = 1050 Then PutTeki1_1p(9, B270 / 2 + WG - 30 / 2 - 140, -300, 4, 4)
-            If m_GameTime = 1050 Then PutTeki1_1p(10, B270 / 2 + WG - 30 / 2 + 140, -300, 4, 4)
+            If m_GameTime = 1050 Then PutTeki1_1p(9, Field_Width / 2 + WG - 30 / 2 - 140, -300, 4, 4)
+            If m_GameTime = 1050 Then PutTeki1_1p(10, Field_Width / 2 + WG - 30 / 2 + 140, -300, 4, 4)
 
-            If m_GameTime = 1150 Then PutTeki1_1p(11, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1150 Then PutTeki1_1p(11, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 1250 Then PutTeki1_1p(12, B270 / 2 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 1290 Then PutTeki1_1p(13, B270 / 2 + WG - 30 / 2, -300, 4, 4)
-            If m_GameTime = 1330 Then PutTeki1_1p(14, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1250 Then PutTeki1_1p(12, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1290 Then PutTeki1_1p(13, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 1330 Then PutTeki1_1p(14, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
 
             If m_GameTime = 1430 Then
-                PutTeki1_1p(15, B270 / 2 + WG - 30 / 2 - 290, -300, 4, 4)
-                PutTeki1_1p(20, B270 / 2 + WG - 30 / 2 + 290, -300, 4, 4)
+                PutTeki1_1p(15, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                PutTeki1_1p(20, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
             If m_GameTime = 1500 Then
-                PutTeki1_1p(16, B270 / 2 + WG - 30 / 2 - 290, -300, 4, 4)
-                PutTeki1_1p(21, B270 / 2 + WG - 30 / 2 + 290, -300, 4, 4)
+                PutTeki1_1p(16, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                PutTeki1_1p(21, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
             If m_GameTime = 1570 Then
-                PutTeki1_1p(17, B270 / 2 + WG - 30 / 2 - 290, -300, 4, 4)
-                PutTeki1_1p(22, B270 / 2 + WG - 30 / 2 + 290, -300, 4, 4)
+                PutTeki1_1p(17, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                PutTeki1_1p(22, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
             If m_GameTime = 1640 Then
-                PutTeki1_1p(18, B270 / 2 + WG - 30 / 2 - 290, -300, 4, 4)
-                PutTeki1_1p(23, B270 / 2 + WG - 30 / 2 + 290, -300, 4, 4)
+                PutTeki1_1p(18, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                PutTeki1_1p(23, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
             If m_GameTime = 1710 Then
                 ' Slot 19 is reached through the constant and is paired with slot 24 on the right.
-                PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, B270 / 2 + WG - 30 / 2 - 290, -300, 4, 4)
-                PutTeki1_1p(24, B270 / 2 + WG - 30 / 2 + 290, -300, 4, 4)
+                PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                PutTeki1_1p(24, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
 
 
             ' From here the calls pass 5, 5 instead of 4, 4, up to slot 40.
-            If m_GameTime = 1450 Then PutTeki1_1p(25, B270 / 2 + WG - 30 / 2, -300, 5, 5)
-            If m_GameTime = 1510 Then PutTeki1_1p(26, B270 / 2 + WG - 30 / 2, -300, 5, 5)
-            If m_GameTime = 1570 Then PutTeki1_1p(27, B270 / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1450 Then PutTeki1_1p(25, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1510 Then PutTeki1_1p(26, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1570 Then PutTeki1_1p(27, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
 
             If m_GameTime = 1550 Then
-                PutTeki1_1p(28, B270 / 2 + WG - 30 / 2 - 140, -300, 5, 5)
-                PutTeki1_1p(31, B270 / 2 + WG - 30 / 2 + 140, -300, 5, 5)
+                PutTeki1_1p(28, Field_Width / 2 + WG - 30 / 2 - 140, -300, 5, 5)
+                PutTeki1_1p(31, Field_Width / 2 + WG - 30 / 2 + 140, -300, 5, 5)
             End If
 
             If m_GameTime = 1610 Then
-                PutTeki1_1p(29, B270 / 2 + WG - 30 / 2 - 140, -300, 5, 5)
-                PutTeki1_1p(32, B270 / 2 + WG - 30 / 2 + 140, -300, 5, 5)
+                PutTeki1_1p(29, Field_Width / 2 + WG - 30 / 2 - 140, -300, 5, 5)
+                PutTeki1_1p(32, Field_Width / 2 + WG - 30 / 2 + 140, -300, 5, 5)
             End If
 
             If m_GameTime = 1670 Then
-                PutTeki1_1p(30, B270 / 2 + WG - 30 / 2 - 140, -300, 5, 5)
-                PutTeki1_1p(33, B270 / 2 + WG - 30 / 2 + 140, -300, 5, 5)
+                PutTeki1_1p(30, Field_Width / 2 + WG - 30 / 2 - 140, -300, 5, 5)
+                PutTeki1_1p(33, Field_Width / 2 + WG - 30 / 2 + 140, -300, 5, 5)
             End If
 
-            If m_GameTime = 1650 Then PutTeki1_1p(34, B270 / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1650 Then PutTeki1_1p(34, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
 
-            If m_GameTime = 1710 Then PutTeki1_1p(35, B270 / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1710 Then PutTeki1_1p(35, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
 
-            If m_GameTime = 1760 Then PutTeki1_1p(36, B270 / 2 + WG - 30 / 2, -300, 5, 5)
-            If m_GameTime = 1860 Then PutTeki1_1p(37, B270 / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1760 Then PutTeki1_1p(36, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 1860 Then PutTeki1_1p(37, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
 
-            If m_GameTime = 1960 Then PutTeki1_1p(38, B270 / 2 + WG - 30 / 2 - 140, -300, 5, 5)
-            If m_GameTime = 1960 Then PutTeki1_1p(39, B270 / 2 + WG - 30 / 2 + 140, -300, 5, 5)
+            If m_GameTime = 1960 Then PutTeki1_1p(38, Field_Width / 2 + WG - 30 / 2 - 140, -300, 5, 5)
+            If m_GameTime = 1960 Then PutTeki1_1p(39, Field_Width / 2 + WG - 30 / 2 + 140, -300, 5, 5)
 
-            If m_GameTime = 2060 Then PutTeki1_1p(40, B270 / 2 + WG - 30 / 2, -300, 5, 5)
+            If m_GameTime = 2060 Then PutTeki1_1p(40, Field_Width / 2 + WG - 30 / 2, -300, 5, 5)
 
-            If m_GameTime = 2160 Then PutTeki1_1p(41, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2160 Then PutTeki1_1p(41, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2260 Then PutTeki1_1p(42, B270 / 2 + WG - 30 / 2 - 120, -300, 4, 4)
-            If m_GameTime = 2360 Then PutTeki1_1p(43, B270 / 2 + WG - 30 / 2 + 120, -300, 4, 4)
+            If m_GameTime = 2260 Then PutTeki1_1p(42, Field_Width / 2 + WG - 30 / 2 - 120, -300, 4, 4)
+            If m_GameTime = 2360 Then PutTeki1_1p(43, Field_Width / 2 + WG - 30 / 2 + 120, -300, 4, 4)
 
-            If m_GameTime = 2460 Then PutTeki1_1p(44, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2460 Then PutTeki1_1p(44, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2550 Then PutTeki1_1p(45, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2550 Then PutTeki1_1p(45, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2650 Then PutTeki1_1p(46, B270 / 2 + WG - 30 / 2 - 140, -300, 4, 4)
-            If m_GameTime = 2650 Then PutTeki1_1p(47, B270 / 2 + WG - 30 / 2 + 140, -300, 4, 4)
+            If m_GameTime = 2650 Then PutTeki1_1p(46, Field_Width / 2 + WG - 30 / 2 - 140, -300, 4, 4)
+            If m_GameTime = 2650 Then PutTeki1_1p(47, Field_Width / 2 + WG - 30 / 2 + 140, -300, 4, 4)
 
 
-            If m_GameTime = 2750 Then PutTeki1_1p(48, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2750 Then PutTeki1_1p(48, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 2850 Then PutTeki1_1p(49, B270 / 2 + WG - 30 / 2 - 140, -300, 4, 4)
-            If m_GameTime = 2850 Then PutTeki1_1p(50, B270 / 2 + WG - 30 / 2 + 140, -300, 4, 4)
+            If m_GameTime = 2850 Then PutTeki1_1p(49, Field_Width / 2 + WG - 30 / 2 - 140, -300, 4, 4)
+            If m_GameTime = 2850 Then PutTeki1_1p(50, Field_Width / 2 + WG - 30 / 2 + 140, -300, 4, 4)
 
-            If m_GameTime = 2950 Then PutTeki1_1p(51, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 2950 Then PutTeki1_1p(51, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            If m_GameTime = 3050 Then PutTeki1_1p(52, B270 / 2 + WG - 30 / 2 - 140, -300, 4, 4)
-            If m_GameTime = 3050 Then PutTeki1_1p(53, B270 / 2 + WG - 30 / 2 + 140, -300, 4, 4)
+            If m_GameTime = 3050 Then PutTeki1_1p(52, Field_Width / 2 + WG - 30 / 2 - 140, -300, 4, 4)
+            If m_GameTime = 3050 Then PutTeki1_1p(53, Field_Width / 2 + WG - 30 / 2 + 140, -300, 4, 4)
 
-            If m_GameTime = 3150 Then PutTeki1_1p(54, B270 / 2 + WG - 30 / 2, -300, 4, 4)
+            If m_GameTime = 3150 Then PutTeki1_1p(54, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
             ' As in stage 1, slot 56 enters from y = -510 with 2, 2.
-            If m_GameTime = 3330 Then PutTeki1_1p(56, B270 / 2 + WG - 30 / 2 + 40, -30 - 480, 2, 2)
+            If m_GameTime = 3330 Then PutTeki1_1p(56, Field_Width / 2 + WG - 30 / 2 + 40, -30 - 480, 2, 2)
 
         End If
 

@@ -299,13 +299,13 @@ Partial Public Class Form1
 
                     '追加コマンド3
                     If ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) <= -130 + WG _
-                    Or ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) >= B270 + WG + 130 _
+                    Or ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) >= Field_Width + WG + 130 _
                     Or ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    Or ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) >= Field_Height + 60 Then
                         ' Park the bullet far to the right with no speed. The hit test below still
                         ' runs this frame, against this parked position.
-                        ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) = Field_Width + 2550
+                        ch_Teki1_1_C_V1_Val0_0_0_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                         ch_Teki1_1_C_V1_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_C_V1_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ' Clearing active frees the slot so the spawn routine can reuse it.

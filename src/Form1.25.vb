@@ -13,10 +13,10 @@ Partial Public Class Form1
         ' unallocated one throws NullReferenceException.
         For b As Integer = 0 To 64
             For e As Integer = 0 To 39
-                ch_Teki1_1_C_V2_Val0_0_0_x(b, e) = (B270 + 2550)
-                ' "/" divides as Double, so an odd difference keeps its half: B480 = 481 gives
+                ch_Teki1_1_C_V2_Val0_0_0_x(b, e) = (Field_Width + 2550)
+                ' "/" divides as Double, so an odd difference keeps its half: Field_Height = 481 gives
                 ' 235.5.
-                ch_Teki1_1_C_V2_Val0_0_0_y(b, e) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val0_0_0_y(b, e) = (Field_Height - 10) / 2
                 ch_Teki1_1_C_V2_Val0_0_0_dx(b, e) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dy(b, e) = 0
                 ch_Teki1_1_C_V2_Val0_0_0_dr(b, e) = 0

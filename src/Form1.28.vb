@@ -434,16 +434,16 @@ Partial Public Class Form1
 
                     ' A bullet is parked only once it is more than 130 past the left or right
                     ' bound or more than 60 past the top or bottom. The left bound moves with WG,
-                    ' and the right bound moves with both B270 and WG.
-                    If ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) <= -130 + WG Or ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) >= B270 + WG + 130 Or _
-                        ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) >= B480 + 60 Then
+                    ' and the right bound moves with both Field_Width and WG.
+                    If ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) <= -130 + WG Or ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) >= Field_Width + WG + 130 Or _
+                        ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) <= -60 Or ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) >= Field_Height + 60 Then
 
                         ' This runs before the hit test below in the same frame, and that test
-                        ' only needs x > 0. So a bullet parked here at B270 + 2550 is still tested
+                        ' only needs x > 0. So a bullet parked here at Field_Width + 2550 is still tested
                         ' against the ship once, and this parking spot has to stay out of the
                         ' ship's reach.
-                        ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) = (B480 - 10) / 2
+                        ch_Teki1_1_C_V2_Val0_0_0_x(Jx, Jy) = Field_Width + 2550
+                        ch_Teki1_1_C_V2_Val0_0_0_y(Jx, Jy) = (Field_Height - 10) / 2
                         ' Speeds are zeroed, but dr and drt are left as they are. Whatever
                         ' reactivates this cell must set dx and dy again, and also dr and drt if
                         ' it wants the curve to start fresh.

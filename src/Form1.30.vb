@@ -16,12 +16,12 @@ Partial Public Class Form1
         Dim j As Integer
 
         ' These loop bounds need every per-slot array to hold at least 65 by 40 entries and cnt at
-        ' least 65. Each slot is parked at x = B270 + 2550 and y = (B480 - 10) / 2, so B480 = 480
+        ' least 65. Each slot is parked at x = Field_Width + 2550 and y = (Field_Height - 10) / 2, so Field_Height = 480
         ' gives 235.
         For i = 0 To 64
             For j = 0 To 39
-                ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = Field_Width + 2550
+                ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_C_V2_Val1_0_0_dx(i, j) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dy(i, j) = 0
                 ch_Teki1_1_C_V2_Val1_0_0_dr(i, j) = 0

@@ -477,14 +477,14 @@ Partial Public Class Form1
                     ' A shot is dropped only once it is 130 beyond either horizontal limit or 60
                     ' past the top or bottom. WG shifts both horizontal limits together.
                     If ch_Teki1_1_C_V2_Val1_0_0_x(m, i) <= (-130 + WG) Or
-                        ch_Teki1_1_C_V2_Val1_0_0_x(m, i) >= (B270 + WG + 130) Or
+                        ch_Teki1_1_C_V2_Val1_0_0_x(m, i) >= (Field_Width + WG + 130) Or
                         ch_Teki1_1_C_V2_Val1_0_0_y(m, i) <= (-60) Or
-                        ch_Teki1_1_C_V2_Val1_0_0_y(m, i) >= (B480 + 60) Then
-                        ' A dropped shot is parked at B270 + 2550, at mid-height, with zero speed.
-                        ' The "/" is floating division, so with B480 at 480 the y is 235, and an
-                        ' odd B480 gives a half pixel.
-                        ch_Teki1_1_C_V2_Val1_0_0_x(m, i) = (B270 + 2550)
-                        ch_Teki1_1_C_V2_Val1_0_0_y(m, i) = ((B480 - 10) / 2)
+                        ch_Teki1_1_C_V2_Val1_0_0_y(m, i) >= (Field_Height + 60) Then
+                        ' A dropped shot is parked at Field_Width + 2550, at mid-height, with zero speed.
+                        ' The "/" is floating division, so with Field_Height at 480 the y is 235, and an
+                        ' odd Field_Height gives a half pixel.
+                        ch_Teki1_1_C_V2_Val1_0_0_x(m, i) = (Field_Width + 2550)
+                        ch_Teki1_1_C_V2_Val1_0_0_y(m, i) = ((Field_Height - 10) / 2)
                         ch_Teki1_1_C_V2_Val1_0_0_dx(m, i) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_dy(m, i) = 0
                         ch_Teki1_1_C_V2_Val1_0_0_active(m, i) = 0

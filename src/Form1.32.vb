@@ -8,7 +8,7 @@ Partial Public Class Form1
     '-------------------------------------------------------------------------------
 
     '-------------------------------------------------------------------------------
-    '敵定義　//敵/1général/タイプ毎 (*,) 値=1 B270
+    '敵定義　//敵/1général/タイプ毎 (*,) 値=1 Field_Width
     '敵定義　//敵/1général/タイプ毎 (1,) Val1(敵歩兵Ａ1) 値=0 B330B270
 
     '敵定義　//敵/1général/タイプ毎 (1,)攻撃実体 (1,) Val2(攻撃実体)
@@ -349,13 +349,13 @@ Partial Public Class Form1
         For ch_idx = 0 To 64
             '敵定義　//敵/1général/タイプ毎 (0)攻撃実体 (1) Val2(攻撃実体)
             For ch_jdx = 0 To 39
-                ' B270 and B480 are read at the time of this call, so they must be set first. If
+                ' Field_Width and Field_Height are read at the time of this call, so they must be set first. If
                 ' both are still 0, every entry starts at x = 2550 and y = -5.
-                ch_Teki1_1_C_V2_Val2_0_0_x(ch_idx, ch_jdx) = B270 + 2550
+                ch_Teki1_1_C_V2_Val2_0_0_x(ch_idx, ch_jdx) = Field_Width + 2550
                 ' The "/" operator here divides as floating point and the target is a Double, so
-                ' an odd value keeps the half. For example, B480 = 480 gives 235, and B480 = 481
+                ' an odd value keeps the half. For example, Field_Height = 480 gives 235, and Field_Height = 481
                 ' gives 235.5.
-                ch_Teki1_1_C_V2_Val2_0_0_y(ch_idx, ch_jdx) = (B480 - 10) / 2 '解像度は1/2倍
+                ch_Teki1_1_C_V2_Val2_0_0_y(ch_idx, ch_jdx) = (Field_Height - 10) / 2 '解像度は1/2倍
                 ch_Teki1_1_C_V2_Val2_0_0_dx(ch_idx, ch_jdx) = 0
                 ch_Teki1_1_C_V2_Val2_0_0_dy(ch_idx, ch_jdx) = 0
                 ch_Teki1_1_C_V2_Val2_0_0_dr(ch_idx, ch_jdx) = 0

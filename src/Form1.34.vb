@@ -308,15 +308,15 @@ Partial Public Class Form1
                     ' unchanged.
                     ch_Teki1_1_C_V2_Val2_0_0_y(I, j) += ch_Teki1_1_C_V2_Val2_0_0_dy(I, j) * Math.Sin(ch_Teki1_1_C_V2_Val2_0_0_dr(I, j))
                     '-------------------- 画面外
-                    If ch_Teki1_1_C_V2_Val2_0_0_x(I, j) <= -130 + WG Or ch_Teki1_1_C_V2_Val2_0_0_x(I, j) >= B270 + WG + 130 Or ch_Teki1_1_C_V2_Val2_0_0_y(I, j) <= -60 Or ch_Teki1_1_C_V2_Val2_0_0_y(I, j) >= B480 + 60 Then
+                    If ch_Teki1_1_C_V2_Val2_0_0_x(I, j) <= -130 + WG Or ch_Teki1_1_C_V2_Val2_0_0_x(I, j) >= Field_Width + WG + 130 Or ch_Teki1_1_C_V2_Val2_0_0_y(I, j) <= -60 Or ch_Teki1_1_C_V2_Val2_0_0_y(I, j) >= Field_Height + 60 Then
                         ' An enemy is parked only once it is well past the screen: 130 beyond the
                         ' left or right bound (both shifted by WG), or 60 beyond the top or
                         ' bottom. It is parked far to the right with zero speed, so it does not
                         ' drift. Active 0 then keeps it out of every later frame.
-                        ch_Teki1_1_C_V2_Val2_0_0_x(I, j) = B270 + 2550
+                        ch_Teki1_1_C_V2_Val2_0_0_x(I, j) = Field_Width + 2550
                         ' VB's / gives a floating result, so an odd difference keeps the half.
-                        ' Example: B480 481 gives 235.5.
-                        ch_Teki1_1_C_V2_Val2_0_0_y(I, j) = (B480 - 10) / 2
+                        ' Example: Field_Height 481 gives 235.5.
+                        ch_Teki1_1_C_V2_Val2_0_0_y(I, j) = (Field_Height - 10) / 2
                         ch_Teki1_1_C_V2_Val2_0_0_dx(I, j) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_dy(I, j) = 0
                         ch_Teki1_1_C_V2_Val2_0_0_active(I, j) = 0 '非表示

@@ -306,10 +306,10 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_C_V2_Val3_0_0()
         For Teki1_1_C_V2_i As Integer = 0 To 64
             For Teki1_1_C_V2_j As Integer = 0 To 20 * 2 - 1
-                ' Every slot starts at one shared point. x is B270 + 2550, and y is (B480 - 10) /
-                ' 2 kept as a Double, so for example B480 = 480 gives 235. odd values keep the .5.
-                ch_Teki1_1_C_V2_Val3_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = (B270 + 2550)
-                ch_Teki1_1_C_V2_Val3_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = (B480 - 10) / 2
+                ' Every slot starts at one shared point. x is Field_Width + 2550, and y is (Field_Height - 10) /
+                ' 2 kept as a Double, so for example Field_Height = 480 gives 235. odd values keep the .5.
+                ch_Teki1_1_C_V2_Val3_0_0_x(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = (Field_Width + 2550)
+                ch_Teki1_1_C_V2_Val3_0_0_y(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = (Field_Height - 10) / 2
                 ch_Teki1_1_C_V2_Val3_0_0_dx(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
                 ch_Teki1_1_C_V2_Val3_0_0_dy(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0
                 ch_Teki1_1_C_V2_Val3_0_0_dr(Teki1_1_C_V2_i, Teki1_1_C_V2_j) = 0

@@ -183,12 +183,12 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V2_Val3_0_0_y(i, j) = ch_Teki1_1_C_V2_Val3_0_0_y(i, j) +
                         ch_Teki1_1_C_V2_Val3_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_C_V2_Val3_0_0_dr(i, j))
 
-                    ' A bullet at or past any edge is parked at B270 + 2550, (B480 - 10) / 2 with
+                    ' A bullet at or past any edge is parked at Field_Width + 2550, (Field_Height - 10) / 2 with
                     ' zero speed and freed. The / is floating division, so the parked y keeps any
                     ' .5.
-                    If ch_Teki1_1_C_V2_Val3_0_0_x(i, j) <= -100 + WG Or ch_Teki1_1_C_V2_Val3_0_0_x(i, j) >= B270 + WG + 100 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_C_V2_Val3_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_C_V2_Val3_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_C_V2_Val3_0_0_x(i, j) <= -100 + WG Or ch_Teki1_1_C_V2_Val3_0_0_x(i, j) >= Field_Width + WG + 100 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) <= -60 Or ch_Teki1_1_C_V2_Val3_0_0_y(i, j) >= Field_Height + 60 Then
+                        ch_Teki1_1_C_V2_Val3_0_0_x(i, j) = Field_Width + 2550
+                        ch_Teki1_1_C_V2_Val3_0_0_y(i, j) = (Field_Height - 10) / 2
                         ch_Teki1_1_C_V2_Val3_0_0_dx(i, j) = 0
                         ch_Teki1_1_C_V2_Val3_0_0_dy(i, j) = 0
                         ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 0
@@ -345,8 +345,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_CLR_V3_Val0_0_0()
         For i = 0 To 64
             For j = 0 To 59
-                ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) = Field_Width + 2550
+                ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V3_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_CLR_V3_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_CLR_V3_Val0_0_0_dr(i, j) = 0
@@ -485,9 +485,9 @@ Partial Public Class Form1
 
                     ' The horizontal margin here is 130, not the 100 used for the other bullet
                     ' type. Parking and hit rules are otherwise the same.
-                    If ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) >= Field_Width + WG + 130 Or ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) >= Field_Height + 60 Then
+                        ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) = Field_Width + 2550
+                        ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                         ch_Teki1_1_CLR_V3_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_CLR_V3_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_CLR_V3_Val0_0_0_active(i, j) = 0

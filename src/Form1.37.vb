@@ -66,8 +66,8 @@ Partial Public Class Form1
                     ' Every slot of all 65 enemy rows starts parked far outside the screen and
                     ' inactive. The move loop only processes active slots, so these coordinates
                     ' are never hit-tested.
-                    ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) = B270 + 2550
-                    ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                    ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) = Field_Width + 2550
+                    ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
 
                     ch_Teki1_1_CLR_V3_Val0_0_1_dx(i, j) = 0
                     ch_Teki1_1_CLR_V3_Val0_0_1_dy(i, j) = 0
@@ -195,9 +195,9 @@ Partial Public Class Form1
                         ' The 130 and 60 pixel margins let a sprite leave the screen completely
                         ' before it is removed. The slot is then returned to the same parking spot
                         ' and zero speed that Init uses.
-                        If ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) <= -130 + WG Or ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) >= B480 + 60 Then
-                            ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) = B270 + 2550
-                            ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                        If ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) <= -130 + WG Or ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) >= Field_Width + WG + 130 Or ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) >= Field_Height + 60 Then
+                            ch_Teki1_1_CLR_V3_Val0_0_1_x(i, j) = Field_Width + 2550
+                            ch_Teki1_1_CLR_V3_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
                             ch_Teki1_1_CLR_V3_Val0_0_1_dx(i, j) = 0
                             ch_Teki1_1_CLR_V3_Val0_0_1_dy(i, j) = 0
                             ch_Teki1_1_CLR_V3_Val0_0_1_active(i, j) = 0
@@ -278,8 +278,8 @@ Partial Public Class Form1
         For i = 0 To 64
             For j = 0 To 59
                 With Me
-                    ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) = B270 + 2550
-                    ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) = Field_Width + 2550
+                    ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
 
                     ch_Teki1_1_LRS_V3_Val0_0_0_dx(i, j) = 0
                     ch_Teki1_1_LRS_V3_Val0_0_0_dy(i, j) = 0
@@ -379,9 +379,9 @@ Partial Public Class Form1
 
                         ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) += ch_Teki1_1_LRS_V3_Val0_0_0_dx(i, j) * System.Math.Cos(ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j))
                         ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) += ch_Teki1_1_LRS_V3_Val0_0_0_dy(i, j) * System.Math.Sin(ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j))
-                        If ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) >= B480 + 60 Then
-                            ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) = B270 + 2550
-                            ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        If ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) >= Field_Width + WG + 130 Or ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) >= Field_Height + 60 Then
+                            ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) = Field_Width + 2550
+                            ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                             ch_Teki1_1_LRS_V3_Val0_0_0_dx(i, j) = 0
                             ch_Teki1_1_LRS_V3_Val0_0_0_dy(i, j) = 0
                             ch_Teki1_1_LRS_V3_Val0_0_0_active(i, j) = 0
@@ -436,8 +436,8 @@ Partial Public Class Form1
         For i = 0 To 64
             For j = 0 To 59
                 With Me
-                    ch_Teki1_1_LRS_V3_Val0_0_1_x(i, j) = B270 + 2550
-                    ch_Teki1_1_LRS_V3_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                    ch_Teki1_1_LRS_V3_Val0_0_1_x(i, j) = Field_Width + 2550
+                    ch_Teki1_1_LRS_V3_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
 
                     ch_Teki1_1_LRS_V3_Val0_0_1_dx(i, j) = 0
                     ch_Teki1_1_LRS_V3_Val0_0_1_dy(i, j) = 0

@@ -67,11 +67,11 @@ Partial Public Class Form1
 
                     ' The margins are wide enough that an 18x48 sprite is fully off screen before
                     ' its slot is freed.
-                    If ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) >= B270 + WG + 130 Or ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) >= B480 + 60 Then
+                    If ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) >= Field_Width + WG + 130 Or ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) >= Field_Height + 60 Then
                         ' The slot is parked far to the right with zero speed and marked inactive,
                         ' matching the state InitTeki leaves, so Put can reuse it.
-                        ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) = B270 + 2550
-                        ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) = (B480 - 10) / 2
+                        ch_Teki1_1_LRS_V3_Val0_0_1_x(K, I) = Field_Width + 2550
+                        ch_Teki1_1_LRS_V3_Val0_0_1_y(K, I) = (Field_Height - 10) / 2
                         ch_Teki1_1_LRS_V3_Val0_0_1_dx(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val0_0_1_dy(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val0_0_1_active(K, I) = 0
@@ -131,8 +131,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_LRS_V3_Val1_0_0()
         For K = 0 To 64
             For I = 0 To 59
-                ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) = B270 + 2550
-                ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) = (B480 - 10) / 2
+                ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) = Field_Width + 2550
+                ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_LRS_V3_Val1_0_0_dx(K, I) = 0
                 ch_Teki1_1_LRS_V3_Val1_0_0_dy(K, I) = 0
                 ch_Teki1_1_LRS_V3_Val1_0_0_dr(K, I) = 0
@@ -242,9 +242,9 @@ Partial Public Class Form1
                     ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) += ch_Teki1_1_LRS_V3_Val1_0_0_dx(K, I) * Cos(ch_Teki1_1_LRS_V3_Val1_0_0_dr(K, I))
                     ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) += ch_Teki1_1_LRS_V3_Val1_0_0_dy(K, I) * Sin(ch_Teki1_1_LRS_V3_Val1_0_0_dr(K, I))
 
-                    If ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) >= B270 + WG + 130 Or ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) >= B480 + 60 Then
-                        ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) = B270 + 2550
-                        ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) = (B480 - 10) / 2
+                    If ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) >= Field_Width + WG + 130 Or ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) >= Field_Height + 60 Then
+                        ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) = Field_Width + 2550
+                        ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) = (Field_Height - 10) / 2
                         ch_Teki1_1_LRS_V3_Val1_0_0_dx(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val1_0_0_dy(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val1_0_0_active(K, I) = 0
@@ -291,8 +291,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_LRS_V3_Val1_0_1()
         For K = 0 To 64
             For I = 0 To 59
-                ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) = B270 + 2550
-                ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) = (B480 - 10) / 2
+                ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) = Field_Width + 2550
+                ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_LRS_V3_Val1_0_1_dx(K, I) = 0
                 ch_Teki1_1_LRS_V3_Val1_0_1_dy(K, I) = 0
                 ch_Teki1_1_LRS_V3_Val1_0_1_dr(K, I) = 0
@@ -387,9 +387,9 @@ Partial Public Class Form1
                     ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) += ch_Teki1_1_LRS_V3_Val1_0_1_dx(K, I) * Cos(ch_Teki1_1_LRS_V3_Val1_0_1_dr(K, I))
                     ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) += ch_Teki1_1_LRS_V3_Val1_0_1_dy(K, I) * Sin(ch_Teki1_1_LRS_V3_Val1_0_1_dr(K, I))
 
-                    If ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) >= B270 + WG + 130 Or ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) >= B480 + 60 Then
-                        ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) = B270 + 2550
-                        ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) = (B480 - 10) / 2
+                    If ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) <= -130 + WG Or ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) >= Field_Width + WG + 130 Or ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) <= -60 Or ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) >= Field_Height + 60 Then
+                        ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) = Field_Width + 2550
+                        ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) = (Field_Height - 10) / 2
                         ch_Teki1_1_LRS_V3_Val1_0_1_dx(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val1_0_1_dy(K, I) = 0
                         ch_Teki1_1_LRS_V3_Val1_0_1_active(K, I) = 0
@@ -439,8 +439,8 @@ Partial Public Class Form1
         For K = 0 To 64
             ' This pattern has 80 slots per emitter, against 60 for the LRS patterns.
             For I = 0 To 79
-                ch_Teki1_1_CLR_V4_Val0_0_0_x(K, I) = B270 + 2550
-                ch_Teki1_1_CLR_V4_Val0_0_0_y(K, I) = (B480 - 10) / 2
+                ch_Teki1_1_CLR_V4_Val0_0_0_x(K, I) = Field_Width + 2550
+                ch_Teki1_1_CLR_V4_Val0_0_0_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V4_Val0_0_0_dx(K, I) = 0
                 ch_Teki1_1_CLR_V4_Val0_0_0_dy(K, I) = 0
                 ch_Teki1_1_CLR_V4_Val0_0_0_dr(K, I) = 0

@@ -73,13 +73,13 @@ Partial Public Class Form1
                     ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) += ch_Teki1_1_CLR_V4_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_CLR_V4_Val0_0_0_dr(i, j))
                     ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) += ch_Teki1_1_CLR_V4_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_CLR_V4_Val0_0_0_dr(i, j))
 
-                    ' Out of bounds means 130 beyond the left edge WG or the right edge B270 + WG,
-                    ' or 60 beyond 0 or B480 vertically. The slot is parked at the same spot Init
+                    ' Out of bounds means 130 beyond the left edge WG or the right edge Field_Width + WG,
+                    ' or 60 beyond 0 or Field_Height vertically. The slot is parked at the same spot Init
                     ' uses and then freed. The hit test below still runs once on the parked
                     ' coordinates.
-                    If ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) <= (-130 + WG) Or ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) >= (B270 + WG + 130) Or ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) >= (B480 + 60) Then
-                        ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) <= (-130 + WG) Or ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) >= (Field_Width + WG + 130) Or ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) >= (Field_Height + 60) Then
+                        ch_Teki1_1_CLR_V4_Val0_0_0_x(i, j) = (Field_Width + 2550)
+                        ch_Teki1_1_CLR_V4_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                         ch_Teki1_1_CLR_V4_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_CLR_V4_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_CLR_V4_Val0_0_0_active(i, j) = 0
@@ -142,8 +142,8 @@ Partial Public Class Form1
         Dim j As Integer
         For i = 0 To 64
             For j = 0 To 79
-                ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) = (Field_Width + 2550)
+                ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V4_Val0_0_1_dx(i, j) = 0
                 ch_Teki1_1_CLR_V4_Val0_0_1_dy(i, j) = 0
                 ch_Teki1_1_CLR_V4_Val0_0_1_dr(i, j) = 0
@@ -249,9 +249,9 @@ Partial Public Class Form1
                     ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) += ch_Teki1_1_CLR_V4_Val0_0_1_dx(i, j) * Cos(ch_Teki1_1_CLR_V4_Val0_0_1_dr(i, j))
                     ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) += ch_Teki1_1_CLR_V4_Val0_0_1_dy(i, j) * Sin(ch_Teki1_1_CLR_V4_Val0_0_1_dr(i, j))
 
-                    If ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) <= (-130 + WG) Or ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) >= (B270 + WG + 130) Or ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) >= (B480 + 60) Then
-                        ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) = (B270 + 2550)
-                        ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) <= (-130 + WG) Or ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) >= (Field_Width + WG + 130) Or ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) >= (Field_Height + 60) Then
+                        ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) = (Field_Width + 2550)
+                        ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
                         ch_Teki1_1_CLR_V4_Val0_0_1_dx(i, j) = 0
                         ch_Teki1_1_CLR_V4_Val0_0_1_dy(i, j) = 0
                         ch_Teki1_1_CLR_V4_Val0_0_1_active(i, j) = 0
@@ -302,8 +302,8 @@ Partial Public Class Form1
         Dim j As Integer
         For i = 0 To 64
             For j = 0 To 99
-                ch_Teki1_1_A_V5_Val0_0_0_x(i, j) = (B270 + 2550)
-                ch_Teki1_1_A_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_A_V5_Val0_0_0_x(i, j) = (Field_Width + 2550)
+                ch_Teki1_1_A_V5_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_A_V5_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_A_V5_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = 0

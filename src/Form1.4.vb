@@ -106,9 +106,9 @@ Partial Public Class Form1
                     ' move.
                     ch_Back0_0_0_Px = ch_Back0_0_0_Dx
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
-                    ' After each move, Py stays within 0 to B480 - 1. On reaching B480 it
-                    ' restarts from exactly 0, not from the amount past B480.
-                    If ch_Back0_0_0_Py >= B480 Then
+                    ' After each move, Py stays within 0 to Field_Height - 1. On reaching Field_Height it
+                    ' restarts from exactly 0, not from the amount past Field_Height.
+                    If ch_Back0_0_0_Py >= Field_Height Then
                         ch_Back0_0_0_Py = 0
                     End If
                 Else
@@ -116,7 +116,7 @@ Partial Public Class Form1
                     ch_Back0_0_0_Dy = 2 + m_Back_Speed_Level
                     ch_Back0_0_0_Px = ch_Back0_0_0_Dx
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
-                    If ch_Back0_0_0_Py >= B480 Then
+                    If ch_Back0_0_0_Py >= Field_Height Then
                         ch_Back0_0_0_Py = 0
                     End If
                 End If
@@ -132,7 +132,7 @@ Partial Public Class Form1
                     ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
                     ch_Back0_0_1_Px = ch_Back0_0_1_Dx
                     ch_Back0_0_1_Py += ch_Back0_0_1_Dy
-                    If ch_Back0_0_1_Py >= B480 Then
+                    If ch_Back0_0_1_Py >= Field_Height Then
                         ch_Back0_0_1_Py = 0
                     End If
                 Else
@@ -140,7 +140,7 @@ Partial Public Class Form1
                     ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level
                     ch_Back0_0_1_Px = ch_Back0_0_1_Dx
                     ch_Back0_0_1_Py += ch_Back0_0_1_Dy
-                    If ch_Back0_0_1_Py >= B480 Then
+                    If ch_Back0_0_1_Py >= Field_Height Then
                         ch_Back0_0_1_Py = 0
                     End If
                 End If
@@ -153,7 +153,7 @@ Partial Public Class Form1
                     ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
                     ch_Back0_0_2_Px = ch_Back0_0_2_Dx
                     ch_Back0_0_2_Py += ch_Back0_0_2_Dy
-                    If ch_Back0_0_2_Py >= B480 Then
+                    If ch_Back0_0_2_Py >= Field_Height Then
                         ch_Back0_0_2_Py = 0
                     End If
                 Else
@@ -161,7 +161,7 @@ Partial Public Class Form1
                     ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level
                     ch_Back0_0_2_Px = ch_Back0_0_2_Dx
                     ch_Back0_0_2_Py += ch_Back0_0_2_Dy
-                    If ch_Back0_0_2_Py >= B480 Then
+                    If ch_Back0_0_2_Py >= Field_Height Then
                         ch_Back0_0_2_Py = 0
                     End If
                 End If
@@ -175,7 +175,7 @@ Partial Public Class Form1
                     ch_Back0_0_3_W0_Dy = 6 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
                     ch_Back0_0_3_W0_Px = ch_Back0_0_3_W0_Dx
                     ch_Back0_0_3_W0_Py += ch_Back0_0_3_W0_Dy
-                    If ch_Back0_0_3_W0_Py >= B480 Then
+                    If ch_Back0_0_3_W0_Py >= Field_Height Then
                         ch_Back0_0_3_W0_Py = 0
                     End If
                 Else
@@ -183,7 +183,7 @@ Partial Public Class Form1
                     ch_Back0_0_3_W0_Dy = 6 + m_Back_Speed_Level
                     ch_Back0_0_3_W0_Px = ch_Back0_0_3_W0_Dx
                     ch_Back0_0_3_W0_Py += ch_Back0_0_3_W0_Dy
-                    If ch_Back0_0_3_W0_Py >= B480 Then
+                    If ch_Back0_0_3_W0_Py >= Field_Height Then
                         ch_Back0_0_3_W0_Py = 0
                     End If
                 End If
@@ -200,8 +200,8 @@ Partial Public Class Form1
             gWork = Graphics.FromImage(CanvasWork)
             ' The four rows sit at Py - 720, Py - 360, Py and Py + 360 and alternate the
             ' picture's top and bottom halves. The pattern therefore repeats every 720 pixels
-            ' and covers Py - 720 to Py + 720. With Py between 0 and B480 - 1, the screen from
-            ' 0 to B480 stays covered as long as B480 is at most 720.
+            ' and covers Py - 720 to Py + 720. With Py between 0 and Field_Height - 1, the screen from
+            ' 0 to Field_Height stays covered as long as Field_Height is at most 720.
             gWork.DrawImage(image:=Img,
             destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_0_Px, y:=ch_Back0_0_0_Py - 720), size:=New Size(width:=320, height:=360)),
             srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=320, height:=360)),
@@ -243,8 +243,8 @@ Partial Public Class Form1
         Else
             Dim gWork As Graphics
             gWork = Graphics.FromImage(CanvasWork)
-            ' Covers the same area as the picture, from WG across B270 and down B480.
-            gWork.FillRectangle(Brushes.Black, WG, 0, B270, B480)
+            ' Covers the same area as the picture, from WG across Field_Width and down Field_Height.
+            gWork.FillRectangle(Brushes.Black, WG, 0, Field_Width, Field_Height)
             gWork.Dispose()
         End If
     End Sub
@@ -257,23 +257,23 @@ Partial Public Class Form1
         Dim gWork As Graphics
         gWork = Graphics.FromImage(CanvasWork)
         ' VB's / gives a Double, so the whole sum Px + offset is rounded when passed as x,
-        ' with halves going to the even number. With Px = 0 and B270 = 400 the column starts
-        ' at 163. With B270 = 401 the sum is 163.5, which becomes 164.
+        ' with halves going to the even number. With Px = 0 and Field_Width = 400 the column starts
+        ' at 163. With Field_Width = 401 the sum is 163.5, which becomes 164.
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(New Point(x:=ch_Back0_0_1_Px + (B270 - 74) / 2, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=74, height:=360)),
+        destRect:=New Rectangle(New Point(x:=ch_Back0_0_1_Px + (Field_Width - 74) / 2, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=74, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=74, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 74) / 2, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=74, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 74) / 2, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=74, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=74, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 74) / 2, y:=ch_Back0_0_1_Py), size:=New Size(width:=74, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 74) / 2, y:=ch_Back0_0_1_Py), size:=New Size(width:=74, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=74, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 74) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=74, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 74) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=74, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=74, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()
@@ -286,20 +286,20 @@ Partial Public Class Form1
         Dim gWork As Graphics
         gWork = Graphics.FromImage(CanvasWork)
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(New Point(x:=ch_Back0_0_1_Px + (B270 - 134) / 2, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=134, height:=360)),
+        destRect:=New Rectangle(New Point(x:=ch_Back0_0_1_Px + (Field_Width - 134) / 2, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=134, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=134, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 134) / 2, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=134, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 134) / 2, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=134, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=134, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 134) / 2, y:=ch_Back0_0_1_Py), size:=New Size(width:=134, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 134) / 2, y:=ch_Back0_0_1_Py), size:=New Size(width:=134, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=134, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (B270 - 134) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=134, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + (Field_Width - 134) / 2, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=134, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=134, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()
@@ -329,23 +329,23 @@ Partial Public Class Form1
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
-        ' Px + B270 - 58 puts the right wall's right edge at exactly Px + B270, the far side
+        ' Px + Field_Width - 58 puts the right wall's right edge at exactly Px + Field_Width, the far side
         ' of the play area.
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 58, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=58, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 58, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=58, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 58, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=58, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 58, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=58, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 58, y:=ch_Back0_0_2_Py), size:=New Size(width:=58, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 58, y:=ch_Back0_0_2_Py), size:=New Size(width:=58, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 58, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=58, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 58, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=58, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=58, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()
@@ -375,24 +375,24 @@ Partial Public Class Form1
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
-        ' Mirrors the left inset: the right wall ends 70 pixels short of Px + B270. Both the
+        ' Mirrors the left inset: the right wall ends 70 pixels short of Px + Field_Width. Both the
         ' 66 and the 70 must match the values used for the left wall to keep the pair
         ' symmetric.
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + B270 - 66 - 70, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=66, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + Field_Width - 66 - 70, y:=ch_Back0_0_1_Py - 720), size:=New Size(width:=66, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + B270 - 66 - 70, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=66, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + Field_Width - 66 - 70, y:=ch_Back0_0_1_Py - 360), size:=New Size(width:=66, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + B270 - 66 - 70, y:=ch_Back0_0_1_Py), size:=New Size(width:=66, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + Field_Width - 66 - 70, y:=ch_Back0_0_1_Py), size:=New Size(width:=66, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + B270 - 66 - 70, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=66, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_1_Px + Field_Width - 66 - 70, y:=ch_Back0_0_1_Py + 360), size:=New Size(width:=66, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=66, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()
@@ -424,20 +424,20 @@ Partial Public Class Form1
         ' The 62 subtracted here must equal the drawn width, or a gap or overlap appears at
         ' the right edge.
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 62, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=62, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 62, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=62, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=62, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 62, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=62, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 62, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=62, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=62, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 62, y:=ch_Back0_0_2_Py), size:=New Size(width:=62, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 62, y:=ch_Back0_0_2_Py), size:=New Size(width:=62, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=62, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 62, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=62, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 62, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=62, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=62, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()
@@ -466,22 +466,22 @@ Partial Public Class Form1
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
-        ' The 80 here must match the drawn width so the right wall stays flush with Px + B270.
+        ' The 80 here must match the drawn width so the right wall stays flush with Px + Field_Width.
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 80, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=80, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 80, y:=ch_Back0_0_2_Py - 720), size:=New Size(width:=80, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 80, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=80, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 80, y:=ch_Back0_0_2_Py - 360), size:=New Size(width:=80, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
 
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 80, y:=ch_Back0_0_2_Py), size:=New Size(width:=80, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 80, y:=ch_Back0_0_2_Py), size:=New Size(width:=80, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=0), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.DrawImage(image:=Img2,
-        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + B270 - 80, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=80, height:=360)),
+        destRect:=New Rectangle(location:=New Point(x:=ch_Back0_0_2_Px + Field_Width - 80, y:=ch_Back0_0_2_Py + 360), size:=New Size(width:=80, height:=360)),
         srcRect:=New Rectangle(location:=New Point(x:=0, y:=360), size:=New Size(width:=80, height:=360)),
         srcUnit:=GraphicsUnit.Pixel)
         gWork.Dispose()

@@ -43,11 +43,11 @@ Partial Public Class Form1
                     ch_Teki1_1_A_V5_Val0_0_0_y(i, j) += ch_Teki1_1_A_V5_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_A_V5_Val0_0_0_dr(i, j))
                     ' A bullet is retired only after passing 130 beyond either side bound or 60
                     ' beyond the top or bottom. WG shifts both side bounds.
-                    If ch_Teki1_1_A_V5_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_A_V5_Val0_0_0_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_A_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_A_V5_Val0_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_A_V5_Val0_0_0_x(i, j) <= -130 + WG Or ch_Teki1_1_A_V5_Val0_0_0_x(i, j) >= Field_Width + WG + 130 Or ch_Teki1_1_A_V5_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_A_V5_Val0_0_0_y(i, j) >= Field_Height + 60 Then
                         ' This parks the slot at the same position Init uses and zeroes its speed.
                         ' The hit test below still runs on this pass with the parked coordinates.
-                        ch_Teki1_1_A_V5_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_A_V5_Val0_0_0_y(i, j) = (B480 - 10) / 2.0
+                        ch_Teki1_1_A_V5_Val0_0_0_x(i, j) = Field_Width + 2550
+                        ch_Teki1_1_A_V5_Val0_0_0_y(i, j) = (Field_Height - 10) / 2.0
                         ch_Teki1_1_A_V5_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_A_V5_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 0
@@ -203,8 +203,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_A_V5_Val0_0_1()
         For i As Integer = 0 To 64
             For j As Integer = 0 To 99
-                ch_Teki1_1_A_V5_Val0_0_1_x(i, j) = B270 + 2550
-                ch_Teki1_1_A_V5_Val0_0_1_y(i, j) = (B480 - 10) / 2.0
+                ch_Teki1_1_A_V5_Val0_0_1_x(i, j) = Field_Width + 2550
+                ch_Teki1_1_A_V5_Val0_0_1_y(i, j) = (Field_Height - 10) / 2.0
                 ch_Teki1_1_A_V5_Val0_0_1_dx(i, j) = 0
                 ch_Teki1_1_A_V5_Val0_0_1_dy(i, j) = 0
                 ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = 0.0
@@ -373,9 +373,9 @@ Partial Public Class Form1
                     If j >= 80 And j <= 99 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI * 70.0 / 180.0 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
                     ch_Teki1_1_A_V5_Val0_0_1_x(i, j) += ch_Teki1_1_A_V5_Val0_0_1_dx(i, j) * Math.Cos(ch_Teki1_1_A_V5_Val0_0_1_dr(i, j))
                     ch_Teki1_1_A_V5_Val0_0_1_y(i, j) += ch_Teki1_1_A_V5_Val0_0_1_dy(i, j) * Math.Sin(ch_Teki1_1_A_V5_Val0_0_1_dr(i, j))
-                    If ch_Teki1_1_A_V5_Val0_0_1_x(i, j) <= -130 + WG Or ch_Teki1_1_A_V5_Val0_0_1_x(i, j) >= B270 + WG + 130 Or ch_Teki1_1_A_V5_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_A_V5_Val0_0_1_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_A_V5_Val0_0_1_x(i, j) = B270 + 2550
-                        ch_Teki1_1_A_V5_Val0_0_1_y(i, j) = (B480 - 10) / 2.0
+                    If ch_Teki1_1_A_V5_Val0_0_1_x(i, j) <= -130 + WG Or ch_Teki1_1_A_V5_Val0_0_1_x(i, j) >= Field_Width + WG + 130 Or ch_Teki1_1_A_V5_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_A_V5_Val0_0_1_y(i, j) >= Field_Height + 60 Then
+                        ch_Teki1_1_A_V5_Val0_0_1_x(i, j) = Field_Width + 2550
+                        ch_Teki1_1_A_V5_Val0_0_1_y(i, j) = (Field_Height - 10) / 2.0
                         ch_Teki1_1_A_V5_Val0_0_1_dx(i, j) = 0
                         ch_Teki1_1_A_V5_Val0_0_1_dy(i, j) = 0
                         ch_Teki1_1_A_V5_Val0_0_1_active(i, j) = 0

@@ -158,10 +158,10 @@ Partial Public Class Form1
         ' 敵エントリー_1のタイプ0 の初期化
         For Kazu0 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX + 45
             For Kazu1 As Integer = 0 To 107
-                ' Inactive shots are parked at x = B270 + 2550, y = (B480 - 10) / 2, the same spot
+                ' Inactive shots are parked at x = Field_Width + 2550, y = (Field_Height - 10) / 2, the same spot
                 ' Move uses when it clears a shot.
-                ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = Field_Width + 2550
+                ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                 ch_Teki1_1_V18_108_En_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -372,14 +372,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) += (ch_Teki1_1_V18_108_En_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1)))
                     ' 枠を超えているか？
                     If (ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) <= -60 + WG) _
-                    Or (ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 + WG) _
+                    Or (ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) >= Field_Width + 60 + WG) _
                     Or (ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) <= -60) _
-                    Or (ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60) Then
+                    Or (ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) >= Field_Height + 60) Then
                         ' 項目を初期化する
-                        ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = Field_Width + 2550
+                        ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                         ' A shot is cleared once it is 60 px past an edge: x at or below WG - 60,
-                        ' x at or above B270 + WG + 60, y at or below -60, or y at or above B480 +
+                        ' x at or above Field_Width + WG + 60, y at or below -60, or y at or above Field_Height +
                         ' 60. Zero speed and active = 0 free the slot for the next Put.
                         ch_Teki1_1_V18_108_En_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_Val0_0_0_dy(Kazu0, Kazu1) = 0

@@ -153,10 +153,10 @@ Partial Public Class Form1
         ' each row's wave timer. The arrays must hold at least these bounds.
         For Kazu0 As Integer = 0 To 64
             For Kazu1 As Integer = 0 To 107
-                ' The parked position lies 2550 past B270, beyond the right edge used by the
+                ' The parked position lies 2550 past Field_Width, beyond the right edge used by the
                 ' off-screen test in the move routine.
-                ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = Field_Width + 2550
+                ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                 ch_Teki1_1_V18_108_En_Val0_0_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_1_dr(Kazu0, Kazu1) = 0
@@ -396,9 +396,9 @@ Partial Public Class Form1
 
                     ' A bullet is removed once it is 60 px past any edge. The horizontal bounds
                     ' are shifted by WG.
-                    If ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 60 + WG Or ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    If ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) >= Field_Width + 60 + WG Or ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) >= Field_Height + 60 Then
+                        ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = Field_Width + 2550
+                        ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                         ch_Teki1_1_V18_108_En_Val0_0_1_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_Val0_0_1_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_Val0_0_1_active(Kazu0, Kazu1) = 0

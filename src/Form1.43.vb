@@ -152,7 +152,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Resets all 65 x 36 slots to inactive. Each slot is parked far to the right of the play area
-    ''' (x = B270 + 2550) at mid height, with zero speed. The arrays must reach (64, 35) and the
+    ''' (x = Field_Width + 2550) at mid height, with zero speed. The arrays must reach (64, 35) and the
     ''' counter array must reach 64.
     ''' </summary>
     Public Sub InitTeki1_1_V36_Val0_0_0()
@@ -166,8 +166,8 @@ Partial Public Class Form1
             For b = 0 To 35
                 '変数を初期化する
                 '敵を消す（T1V36V1無効に出現させない）
-                ch_Teki1_1_V36_Val0_0_0_x(a, b) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_0_y(a, b) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_0_x(a, b) = Field_Width + 2550
+                ch_Teki1_1_V36_Val0_0_0_y(a, b) = (Field_Height - 10) / 2
                 ch_Teki1_1_V36_Val0_0_0_dx(a, b) = 0
                 ch_Teki1_1_V36_Val0_0_0_dy(a, b) = 0
                 ch_Teki1_1_V36_Val0_0_0_dr(a, b) = 0
@@ -451,12 +451,12 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) += ch_Teki1_1_V36_Val0_0_0_dy(cnt0, cnt1) * Math.Sin(ch_Teki1_1_V36_Val0_0_0_dr(cnt0, cnt1))
                     '画面外にはみ出した場合消す
                     If ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) <= -60 + WG Or
-                        ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) >= B270 + WG + 60 Or
+                        ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) >= Field_Width + WG + 60 Or
                         ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) <= -60 Or
-                        ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) >= B480 + 60 Then
+                        ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) >= Field_Height + 60 Then
                         '敵を消す（T1V36V1無効に出現させない）
-                        ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) = (B480 - 10) / 2
+                        ch_Teki1_1_V36_Val0_0_0_x(cnt0, cnt1) = Field_Width + 2550
+                        ch_Teki1_1_V36_Val0_0_0_y(cnt0, cnt1) = (Field_Height - 10) / 2
                         ch_Teki1_1_V36_Val0_0_0_dx(cnt0, cnt1) = 0
                         ch_Teki1_1_V36_Val0_0_0_dy(cnt0, cnt1) = 0
                         ch_Teki1_1_V36_Val0_0_0_active(cnt0, cnt1) = 0
@@ -515,8 +515,8 @@ Partial Public Class Form1
             For b = 0 To 35
                 '変数を初期化する
                 '敵を消す（T1V36V1無効に出現させない）
-                ch_Teki1_1_V36_Val0_0_1_x(a, b) = B270 + 2550
-                ch_Teki1_1_V36_Val0_0_1_y(a, b) = (B480 - 10) / 2
+                ch_Teki1_1_V36_Val0_0_1_x(a, b) = Field_Width + 2550
+                ch_Teki1_1_V36_Val0_0_1_y(a, b) = (Field_Height - 10) / 2
                 ch_Teki1_1_V36_Val0_0_1_dx(a, b) = 0
                 ch_Teki1_1_V36_Val0_0_1_dy(a, b) = 0
                 ch_Teki1_1_V36_Val0_0_1_dr(a, b) = 0

@@ -193,13 +193,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) += ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1))  'X座標の再計算
                     ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) += ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V36_Val0_0_1_dr(Kazu0, Kazu1))  'Y座標の再計算
                     ' Retires a shot once it is more than 60 px past the play field. Horizontally
-                    ' the field spans WG to WG + B270, and vertically it spans 0 to B480.
-                    If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= B270 + WG + 60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' Parks the retired shot far to the right and at mid-height. With B270 =
-                        ' 270 and B480 = 480 this gives x = 2820 and y = 235; the "/" here is
+                    ' the field spans WG to WG + Field_Width, and vertically it spans 0 to Field_Height.
+                    If ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) <= -60 + WG Or ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) >= Field_Width + WG + 60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) >= Field_Height + 60 Then
+                        ' Parks the retired shot far to the right and at mid-height. With Field_Width =
+                        ' 270 and Field_Height = 480 this gives x = 2820 and y = 235; the "/" here is
                         ' floating division.
-                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = Field_Width + 2550
+                        ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = (Field_Height - 10) / 2
                         ch_Teki1_1_V36_Val0_0_1_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V36_Val0_0_1_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 0

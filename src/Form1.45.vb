@@ -687,12 +687,12 @@ Partial Public Class Form1
 
             For i = 0 To 39
 
-                ' Every slot starts at the same point, 2550 pixels past B270. With B270 = 270 the
+                ' Every slot starts at the same point, 2550 pixels past Field_Width. With Field_Width = 270 the
                 ' start x is 2820.
-                ch_Teki1_1_YW_V2_Val0_0_0_x(n, i) = B270 + 2550
+                ch_Teki1_1_YW_V2_Val0_0_0_x(n, i) = Field_Width + 2550
                 ' Under Option Strict Off, / is floating division, so the Double keeps a half.
-                ' B480 = 480 gives 235, and B480 = 481 gives 235.5.
-                ch_Teki1_1_YW_V2_Val0_0_0_y(n, i) = (B480 - 10) / 2
+                ' Field_Height = 480 gives 235, and Field_Height = 481 gives 235.5.
+                ch_Teki1_1_YW_V2_Val0_0_0_y(n, i) = (Field_Height - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_0_dx(n, i) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dy(n, i) = 0
                 ch_Teki1_1_YW_V2_Val0_0_0_dr(n, i) = 0

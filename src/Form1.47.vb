@@ -318,11 +318,11 @@ Partial Public Class Form1
                     ' A bullet is dropped only once it is more than 330 beyond the horizontal
                     ' limits or 60 beyond the vertical ones. Inside that margin it keeps moving
                     ' and turning even while off screen.
-                    If ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) <= 0 - 330 + WG Or ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) >= B270 + WG + 330 Or ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) <= 0 - 60 Or ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) >= B480 + 60 Then
+                    If ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) <= 0 - 330 + WG Or ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) >= Field_Width + WG + 330 Or ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) <= 0 - 60 Or ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) >= Field_Height + 60 Then
                         ' A dropped bullet is parked here with zero speed and marked inactive. "/"
-                        ' is floating division, so the parked y keeps a .5 when B480 - 10 is odd.
-                        ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) = B270 + 2550
-                        ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) = (B480 - 10) / 2
+                        ' is floating division, so the parked y keeps a .5 when Field_Height - 10 is odd.
+                        ch_Teki1_1_YW_V2_Val0_0_0_x(c, c2) = Field_Width + 2550
+                        ch_Teki1_1_YW_V2_Val0_0_0_y(c, c2) = (Field_Height - 10) / 2
                         ch_Teki1_1_YW_V2_Val0_0_0_dx(c, c2) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_dy(c, c2) = 0
                         ch_Teki1_1_YW_V2_Val0_0_0_active(c, c2) = 0

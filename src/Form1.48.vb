@@ -216,12 +216,12 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_YW_V2_Val0_0_1()
         For k = 0 To 64
             For j = 0 To 39
-                ' Every entry starts at the same x, offset 2550 from B270. For example, B270 = 100
+                ' Every entry starts at the same x, offset 2550 from Field_Width. For example, Field_Width = 100
                 ' gives x = 2650.
-                ch_Teki1_1_YW_V2_Val0_0_1_x(k, j) = B270 + 2550
-                ' VB's "/" always yields a Double, so an odd B480 is not truncated. For example,
-                ' B480 = 481 gives y = 235.5, and B480 = 480 gives 235.
-                ch_Teki1_1_YW_V2_Val0_0_1_y(k, j) = (B480 - 10) / 2
+                ch_Teki1_1_YW_V2_Val0_0_1_x(k, j) = Field_Width + 2550
+                ' VB's "/" always yields a Double, so an odd Field_Height is not truncated. For example,
+                ' Field_Height = 481 gives y = 235.5, and Field_Height = 480 gives 235.
+                ch_Teki1_1_YW_V2_Val0_0_1_y(k, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_1_dx(k, j) = 0
                 ch_Teki1_1_YW_V2_Val0_0_1_dy(k, j) = 0
                 ch_Teki1_1_YW_V2_Val0_0_1_dr(k, j) = 0

@@ -14,11 +14,11 @@ Partial Public Class Form1
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_2_Px + 41, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_2_Px + 41, ch_Back0_0_2_Py + 28 + 35 + 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
 
-		' The right frame mirrors the left, 41 px in from the right edge of the B270 field.
-		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35 - 720), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
-		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35 - 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
-		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
-		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + B270 - 110, ch_Back0_0_2_Py + 28 + 35 + 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
+		' The right frame mirrors the left, 41 px in from the right edge of the Field_Width field.
+		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35 - 720), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
+		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35 - 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
+		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
+		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35 + 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.Dispose()
 	End Sub
 	Public Sub Ptn_DrawBack0_0_3_Wu0_0_0(ByVal CanvasWork As Bitmap, ByVal Img1 As Image)
@@ -99,17 +99,17 @@ Partial Public Class Form1
 		If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_Active = 2 Then
 			If m_Back_No >= 0 Then
 				If m_GameTime >= 1 And m_GameTime <= 200 Then
-					' Centres the ship; with B270 = 270 and WG = 0, Px = (270-50)/2 = 110.
-					ch_Jiki1_1_Px = CInt((B270 - 50) / 2 + WG)
-					ch_Jiki1_1_Py = B480 - 100
+					' Centres the ship; with Field_Width = 270 and WG = 0, Px = (270-50)/2 = 110.
+					ch_Jiki1_1_Px = CInt((Field_Width - 50) / 2 + WG)
+					ch_Jiki1_1_Py = Field_Height - 100
 				End If
-				' Parks the ship below the bottom edge; the lower clamp of B480+320 for frames up
+				' Parks the ship below the bottom edge; the lower clamp of Field_Height+320 for frames up
 				' to 290 leaves this spot in range.
 				If m_GameTime >= 201 And m_GameTime <= 220 Then
-					ch_Jiki1_1_Px = CInt((B270 - 50) / 2 + WG)
-					ch_Jiki1_1_Py = B480 + 280
+					ch_Jiki1_1_Px = CInt((Field_Width - 50) / 2 + WG)
+					ch_Jiki1_1_Py = Field_Height + 280
 				End If
-				' 70 frames at -6 px lift the ship 420 px, from B480+280 to B480-140, for stages
+				' 70 frames at -6 px lift the ship 420 px, from Field_Height+280 to Field_Height-140, for stages
 				' 1..8.
 				If m_GameTime >= 221 And m_GameTime <= 290 Then
 					ch_Jiki1_1_Dx = 0
@@ -155,13 +155,13 @@ Partial Public Class Form1
 			If ch_Jiki1_1_Sy1_2 <= 0 Then
 				ch_Jiki1_1_Sy1_2 = 0
 			End If
-			' Keeps the 50 px wide ship inside the field: Px runs from WG to WG+B270-50.
+			' Keeps the 50 px wide ship inside the field: Px runs from WG to WG+Field_Width-50.
 			If m_GameTime >= 221 Then
 				If ch_Jiki1_1_Px <= WG Then
 					ch_Jiki1_1_Px = WG
 				End If
-				If ch_Jiki1_1_Px >= WG + B270 - 50 Then
-					ch_Jiki1_1_Px = WG + B270 - 50
+				If ch_Jiki1_1_Px >= WG + Field_Width - 50 Then
+					ch_Jiki1_1_Px = WG + Field_Width - 50
 				End If
 				If m_GameTime >= 221 And m_GameTime <= 3900 Then
 					If ch_Jiki1_1_Py <= 260 Then
@@ -169,13 +169,13 @@ Partial Public Class Form1
 					End If
 				End If
 				If m_GameTime >= 0 And m_GameTime <= 290 Then
-					If ch_Jiki1_1_Py >= B480 + 320 Then
-						ch_Jiki1_1_Py = B480 + 320
+					If ch_Jiki1_1_Py >= Field_Height + 320 Then
+						ch_Jiki1_1_Py = Field_Height + 320
 					End If
 				End If
 				If m_GameTime >= 291 Then
-					If ch_Jiki1_1_Py >= B480 - 60 Then
-						ch_Jiki1_1_Py = B480 - 60
+					If ch_Jiki1_1_Py >= Field_Height - 60 Then
+						ch_Jiki1_1_Py = Field_Height - 60
 					End If
 				End If
 			End If

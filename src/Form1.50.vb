@@ -239,15 +239,15 @@ Partial Public Class Form1
                     '********************************************
 
                     '左スクロール移動
-                    If (ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) <= (-330) + WG) Or (ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) >= B270 + WG + 330) Or (ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) <= (-60)) Or (ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) >= B480 + 60) Then
+                    If (ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) <= (-330) + WG) Or (ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) >= Field_Width + WG + 330) Or (ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) <= (-60)) Or (ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) >= Field_Height + 60) Then
                         ' The bounds are 330 pixels left and right, both shifted by WG, and 60
                         ' pixels above and below. An enemy past any bound is parked in the same
                         ' state InitTeki1_1_YW_V2_Val0_0_2 gives the second group and made
                         ' inactive. The loop then skips it until active is set back to 1.
-                        ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) = B270 + 2550
-                        ' / is floating division, so an odd B480 keeps the half: B480 = 401 gives
+                        ch_Teki1_1_YW_V2_Val0_0_1_x(tc1, tc2) = Field_Width + 2550
+                        ' / is floating division, so an odd Field_Height keeps the half: Field_Height = 401 gives
                         ' 195.5.
-                        ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val0_0_1_y(tc1, tc2) = (Field_Height - 10) / 2
                         ch_Teki1_1_YW_V2_Val0_0_1_dx(tc1, tc2) = 0
                         ch_Teki1_1_YW_V2_Val0_0_1_dy(tc1, tc2) = 0
                         ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 0
@@ -468,7 +468,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Parks every cell of the second group. x goes to B270 + 2550 and y to (B480 - 10) / 2, the
+    ''' Parks every cell of the second group. x goes to Field_Width + 2550 and y to (Field_Height - 10) / 2, the
     ''' same place the move step uses for group 1 enemies leaving the screen. Speeds, heading,
     ''' counters and flags go to 0, and the cell is made inactive. The 2D arrays must be at least 65
     ''' by 40, and the per-row count at least 65 long, before the call.
@@ -476,8 +476,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_YW_V2_Val0_0_2()
         For tc1 As Integer = 0 To 64
             For tc2 As Integer = 0 To 39
-                ch_Teki1_1_YW_V2_Val0_0_2_x(tc1, tc2) = B270 + 2550
-                ch_Teki1_1_YW_V2_Val0_0_2_y(tc1, tc2) = (B480 - 10) / 2
+                ch_Teki1_1_YW_V2_Val0_0_2_x(tc1, tc2) = Field_Width + 2550
+                ch_Teki1_1_YW_V2_Val0_0_2_y(tc1, tc2) = (Field_Height - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_2_dx(tc1, tc2) = 0
                 ch_Teki1_1_YW_V2_Val0_0_2_dy(tc1, tc2) = 0
                 ch_Teki1_1_YW_V2_Val0_0_2_dr(tc1, tc2) = 0

@@ -233,12 +233,12 @@ Partial Public Class Form1
 					ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) += (ch_Teki1_1_YW_V2_Val0_0_2_dx(i, j) * Math.Cos(ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j)))
 					ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) += (ch_Teki1_1_YW_V2_Val0_0_2_dy(i, j) * Math.Sin(ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j)))
 					'//     ;画面外
-					If ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) <= -330 + WG Or ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) >= (B270 + WG + 330) Or ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) <= -60 Or ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) >= (B480 + 60) Then
+					If ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) <= -330 + WG Or ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) >= (Field_Width + WG + 330) Or ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) <= -60 Or ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) >= (Field_Height + 60) Then
 						' This is the same parked state that InitTeki1_1_YW_V2_Val0_0_3 sets.
 						' With zero speed and active = 0, the slot is skipped by Move and Draw
-						' until it is set active again. For B480 = 480 the y is 235.
-						ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) = B270 + 2550
-						ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) = (B480 - 10) / 2
+						' until it is set active again. For Field_Height = 480 the y is 235.
+						ch_Teki1_1_YW_V2_Val0_0_2_x(i, j) = Field_Width + 2550
+						ch_Teki1_1_YW_V2_Val0_0_2_y(i, j) = (Field_Height - 10) / 2
 						ch_Teki1_1_YW_V2_Val0_0_2_dx(i, j) = 0
 						ch_Teki1_1_YW_V2_Val0_0_2_dy(i, j) = 0
 						ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 0
@@ -425,8 +425,8 @@ ByVal CanvasWork As System.Drawing.Bitmap
 
 		For i = 0 To 56 + 8 '//;敵
 			For j = 0 To 39
-				ch_Teki1_1_YW_V2_Val0_0_3_x(i, j) = B270 + 2550
-				ch_Teki1_1_YW_V2_Val0_0_3_y(i, j) = (B480 - 10) / 2
+				ch_Teki1_1_YW_V2_Val0_0_3_x(i, j) = Field_Width + 2550
+				ch_Teki1_1_YW_V2_Val0_0_3_y(i, j) = (Field_Height - 10) / 2
 				ch_Teki1_1_YW_V2_Val0_0_3_dx(i, j) = 0
 				ch_Teki1_1_YW_V2_Val0_0_3_dy(i, j) = 0
 				ch_Teki1_1_YW_V2_Val0_0_3_dr(i, j) = 0

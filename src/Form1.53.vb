@@ -273,11 +273,11 @@ Partial Public Class Form1
                     ' The margins let shots run 330 px past either side and 60 px past the top or
                     ' bottom before removal. WG shifts the horizontal window by the background
                     ' offset.
-                    If ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) <= -330 + WG Or ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) >= B270 + WG + 330 Or ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) <= -60 Or ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) >= B480 + 60 Then
+                    If ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) <= -330 + WG Or ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) >= Field_Width + WG + 330 Or ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) <= -60 Or ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) >= Field_Height + 60 Then
                         '位置X
-                        ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) = B270 + 2550
+                        ch_Teki1_1_YW_V2_Val0_0_3_x(i1, i2) = Field_Width + 2550
                         '位置Y
-                        ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) = (B480 - 10) / 2
+                        ch_Teki1_1_YW_V2_Val0_0_3_y(i1, i2) = (Field_Height - 10) / 2
                         ' Zero speed keeps a parked slot from moving even if it is read before
                         ' being relaunched.
                         ch_Teki1_1_YW_V2_Val0_0_3_dx(i1, i2) = 0
@@ -409,8 +409,8 @@ Partial Public Class Form1
     End Sub
 #Region "擬似配列0,"
     ''' <summary>
-    ''' Parks every slot off screen with zero speed and marks it inactive. This must run after B270
-    ''' and B480 are set, because the parked position is derived from them. For example, with B480 =
+    ''' Parks every slot off screen with zero speed and marks it inactive. This must run after Field_Width
+    ''' and Field_Height are set, because the parked position is derived from them. For example, with Field_Height =
     ''' 480, y = (480 - 10) / 2 = 235.
     ''' </summary>
     Public Sub InitTeki1_1_BW_V2_Val0_0_0()
@@ -420,9 +420,9 @@ Partial Public Class Form1
         For i1 = 0 To 64
             For i2 = 0 To 39
                 '状態値;位置座標X
-                ch_Teki1_1_BW_V2_Val0_0_0_x(i1, i2) = B270 + 2550
+                ch_Teki1_1_BW_V2_Val0_0_0_x(i1, i2) = Field_Width + 2550
                 '状態値;位置座標Y
-                ch_Teki1_1_BW_V2_Val0_0_0_y(i1, i2) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val0_0_0_y(i1, i2) = (Field_Height - 10) / 2
                 '状態値;位置補正
                 ch_Teki1_1_BW_V2_Val0_0_0_dx(i1, i2) = 0
                 ch_Teki1_1_BW_V2_Val0_0_0_dy(i1, i2) = 0

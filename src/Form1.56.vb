@@ -582,13 +582,13 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) += ch_Teki1_1_BW_V2_Val0_0_0_dy(ChXA, ChXB) * Math.Sin(ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB))
 
                     '画面からはみ出るかどうか調べる
-                    If ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) <= -330 + WG Or ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) >= B270 + WG + 330 Or ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) >= B480 + 60 Then
+                    If ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) <= -330 + WG Or ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) >= Field_Width + WG + 330 Or ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) >= Field_Height + 60 Then
                         ' The bounds allow 330 beyond each side in x, offset by WG, and 60 above
                         ' and below in y, so projectiles curving back in are not retired early. A
                         ' retired projectile is parked off to the side with zero speed and marked
                         ' inactive. Its timer and dr are left as they are.
-                        ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_0_x(ChXA, ChXB) = Field_Width + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_0_y(ChXA, ChXB) = (Field_Height - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_0_dx(ChXA, ChXB) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_dy(ChXA, ChXB) = 0
                         ch_Teki1_1_BW_V2_Val0_0_0_active(ChXA, ChXB) = 0

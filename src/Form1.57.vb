@@ -438,12 +438,12 @@ Partial Public Class Form1
 
         For i = 0 To 64
             For j = 0 To 39
-                ' Every enemy starts at the same x, 2550 past B270, until it is placed again.
-                ch_Teki1_1_BW_V2_Val0_0_1_x(i, j) = B270 + (10 * 255)
-                ' y starts at the midpoint of B480 - 10. For example, B480 = 110 gives 50. The
-                ' division is floating-point, so an odd B480 gives a half value before it is
+                ' Every enemy starts at the same x, 2550 past Field_Width, until it is placed again.
+                ch_Teki1_1_BW_V2_Val0_0_1_x(i, j) = Field_Width + (10 * 255)
+                ' y starts at the midpoint of Field_Height - 10. For example, Field_Height = 110 gives 50. The
+                ' division is floating-point, so an odd Field_Height gives a half value before it is
                 ' stored.
-                ch_Teki1_1_BW_V2_Val0_0_1_y(i, j) = (B480 - 10) / 2.0
+                ch_Teki1_1_BW_V2_Val0_0_1_y(i, j) = (Field_Height - 10) / 2.0
                 ch_Teki1_1_BW_V2_Val0_0_1_dx(i, j) = 0
                 ch_Teki1_1_BW_V2_Val0_0_1_dy(i, j) = 0
                 ' The heading is cleared to 0.0 radians. The draw routine would turn that to -90

@@ -245,16 +245,16 @@ Partial Public Class Form1
                     ' stretch the path along one axis.
                     ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) += ch_Teki1_1_BW_V2_Val0_0_1_dx(i2, i3) * Math.Cos(ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3))
                     ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) += ch_Teki1_1_BW_V2_Val0_0_1_dy(i2, i3) * Math.Sin(ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3))
-                    ' The limits are inclusive: 330 past either side of the span from WG to B270 +
-                    ' WG, and 60 past 0 or B480 vertically.
+                    ' The limits are inclusive: 330 past either side of the span from WG to Field_Width +
+                    ' WG, and 60 past 0 or Field_Height vertically.
                     If ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) <= 0 - 330 + WG _
-                    Or ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) >= B270 + WG + 330 _
+                    Or ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) >= Field_Width + WG + 330 _
                     Or ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) <= 0 - 60 _
-                    Or ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) >= B480 + 60 Then
+                    Or ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) >= Field_Height + 60 Then
                         ' A cleared bullet is parked far to the right with zero speed and active
-                        ' set to 0. For example, B480 = 400 gives a parked y of 195.
-                        ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) = (B480 - 10) / 2
+                        ' set to 0. For example, Field_Height = 400 gives a parked y of 195.
+                        ch_Teki1_1_BW_V2_Val0_0_1_x(i2, i3) = Field_Width + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_1_y(i2, i3) = (Field_Height - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_1_dx(i2, i3) = 0
                         ch_Teki1_1_BW_V2_Val0_0_1_dy(i2, i3) = 0
                         ch_Teki1_1_BW_V2_Val0_0_1_active(i2, i3) = 0

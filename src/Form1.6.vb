@@ -295,7 +295,7 @@ Partial Public Class Form1
                 End If
                 ' The slot is freed once the particle is more than 100 px past these bounds. If
                 ' the spawn window is still open, it respawns on the next call.
-                If ch_Jiki1_1_Bakuhatuen1_1_0_x(i) <= -100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_x(i) >= B270 + 100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_y(i) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(i) >= B480 + 100 Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_x(i) <= -100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_x(i) >= Field_Width + 100 + WG Or ch_Jiki1_1_Bakuhatuen1_1_0_y(i) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(i) >= Field_Height + 100 Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(i) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(i) = -3550
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(i) = 0

@@ -290,8 +290,8 @@ Partial Public Class Form1
         For k0 = 0 To 64
 
             For k1 = 0 To 39
-                ch_Teki1_1_BW_V2_Val0_0_2_x(k0, k1) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val0_0_2_y(k0, k1) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val0_0_2_x(k0, k1) = Field_Width + 2550
+                ch_Teki1_1_BW_V2_Val0_0_2_y(k0, k1) = (Field_Height - 10) / 2
                 ch_Teki1_1_BW_V2_Val0_0_2_dx(k0, k1) = 0
                 ch_Teki1_1_BW_V2_Val0_0_2_dy(k0, k1) = 0
                 ch_Teki1_1_BW_V2_Val0_0_2_dr(k0, k1) = 0

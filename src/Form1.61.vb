@@ -14,8 +14,8 @@ Partial Public Class Form1
         For j = 0 To 64
             For i = 0 To 40 - 1
                 ' Parks the slot far to the right of the background, at its vertical middle.
-                ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) = B270 + 2550
-                ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) = (B480 - 10) / 2
+                ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) = Field_Width + 2550
+                ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) = (Field_Height - 10) / 2
                 ch_Teki1_1_BW_V2_Val0_0_3_dx(j, i) = 0
                 ch_Teki1_1_BW_V2_Val0_0_3_dy(j, i) = 0
                 ch_Teki1_1_BW_V2_Val0_0_3_dr(j, i) = 0.0
@@ -237,11 +237,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) = ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) + ch_Teki1_1_BW_V2_Val0_0_3_dy(j, i) * Math.Sin(ch_Teki1_1_BW_V2_Val0_0_3_dr(j, i))
                     ' The bounds reach 330 px past each side and 60 px past the top and bottom. WG
                     ' shifts the two horizontal ones.
-                    If (ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) <= -330 + WG) Or (ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) >= B270 + WG + 330) Or (ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) <= -1 * 60) Or (ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) >= B480 + 60) Then
+                    If (ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) <= -330 + WG) Or (ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) >= Field_Width + WG + 330) Or (ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) <= -1 * 60) Or (ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) >= Field_Height + 60) Then
                         ' A culled bullet is parked at the same spot Init uses and made inactive.
                         ' drt and stf keep their values until Put resets them on the next spawn.
-                        ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) = Field_Width + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_3_y(j, i) = (Field_Height - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_3_dx(j, i) = 0
                         ch_Teki1_1_BW_V2_Val0_0_3_dy(j, i) = 0
                         ch_Teki1_1_BW_V2_Val0_0_3_active(j, i) = 0

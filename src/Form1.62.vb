@@ -22,7 +22,7 @@ Partial Public Class Form1
                     ' VB's And does not short-circuit, so every operand is evaluated. Both
                     ' ch_Teki1_1_Px and ch_Teki1_1_Py must therefore hold at least 57 elements
                     ' (index 56).
-                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_C_V1_Val0_0_0(i)
                     End If
                 End If
@@ -34,7 +34,7 @@ Partial Public Class Form1
             ' constant shifts the start of every loop that uses it.
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_C_V1_Val0_0_0(i)
                     End If
                 End If
@@ -45,7 +45,7 @@ Partial Public Class Form1
             For i = 56 To 56
                 ' Enemy 56 fires until time 5200, where most groups stop at 3200.
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_C_V1_Val0_0_0(i)
                     End If
                 End If
@@ -60,9 +60,9 @@ Partial Public Class Form1
             For i = 9 To 14
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     ' The enemy must lie inside a horizontal band shifted by WG, from 80 + WG to
-                    ' B270 - 80 + WG. For example, B270 = 270 and WG = 10 give 90 to 200. It must
-                    ' also lie in rows 60 to B480 - 170.
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    ' Field_Width - 80 + WG. For example, Field_Width = 270 and WG = 10 give 90 to 200. It must
+                    ' also lie in rows 60 to Field_Height - 170.
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -72,7 +72,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 15 To 18
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -82,7 +82,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -92,7 +92,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 23 To 29 ' 30 - 1
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -103,7 +103,7 @@ Partial Public Class Form1
             For i = 30 To 39
                 ' Enemies 30 to 49 fire this pattern until time 5200, like enemy 56.
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -113,7 +113,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 40 To 49 ' 50 - 1
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -123,7 +123,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
                     End If
                 End If
@@ -135,7 +135,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 15 To 18
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' This pattern is started only for enemies 15 to 22, 23 to 29 and 56.
                         ' Enemies 0 to 14 and 30 to 49 never fire it.
                         SetTeki1_1_C_V2_Val1_0_0(i)
@@ -147,7 +147,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val1_0_0(i)
                     End If
                 End If
@@ -157,7 +157,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 23 To 29
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val1_0_0(i)
                     End If
                 End If
@@ -167,7 +167,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val1_0_0(i)
                     End If
                 End If
@@ -179,7 +179,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' Only enemies 19 to 22 fire this pattern and the next.
                         SetTeki1_1_C_V2_Val2_0_0(i)
                     End If
@@ -192,7 +192,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val3_0_0(i)
                     End If
                 End If
@@ -204,7 +204,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' Both slots are started together for the same enemy, and both are moved
                         ' below.
                         SetTeki1_1_CLR_V4_Val0_0_0(i)
@@ -220,7 +220,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_A_V5_Val0_0_0(i)
                         SetTeki1_1_A_V5_Val0_0_1(i)
                     End If
@@ -231,12 +231,12 @@ Partial Public Class Form1
         MoveTeki1_1_A_V5_Val0_0_0()
         MoveTeki1_1_A_V5_Val0_0_1()
 
-        ' This pattern is the only one gated at level 5 or above. It checks rows only (60 to B480
+        ' This pattern is the only one gated at level 5 or above. It checks rows only (60 to Field_Height
         ' - 100) and ignores the horizontal position.
         If m_Game_Level >= 5 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_V36_Val0_0_0(i)
                     End If
                 End If
@@ -247,7 +247,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             For i = 23 To 29
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_V36_Val0_0_0(i)
                     End If
                 End If
@@ -258,7 +258,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             For i = 56 To 56
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
-                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 100 Then
+                    If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_V36_Val0_0_0(i)
                     End If
                 End If
@@ -274,7 +274,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
                     ' Enemy 56 fires this four-slot pattern only at row 130 or lower, a tighter
                     ' top edge than the 60 used elsewhere.
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 130 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 130 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_YW_V2_Val0_0_0(i)
                         SetTeki1_1_YW_V2_Val0_0_1(i)
                         SetTeki1_1_YW_V2_Val0_0_2(i)
@@ -292,7 +292,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' For enemies 19 to 29 only slot 0_0_0 is started. The other three slots
                         ' are used by enemy 56 alone.
                         SetTeki1_1_BW_V2_Val0_0_0(i)
@@ -304,7 +304,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             For i = 23 To 29
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_BW_V2_Val0_0_0(i)
                     End If
                 End If
@@ -316,7 +316,7 @@ Partial Public Class Form1
                 If m_GameTime >= 200 And m_GameTime <= 5200 Then
                     ' Enemy 56 needs row 200 or lower here, so it reaches this pattern later in
                     ' its descent than the YW pattern at 130.
-                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= B270 - 80 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= B480 - 170 Then
+                    If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 200 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_BW_V2_Val0_0_0(i)
                         SetTeki1_1_BW_V2_Val0_0_1(i)
                         SetTeki1_1_BW_V2_Val0_0_2(i)

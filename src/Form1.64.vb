@@ -22,8 +22,8 @@ Partial Public Class Form1
             For I = 50 To 54
                 ' VB And does not short-circuit. Both arrays are indexed even when the clock is
                 ' outside 200 to 5200, so the time test never skips the array access. The x window
-                ' is shifted by WG and is always B270 - 160 wide.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 90 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                ' is shifted by WG and is always Field_Width - 160 wide.
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 90 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_A_V5_Val0_0_0(I)
                 End If
             Next I
@@ -34,7 +34,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 0 To 8
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V1_Val0_0_0(I)
                 End If
             Next I
@@ -42,7 +42,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V1_Val0_0_0(I)
                 End If
             Next I
@@ -51,9 +51,9 @@ Partial Public Class Form1
             Dim I As Integer
             ' This loop runs once, for index 56 only.
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                ' Index 56 is tested on y only here, from 100 to B480 - 100, so it fires this
+                ' Index 56 is tested on y only here, from 100 to Field_Height - 100, so it fires this
                 ' pattern at any x.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_C_V1_Val0_0_0(I)
                 End If
             Next I
@@ -62,7 +62,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 6 To 8
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -70,7 +70,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 9 To 11
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -78,7 +78,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 12 To 14
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -86,7 +86,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 25 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -94,10 +94,10 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 40 To 49
-                ' The y limit here is B480 - 170, which is 100 less than the B480 - 70 used for
+                ' The y limit here is Field_Height - 170, which is 100 less than the Field_Height - 70 used for
                 ' indices 0 to 36 in this pattern. Indices 40 to 54 therefore stop firing it at a
                 ' smaller y.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -105,7 +105,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -113,7 +113,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val0_0_0(I)
                 End If
             Next I
@@ -122,7 +122,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 9 To 11
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_C_V2_Val1_0_0(I)
                 End If
             Next I
@@ -130,7 +130,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_C_V2_Val1_0_0(I)
                 End If
             Next I
@@ -139,7 +139,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val2_0_0(I)
                 End If
             Next I
@@ -147,7 +147,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_C_V2_Val2_0_0(I)
                 End If
             Next I
@@ -156,7 +156,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 70 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 70 - 100 Then
                     SetTeki1_1_C_V2_Val3_0_0(I)
                 End If
             Next I
@@ -169,7 +169,7 @@ Partial Public Class Form1
             For I = 9 To 11
                 ' The level 3 and level 5 blocks test only y, so these enemies fire whatever their
                 ' x.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V18_108_En_Val0_0_0(I)
                     ' Indices 9 to 11 and 56 start both V18 patterns; 25 to 36 start only
                     ' Val0_0_0.
@@ -180,7 +180,7 @@ Partial Public Class Form1
         If m_Game_Level >= 3 Then
             Dim I As Integer
             For I = 25 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V18_108_En_Val0_0_0(I)
                 End If
             Next I
@@ -188,7 +188,7 @@ Partial Public Class Form1
         If m_Game_Level >= 3 Then
             Dim I As Integer
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 180 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V18_108_En_Val0_0_0(I)
                     SetTeki1_1_V18_108_En_Val0_0_1(I)
                 End If
@@ -199,7 +199,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             Dim I As Integer
             For I = 9 To 11
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If
             Next I
@@ -207,7 +207,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             Dim I As Integer
             For I = 12 To 14
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If
             Next I
@@ -215,7 +215,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             Dim I As Integer
             For I = 25 To 36
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If
             Next I
@@ -223,7 +223,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 50 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If
             Next I
@@ -233,7 +233,7 @@ Partial Public Class Form1
             For I = TEKI1_1_MAX To TEKI1_1_MAX
                 ' Index 56 needs a y of at least 60 here, while the other V36 shooters need only
                 ' 50.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= B480 - 100 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Py(I) >= 60 And ch_Teki1_1_Py(I) <= Field_Height - 100 Then
                     SetTeki1_1_V36_Val0_0_0(I)
                 End If
             Next I
@@ -243,9 +243,9 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = TEKI1_1_MAX To TEKI1_1_MAX
-                ' The y band runs from 120 to B480 - 170, so it is B480 - 290 tall. That is the
+                ' The y band runs from 120 to Field_Height - 170, so it is Field_Height - 290 tall. That is the
                 ' narrowest band in this routine.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 120 And ch_Teki1_1_Py(I) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 120 And ch_Teki1_1_Py(I) <= Field_Height - 170 Then
                     SetTeki1_1_YW_V2_Val0_0_0(I)
                     SetTeki1_1_YW_V2_Val0_0_1(I)
                     SetTeki1_1_YW_V2_Val0_0_2(I)
@@ -260,7 +260,7 @@ Partial Public Class Form1
             For I = 9 To 11
                 ' The BW blocks differ in how many variants they start: 6 to 8 start only
                 ' Val0_0_0, 9 to 11 add Val0_0_1, and 50 to 54 start all three.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_BW_V2_Val0_0_0(I)
                     SetTeki1_1_BW_V2_Val0_0_1(I)
                 End If
@@ -269,7 +269,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 6 To 8
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_BW_V2_Val0_0_0(I)
                 End If
             Next I
@@ -277,7 +277,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             Dim I As Integer
             For I = 50 To 54
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= B270 - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(I) >= 80 + WG And ch_Teki1_1_Px(I) <= Field_Width - 80 + WG And ch_Teki1_1_Py(I) >= 100 And ch_Teki1_1_Py(I) <= Field_Height - 70 Then
                     SetTeki1_1_BW_V2_Val0_0_0(I)
                     SetTeki1_1_BW_V2_Val0_0_1(I)
                     SetTeki1_1_BW_V2_Val0_0_2(I)

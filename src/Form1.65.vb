@@ -25,10 +25,10 @@ Partial Public Class Form1
                 ' And does not short-circuit in VB, so both coordinate arrays are indexed for
                 ' every zz even when the time test fails; they must hold at least 57 elements
                 ' here, because slot 56 is used. A slot starts bullets only while game time is 200
-                ' to 5200 inclusive and the slot is inside the band: X from 80 + WG to B270 - 80 +
-                ' WG, and Y from 60 to B480 - 70. For example, with B270 = 300, WG = 10 and B480 =
+                ' to 5200 inclusive and the slot is inside the band: X from 80 + WG to Field_Width - 80 +
+                ' WG, and Y from 60 to Field_Height - 70. For example, with Field_Width = 300, WG = 10 and Field_Height =
                 ' 500, X must be 90 to 230 and Y 60 to 430.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン１
                     SetTeki1_1_C_V1_Val0_0_0(zz)
                 End If
@@ -39,7 +39,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 29 To 40
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン１
                     SetTeki1_1_C_V1_Val0_0_0(zz)
                 End If
@@ -48,7 +48,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン１
                     SetTeki1_1_C_V1_Val0_0_0(zz)
                 End If
@@ -57,7 +57,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン１
                     SetTeki1_1_C_V1_Val0_0_0(zz)
                 End If
@@ -66,7 +66,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン１
                     SetTeki1_1_C_V1_Val0_0_0(zz)
                 End If
@@ -82,7 +82,7 @@ Partial Public Class Form1
                 ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX (19), so this block covers slots
                 ' 0 to 19. Together with the blocks below it, pattern two is started for every
                 ' slot from 0 to 56.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -91,7 +91,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 20 To 25
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -100,7 +100,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 26 To 28
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -109,7 +109,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 29 To 40
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -118,7 +118,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -127,7 +127,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 44 To 49
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -136,7 +136,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 50 To 52
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -145,7 +145,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -154,7 +154,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン２
                     SetTeki1_1_C_V2_Val0_0_0(zz)
                 End If
@@ -169,7 +169,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン３
                     SetTeki1_1_C_V2_Val1_0_0(zz)
                 End If
@@ -178,7 +178,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン３
                     SetTeki1_1_C_V2_Val1_0_0(zz)
                 End If
@@ -187,7 +187,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン３
                     SetTeki1_1_C_V2_Val1_0_0(zz)
                 End If
@@ -200,7 +200,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン４
                     SetTeki1_1_C_V2_Val2_0_0(zz)
                 End If
@@ -209,7 +209,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン４
                     SetTeki1_1_C_V2_Val2_0_0(zz)
                 End If
@@ -218,7 +218,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン４
                     SetTeki1_1_C_V2_Val2_0_0(zz)
                 End If
@@ -231,7 +231,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'パターン５
                     SetTeki1_1_C_V2_Val3_0_0(zz)
                 End If
@@ -246,9 +246,9 @@ Partial Public Class Form1
             'レベル毎
             For zz = 41 To 43
                 ' For slots 41 to 43 the time limit is 3200 rather than 5200. The Y band is
-                ' narrower, 100 to B480 - 170 (100 to 330 with B480 = 500). Slot 56 below keeps
+                ' narrower, 100 to Field_Height - 170 (100 to 330 with Field_Height = 500). Slot 56 below keeps
                 ' the 5200 limit with the same narrow band.
-                If m_GameTime >= 200 And m_GameTime <= 3200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 3200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'パターン１－２　（地表）
                     SetTeki1_1_A_V5_Val0_0_0(zz)
                     ' Both ground parts are started together for the same slot, and both are moved
@@ -260,7 +260,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'パターン１－２　（地表）
                     SetTeki1_1_A_V5_Val0_0_0(zz)
                     SetTeki1_1_A_V5_Val0_0_1(zz)
@@ -275,9 +275,9 @@ Partial Public Class Form1
         If m_Game_Level >= 3 Then
             '戦車（地形無視）のレベル毎
             For zz = 41 To 43
-                ' Tank shots need level 3 or higher and test only Y, from 180 to B480 - 100. There
+                ' Tank shots need level 3 or higher and test only Y, from 180 to Field_Height - 100. There
                 ' is no X band, so a slot can fire them anywhere across the width.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 180 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 180 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V18_108_En_Val0_0_0(zz)
                     SetTeki1_1_V18_108_En_Val0_0_1(zz)
                 End If
@@ -286,7 +286,7 @@ Partial Public Class Form1
         If m_Game_Level >= 3 Then
             '戦車（地形無視）のレベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 180 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 180 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V18_108_En_Val0_0_0(zz)
                     SetTeki1_1_V18_108_En_Val0_0_1(zz)
                 End If
@@ -295,11 +295,11 @@ Partial Public Class Form1
         MoveTeki1_1_V18_108_En_Val0_0_0()
         MoveTeki1_1_V18_108_En_Val0_0_1()
 
-        ' Level 5 or higher only. Y runs from 50 to B480 - 100 with no X check, for slots 29 to 43
+        ' Level 5 or higher only. Y runs from 50 to Field_Height - 100 with no X check, for slots 29 to 43
         ' and 53 to 56.
         If m_Game_Level >= 5 Then
             For zz = 29 To 40
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V36_Val0_0_0(zz)
                 End If
             Next zz
@@ -307,7 +307,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V36_Val0_0_0(zz)
                 End If
             Next zz
@@ -315,7 +315,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V36_Val0_0_0(zz)
                 End If
             Next zz
@@ -323,7 +323,7 @@ Partial Public Class Form1
         If m_Game_Level >= 5 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And (ch_Teki1_1_Py(zz) >= 50 And ch_Teki1_1_Py(zz) <= Field_Height - 100) Then
                     SetTeki1_1_V36_Val0_0_0(zz)
                 End If
             Next zz
@@ -336,10 +336,10 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 26 To 28
-                ' YW cluster uses the narrow Y band, 100 to B480 - 170. Slots 26 to 28 start three
+                ' YW cluster uses the narrow Y band, 100 to Field_Height - 170. Slots 26 to 28 start three
                 ' parts, slots 41 to 43 and 56 start all four, and slots 29 to 40 and 53 to 55
                 ' start only the first.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'クラスタ「ＹＷ－白い砲弾型の基本形」
                     SetTeki1_1_YW_V2_Val0_0_0(zz)
                     SetTeki1_1_YW_V2_Val0_0_1(zz)
@@ -350,7 +350,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 29 To 40
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'クラスタ「ＹＷ－白い砲弾型の基本形」
                     SetTeki1_1_YW_V2_Val0_0_0(zz)
                 End If
@@ -359,7 +359,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'クラスタ「ＹＷ－白い砲弾型の基本形」
                     SetTeki1_1_YW_V2_Val0_0_0(zz)
                     SetTeki1_1_YW_V2_Val0_0_1(zz)
@@ -371,7 +371,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'クラスタ「ＹＷ－白い砲弾型の基本形」
                     SetTeki1_1_YW_V2_Val0_0_0(zz)
                 End If
@@ -380,7 +380,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 56 To 56
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 170 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 170 Then
                     'クラスタ「ＹＷ－白い砲弾型の基本形」
                     SetTeki1_1_YW_V2_Val0_0_0(zz)
                     SetTeki1_1_YW_V2_Val0_0_1(zz)
@@ -398,10 +398,10 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 26 To 28
-                ' BW cluster lets Y go down to B480 - 70, unlike YW. Slots 26 to 28 and 41 to 43
+                ' BW cluster lets Y go down to Field_Height - 70, unlike YW. Slots 26 to 28 and 41 to 43
                 ' start three parts, slots 29 to 40 and 53 to 55 start only the first, and slot 56
                 ' starts none.
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'クラスタ「ＢＷ　＝　白い砲弾型の基本形」
                     SetTeki1_1_BW_V2_Val0_0_0(zz)
                     SetTeki1_1_BW_V2_Val0_0_1(zz)
@@ -412,7 +412,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 29 To 40
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'クラスタ「ＢＷ　＝　白い砲弾型の基本形」
                     SetTeki1_1_BW_V2_Val0_0_0(zz)
                 End If
@@ -421,7 +421,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 41 To 43
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'クラスタ「ＢＷ　＝　白い砲弾型の基本形」
                     SetTeki1_1_BW_V2_Val0_0_0(zz)
                     SetTeki1_1_BW_V2_Val0_0_1(zz)
@@ -432,7 +432,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             'レベル毎
             For zz = 53 To 55
-                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= B270 - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= B480 - 70 Then
+                If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 100 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then
                     'クラスタ「ＢＷ　＝　白い砲弾型の基本形」
                     SetTeki1_1_BW_V2_Val0_0_0(zz)
                 End If

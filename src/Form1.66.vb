@@ -11,8 +11,8 @@ Partial Public Class Form1
 				' CInt rounds a fractional result to the nearest integer, with halves going to the
 				' even one. Every line shares this X, so the whole roll is aligned on one left
 				' edge.
-				ch_StaffRoll1_1_Px = CInt(B270 / 2 - 250 + WG)
-				ch_StaffRoll1_1_Py = B480 + 100
+				ch_StaffRoll1_1_Px = CInt(Field_Width / 2 - 250 + WG)
+				ch_StaffRoll1_1_Py = Field_Height + 100
 				ch_StaffRoll1_1_Dx = 0
 				ch_StaffRoll1_1_Dy = 0
 			End If

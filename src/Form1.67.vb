@@ -13,19 +13,19 @@ Partial Public Class Form1
         ' at 400 it is 2 px off. The 401..1200 hold then draws it exactly at rest.
         If (m_GameTime >= 201 And m_GameTime <= 400) Then
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - 201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 360) / 2 + WG + 200 + 400 - 2 * (m_GameTime - 201)), CInt((Field_Height - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         If (m_GameTime >= 401 And m_GameTime <= 1200) Then
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 360) / 2 + WG + 200), CInt((Field_Height - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
 
         ' Slides left from rest at 2 px per tick. At 1600 it is 798 px left of its resting x, and
         ' the next tick draws nothing.
         If (m_GameTime >= 1201 And m_GameTime <= 1600) Then
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 360) / 2 + WG + 200 - 2 * (m_GameTime - 1201)), CInt((B480 - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 360) / 2 + WG + 200 - 2 * (m_GameTime - 1201)), CInt((Field_Height - 800) / 2 + 200)), New Size(360, 800)), New Rectangle(New Point(0, 0), New Size(360, 800)), GraphicsUnit.Pixel)
         End If
         End Using
     End Sub
@@ -307,18 +307,18 @@ Partial Public Class Form1
         ' so y can shift by 1 px between ticks.
         If (ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80) Then 'じょじょに大
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + 200 - (5 * (ch_GameOver_Scnt - 41))), CInt((B480 - 200) / 2 + 100 - (2.5 * (ch_GameOver_Scnt - 41)))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 400) / 2 + WG + 200 - (5 * (ch_GameOver_Scnt - 41))), CInt((Field_Height - 200) / 2 + 100 - (2.5 * (ch_GameOver_Scnt - 41)))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
         ' Full size for 60 ticks, at the same centre the grow and shrink steps use.
         If (ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140) Then
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG), CInt((B480 - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 400) / 2 + WG), CInt((Field_Height - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
 
         ' Mirror of the grow step. At count 141 it is 400x200, and at 180 it is 10x5.
         If (ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180) Then 'じょじょに小
             g _
-               .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + WG + (5 * (ch_GameOver_Scnt - 141))), CInt((B480 - 200) / 2 + (2.5 * (ch_GameOver_Scnt - 141)))), New Size(400 - (10 * (ch_GameOver_Scnt - 141)), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+               .DrawImage(Img, New Rectangle(New Point(CInt((Field_Width - 400) / 2 + WG + (5 * (ch_GameOver_Scnt - 141))), CInt((Field_Height - 200) / 2 + (2.5 * (ch_GameOver_Scnt - 141)))), New Size(400 - (10 * (ch_GameOver_Scnt - 141)), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
         End If
         ' Ends the sequence. The counter is cleared, ch_Jiki1_1_Active drops to 1 so the caller
         ' stops counting, and m_Jiki_Suu is set to 10.
@@ -424,16 +424,16 @@ Partial Public Class Form1
         'NextStage
         If (m_Back_No >= 1 And m_Back_No <= 3) Then
 
-            ' With t = time - 5410, size is 6t x 2t, centred on (B270/2 + WG, B480/2). At t = 39
+            ' With t = time - 5410, size is 6t x 2t, centred on (Field_Width/2 + WG, Field_Height/2). At t = 39
             ' it is 234x78.
             If (m_GameTime >= 5410 And m_GameTime <= 5449) Then 'じょじょに大
                 g _
-                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5410))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 5410)))), New Size((6 * (m_GameTime - 5410)), (2 * (m_GameTime - 5410)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5410))), CInt((Field_Height - 80) / 2 + (40) - ((m_GameTime - 5410)))), New Size((6 * (m_GameTime - 5410)), (2 * (m_GameTime - 5410)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 5450 And m_GameTime <= 5499) Then
                 g _
-                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             ' 6 degrees per tick for 60 ticks reaches 354 degrees. The next hold draws upright, so
@@ -442,11 +442,11 @@ Partial Public Class Form1
 
                 Dim Matrix15 As New System.Drawing.Drawing2D.Matrix
                 ' The pivot is the banner's own centre, so it spins in place.
-                Matrix15.RotateAt((6 * (m_GameTime - 5500)), New Point(CInt(B270 / 2 + WG), CInt(B480 / 2)))
+                Matrix15.RotateAt((6 * (m_GameTime - 5500)), New Point(CInt(Field_Width / 2 + WG), CInt(Field_Height / 2)))
                 Dim Graphic15 As Graphics = Graphics.FromImage(CanvasWork)
                 Graphic15.Transform = Matrix15
 
-                Graphic15.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                Graphic15.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
 
                 Matrix15.Dispose()
@@ -456,7 +456,7 @@ Partial Public Class Form1
 
             If (m_GameTime >= 5560 And m_GameTime <= 5599) Then
                 g _
-                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
 
@@ -464,7 +464,7 @@ Partial Public Class Form1
             ' drawn.
             If (m_GameTime >= 5600 And m_GameTime <= 5639) Then
                 g _
-                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 5600))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 5600)))), New Size(240 - (6 * (m_GameTime - 5600)), 80 - (2 * (m_GameTime - 5600)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicNextStage1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (3 * (m_GameTime - 5600))), CInt((Field_Height - 80) / 2 + (1 * (m_GameTime - 5600)))), New Size(240 - (6 * (m_GameTime - 5600)), 80 - (2 * (m_GameTime - 5600)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
         End If
@@ -486,22 +486,22 @@ Partial Public Class Form1
 
             If (m_GameTime >= 5010 And m_GameTime <= 5049) Then 'じょじょに大
                 g _
-                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5010))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 5010)))), New Size((6 * (m_GameTime - 5010)), (2 * (m_GameTime - 5010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (120) - (3 * (m_GameTime - 5010))), CInt((Field_Height - 80) / 2 + (40) - ((m_GameTime - 5010)))), New Size((6 * (m_GameTime - 5010)), (2 * (m_GameTime - 5010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 5050 And m_GameTime <= 5099) Then
                 g _
-                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 5100 And m_GameTime <= 5159) Then
 
                 Dim Matrix15 As New System.Drawing.Drawing2D.Matrix
-                Matrix15.RotateAt((6 * (m_GameTime - 5100)), New Point(CInt(B270 / 2 + WG), CInt(B480 / 2)))
+                Matrix15.RotateAt((6 * (m_GameTime - 5100)), New Point(CInt(Field_Width / 2 + WG), CInt(Field_Height / 2)))
                 Dim Graphic15 As Graphics = Graphics.FromImage(CanvasWork)
                 Graphic15.Transform = Matrix15
 
-                Graphic15.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                Graphic15.DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
 
                 Matrix15.Dispose()
@@ -511,13 +511,13 @@ Partial Public Class Form1
 
             If (m_GameTime >= 5160 And m_GameTime <= 5199) Then
                 g _
-                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
 
             If (m_GameTime >= 5200 And m_GameTime <= 5239) Then
                 g _
-                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 5200))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 5200)))), New Size(240 - (6 * (m_GameTime - 5200)), 80 - (2 * (m_GameTime - 5200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicGameClear1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (3 * (m_GameTime - 5200))), CInt((Field_Height - 80) / 2 + (1 * (m_GameTime - 5200)))), New Size(240 - (6 * (m_GameTime - 5200)), 80 - (2 * (m_GameTime - 5200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
             End If
 
@@ -538,22 +538,22 @@ Partial Public Class Form1
 
             If (m_GameTime >= 3010 And m_GameTime <= 3049) Then 'じょじょに大
                 g _
-                       .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (120) - (3 * (m_GameTime - 3010))), CInt((B480 - 80) / 2 + (40) - ((m_GameTime - 3010)))), New Size((6 * (m_GameTime - 3010)), (2 * (m_GameTime - 3010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                       .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (120) - (3 * (m_GameTime - 3010))), CInt((Field_Height - 80) / 2 + (40) - ((m_GameTime - 3010)))), New Size((6 * (m_GameTime - 3010)), (2 * (m_GameTime - 3010)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 3050 And m_GameTime <= 3099) Then
                 g _
-                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 3100 And m_GameTime <= 3159) Then
 
                 Dim Matrix15 As New System.Drawing.Drawing2D.Matrix
-                Matrix15.RotateAt((6 * (m_GameTime - 3100)), New Point(CInt(B270 / 2 + WG), CInt(B480 / 2)))
+                Matrix15.RotateAt((6 * (m_GameTime - 3100)), New Point(CInt(Field_Width / 2 + WG), CInt(Field_Height / 2)))
                 Dim Graphic15 As Graphics = Graphics.FromImage(CanvasWork)
                 Graphic15.Transform = Matrix15
 
-                Graphic15.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                Graphic15.DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
                 Matrix15.Dispose()
                 Graphic15.Dispose()
@@ -562,12 +562,12 @@ Partial Public Class Form1
 
             If (m_GameTime >= 3160 And m_GameTime <= 3199) Then
                 g _
-                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
             End If
 
             If (m_GameTime >= 3200 And m_GameTime <= 3239) Then
                 g _
-                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + (3 * (m_GameTime - 3200))), CInt((B480 - 80) / 2 + (1 * (m_GameTime - 3200)))), New Size(240 - (6 * (m_GameTime - 3200)), 80 - (2 * (m_GameTime - 3200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                   .DrawImage(PicWarning1_1.Image, New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + (3 * (m_GameTime - 3200))), CInt((Field_Height - 80) / 2 + (1 * (m_GameTime - 3200)))), New Size(240 - (6 * (m_GameTime - 3200)), 80 - (2 * (m_GameTime - 3200)))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
 
             End If
 

@@ -69,15 +69,15 @@ Partial Public Class Form1
         If m_GameTime >= 1 And m_GameTime <= 200 Then
 
             If m_Jiki_No = 1 Then
-                g.DrawImage(PicJikiSelect01.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect01.Image, WG, 0, Field_Width, Field_Height)
             End If
 
             If m_Jiki_No = 2 Then
-                g.DrawImage(PicJikiSelect02.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect02.Image, WG, 0, Field_Width, Field_Height)
             End If
 
             If m_Jiki_No = 3 Then
-                g.DrawImage(PicJikiSelect03.Image, WG, 0, B270, B480)
+                g.DrawImage(PicJikiSelect03.Image, WG, 0, Field_Width, Field_Height)
             End If
 
             '                                          ↓数値
@@ -95,7 +95,7 @@ Partial Public Class Form1
         'タイトル文字は、1枚の画像ファイルを２つに分ける
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             'タイトル文字の背景を描画
-            g.FillRectangle(Brushes.Black, 0, 0, 1280, B480)
+            g.FillRectangle(Brushes.Black, 0, 0, 1280, Field_Height)
         End If
 
         'タイトル文字の上半分が内側から出現
@@ -122,14 +122,14 @@ Partial Public Class Form1
         '                          ↓数値
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             '                                          ↓数値
-            g.DrawImage(Img00, 320, 0, B270, B480)
+            g.DrawImage(Img00, 320, 0, Field_Width, Field_Height)
         End If
 
         'タイトル文字の下半分が内側から出現
         '                               ↓数値
         If m_GameTime >= -1200 And m_GameTime <= -1000 Then
             '                                          ↓数値
-            g.DrawImage(Img02, 320, 200, B270, 320)
+            g.DrawImage(Img02, 320, 200, Field_Width, 320)
         End If
         '                        ↓数値
         If m_GameTime = -1000 Then
@@ -147,9 +147,9 @@ Partial Public Class Form1
         Using g As Graphics = Graphics.FromImage(CanvasWork)
         ' The source and destination rectangles are the same, so the wallpaper is drawn unscaled
         ' and only its left WG columns show. The next line shows the right strip starting at WG +
-        ' B270.
-        g.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, B480)), New Rectangle(New Point(0, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
-        g.DrawImage(Img00, New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), New Rectangle(New Point(WG + B270, 0), New Size(WG, B480)), GraphicsUnit.Pixel)
+        ' Field_Width.
+        g.DrawImage(Img00, New Rectangle(New Point(0, 0), New Size(WG, Field_Height)), New Rectangle(New Point(0, 0), New Size(WG, Field_Height)), GraphicsUnit.Pixel)
+        g.DrawImage(Img00, New Rectangle(New Point(WG + Field_Width, 0), New Size(WG, Field_Height)), New Rectangle(New Point(WG + Field_Width, 0), New Size(WG, Field_Height)), GraphicsUnit.Pixel)
 
         End Using
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class Form1
     Private Sub Timer1_Tick(sender As System.Object, e As EventArgs) Handles Timer1.Tick
         ' A fresh canvas is made each tick, so anything not drawn this tick is gone from the
         ' frame. It spans 1280 pixels: the play area plus both side strips.
-        Dim CanvasWork As New Bitmap(1280, B480)
+        Dim CanvasWork As New Bitmap(1280, Field_Height)
 
         'クロックタイム（Game Time）描画（タイマー処理）
         '                       ↓数値                    ↓数値
@@ -363,11 +363,11 @@ Partial Public Class Form1
             DisplayTitle00_Kabegami00(CanvasWork, PicTitle00_Kabegami00.Image)
             GoTo GL_Exit
         Else
-            ' The black bars use the fixed values 320 and 960 rather than WG and B270, so they
-            ' line up with the play area only when WG is 320 and B270 is 640.
+            ' The black bars use the fixed values 320 and 960 rather than WG and Field_Width, so they
+            ' line up with the play area only when WG is 320 and Field_Width is 640.
             Using g As Graphics = Graphics.FromImage(CanvasWork)
-            g.FillRectangle(Brushes.Black, 0, 0, 320, B480)
-            g.FillRectangle(Brushes.Black, 960, 0, 320, B480)
+            g.FillRectangle(Brushes.Black, 0, 0, 320, Field_Height)
+            g.FillRectangle(Brushes.Black, 960, 0, 320, Field_Height)
             End Using
         End If
 

@@ -704,9 +704,9 @@ Partial Public Class Form1
                 ' same direction for a negative or oversized angle.
                 ch_Jiki1_1_Shot1_1_Py(a) = ch_Jiki1_1_Shot1_1_Py(a) + (ch_Jiki1_1_Shot1_1_Dy(a) * Math.Sin(ch_Jiki1_1_Shot1_1_Dr(a)))
                 ' The bounds are tested after the move, and a value equal to a limit counts as
-                ' outside. The x limits shift with WG and the lower y limit with B480, so the
+                ' outside. The x limits shift with WG and the lower y limit with Field_Height, so the
                 ' allowed area follows those values.
-                If ch_Jiki1_1_Shot1_1_Px(a) <= (-600 + WG) Or ch_Jiki1_1_Shot1_1_Px(a) >= (B270 + 600 + WG) Or ch_Jiki1_1_Shot1_1_Py(a) <= -100 Or ch_Jiki1_1_Shot1_1_Py(a) >= (B480 + 400) Then
+                If ch_Jiki1_1_Shot1_1_Px(a) <= (-600 + WG) Or ch_Jiki1_1_Shot1_1_Px(a) >= (Field_Width + 600 + WG) Or ch_Jiki1_1_Shot1_1_Py(a) <= -100 Or ch_Jiki1_1_Shot1_1_Py(a) >= (Field_Height + 400) Then
                     ' The hit loop below still runs for this shot in the same call, so its overlap
                     ' tests see these parked coordinates.
                     ch_Jiki1_1_Shot1_1_Px(a) = -5550

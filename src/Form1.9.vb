@@ -139,7 +139,7 @@ Partial Public Class Form1
         Dim ch_Teki1_1 As Integer
         For ch_Teki1_1 = 0 To 64
             'Teki1_1の最初の出現位置テーブル
-            ch_Teki1_1_Px(ch_Teki1_1) = (Me.B270 - 30) / 2 + WG
+            ch_Teki1_1_Px(ch_Teki1_1) = (Me.Field_Width - 30) / 2 + WG
             ' Starts far above the screen so an idle enemy is not in view.
             ch_Teki1_1_Py(ch_Teki1_1) = -8550
             'Teki1_1の動きの距離単位Dx,Dy演算テーブル初期化

@@ -164,11 +164,11 @@ Partial Public Class Form1
                     ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) += ch_Teki1_1_BW_V2_Val0_0_2_dy(e, f) * Sin(ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f))
                     ' The field extends 330 pixels past each side and 60 past the top and bottom
                     ' before a bullet is dropped.
-                    If ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) <= -330 + WG Or ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) >= B270 + WG + 330 Or ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) >= B480 + 60 Then
-                        ' A retired bullet is parked at x = B270 + 2550 with zero speed. The hit
+                    If ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) <= -330 + WG Or ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) >= Field_Width + WG + 330 Or ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) <= -60 Or ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) >= Field_Height + 60 Then
+                        ' A retired bullet is parked at x = Field_Width + 2550 with zero speed. The hit
                         ' test below still runs on the parked position in this same frame.
-                        ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) = B270 + 2550
-                        ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) = (B480 - 10) / 2
+                        ch_Teki1_1_BW_V2_Val0_0_2_x(e, f) = Field_Width + 2550
+                        ch_Teki1_1_BW_V2_Val0_0_2_y(e, f) = (Field_Height - 10) / 2
                         ch_Teki1_1_BW_V2_Val0_0_2_dx(e, f) = 0
                         ch_Teki1_1_BW_V2_Val0_0_2_dy(e, f) = 0
                         ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 0

@@ -20,7 +20,7 @@ Partial Public Class Form1
         ' must hold four stacked bands.
         If m_Back_No >= 1 And m_Back_No <= 4 Then   'ステージ番号１～４
             ' The banner runs in three phases. Ticks 461-500 grow it around the fixed point
-            ' (320+WG, 360), 501-570 hold it centred on B270×B480, and 571-610 shrink it. At tick
+            ' (320+WG, 360), 501-570 hold it centred on Field_Width×Field_Height, and 571-610 shrink it. At tick
             ' 481 the grow phase draws 120×40 with its top-left at (260+WG, 340).
             If m_GameTime >= 461 And m_GameTime <= 500 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
@@ -34,7 +34,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicStageNo1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), _
                 New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -44,7 +44,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicStageNo1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((B480 - 80) / 2 + (m_GameTime - 571))), New Size(240 - 3 * 2 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + 3 * (m_GameTime - 571)), CInt((Field_Height - 80) / 2 + (m_GameTime - 571))), New Size(240 - 3 * 2 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), _
                 New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -61,7 +61,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicGameStart1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 120 - 3 * (m_GameTime - 210)), CInt((B480 - 80) / 2 + 40 - (m_GameTime - 210))), New Size(3 * 2 * (m_GameTime - 210), 2 * (m_GameTime - 210))), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + 120 - 3 * (m_GameTime - 210)), CInt((Field_Height - 80) / 2 + 40 - (m_GameTime - 210))), New Size(3 * 2 * (m_GameTime - 210), 2 * (m_GameTime - 210))), _
                 New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -69,7 +69,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicGameStart1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), _
                 New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -80,13 +80,13 @@ Partial Public Class Form1
                 ' At 6 degrees per tick over ticks 300 to 359 the angle runs from 0 to 354, one
                 ' full turn in 60 ticks. The pivot is the screen centre, which is also about the
                 ' centre of the banner rectangle.
-                matrix.RotateAt(6 * (m_GameTime - 300), New Point(CInt(B270 / 2 + WG), CInt(B480 / 2)))
+                matrix.RotateAt(6 * (m_GameTime - 300), New Point(CInt(Field_Width / 2 + WG), CInt(Field_Height / 2)))
                 g = Graphics.FromImage(CanvasWork)
                 ' The rotation lives only on this Graphics object. Every other draw makes its own
                 ' Graphics from the bitmap, so the turn does not carry over to them.
                 g.Transform = matrix
                 g.DrawImage(PicGameStart1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), _
                 New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 matrix.Dispose()
                 g.Dispose()
@@ -95,7 +95,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicGameStart1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG), CInt((B480 - 80) / 2)), New Size(240, 80)), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG), CInt((Field_Height - 80) / 2)), New Size(240, 80)), _
                 New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -104,7 +104,7 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 'ビットマップの一部を描画
                 g.DrawImage(PicGameStart1_1.Image, _
-                New Rectangle(New Point(CInt((B270 - 240) / 2 + WG + 3 * (m_GameTime - 400)), CInt((B480 - 80) / 2 + (m_GameTime - 400))), New Size(240 - 3 * 2 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), _
+                New Rectangle(New Point(CInt((Field_Width - 240) / 2 + WG + 3 * (m_GameTime - 400)), CInt((Field_Height - 80) / 2 + (m_GameTime - 400))), New Size(240 - 3 * 2 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), _
                 New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
@@ -178,42 +178,42 @@ Partial Public Class Form1
             'SHOT
             Dim f1 As New Font("Geneva", 10, FontStyle.Bold)
             Dim sb1 As New SolidBrush(Color.Yellow)
-            Dim pt1 As New Point(20 + WG, B480 - 70)
+            Dim pt1 As New Point(20 + WG, Field_Height - 70)
             ' Str puts a leading space before non-negative numbers, so a value of 5 shows as "SHOT
             ' :  5".
             g.DrawString("SHOT : " & Str(ch_Jiki1_1_Shot1_1_Py_St), f1, sb1, pt1)
             'SHOT
             Dim g1 As Pen = New Pen(Color.Red, 16)
-            g.DrawLine(g1, 20 + WG, B480 - 40, 20 + WG + 180, B480 - 40)
+            g.DrawLine(g1, 20 + WG, Field_Height - 40, 20 + WG + 180, Field_Height - 40)
             Dim g11 As Pen = New Pen(Color.Yellow, 16)
             ' The fill is 3 px per unit against a 180 px track, so a value of 60 fills it exactly
             ' and larger values overrun the track.
-            g.DrawLine(g11, 20 + WG, B480 - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, B480 - 40)
+            g.DrawLine(g11, 20 + WG, Field_Height - 40, 20 + WG + 3 * ch_Jiki1_1_Shot1_1_Py_St, Field_Height - 40)
             'BladeCircle
             Dim f2 As New Font("Geneva", 10, FontStyle.Bold)
             Dim sb2 As New SolidBrush(Color.Yellow)
-            Dim pt2 As New Point(240 + WG, B480 - 70)
+            Dim pt2 As New Point(240 + WG, Field_Height - 70)
             g.DrawString("BladeCircle : " & Str(ch_Jiki1_1_BonBon_Cnt), f2, sb2, pt2)
             'BladeCircle
             Dim g2 As Pen = New Pen(Color.Magenta, 16)
-            g.DrawLine(g2, 240 + WG, B480 - 40, 240 + WG + 120, B480 - 40)
+            g.DrawLine(g2, 240 + WG, Field_Height - 40, 240 + WG + 120, Field_Height - 40)
             Dim g21 As Pen = New Pen(Color.Yellow, 16)
             ' Counts 0..10 grow the bar 12 px per step up to 120. Counts 11..20 shrink it from 120
             ' (at 11) to 12 (at 20). Any other count shows only the magenta track.
             If ch_Jiki1_1_BonBon_Cnt >= 0 And ch_Jiki1_1_BonBon_Cnt <= 10 Then
-                g.DrawLine(g21, 240 + WG, B480 - 40, 240 + WG + 12 * ch_Jiki1_1_BonBon_Cnt, B480 - 40)
+                g.DrawLine(g21, 240 + WG, Field_Height - 40, 240 + WG + 12 * ch_Jiki1_1_BonBon_Cnt, Field_Height - 40)
             End If
             If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 20 Then
-                g.DrawLine(g21, 240 + WG, B480 - 40, 240 + WG + 120 - 12 * (ch_Jiki1_1_BonBon_Cnt - 11), B480 - 40)
+                g.DrawLine(g21, 240 + WG, Field_Height - 40, 240 + WG + 120 - 12 * (ch_Jiki1_1_BonBon_Cnt - 11), Field_Height - 40)
             End If
 
             'BAKUHATSU
             Dim f3 As New Font("Geneva", 12, FontStyle.Bold)
             Dim sb3 As New SolidBrush(Color.Yellow)
-            Dim pt3 As New Point(410 + WG, B480 - 70)
+            Dim pt3 As New Point(410 + WG, Field_Height - 70)
             'BAKUHATSU
             Dim g3 As Pen = New Pen(Color.Red, 24)
-            g.DrawLine(g3, 410 + WG, B480 - 40, 410 + WG + 200, B480 - 40)
+            g.DrawLine(g3, 410 + WG, Field_Height - 40, 410 + WG + 200, Field_Height - 40)
             Dim g4 As Pen = New Pen(Color.Magenta, 16)
             ' The loop reads indices 0 to 64, so ch_Teki1_1_BonBon_Cnt must hold at least 65
             ' elements or this throws IndexOutOfRangeException. Every bar is drawn at the same
@@ -224,10 +224,10 @@ Partial Public Class Form1
                 ' grows it up to 180 px, and 11..20 brings it back from 180 to 18. The fill starts
                 ' 10 px inside the 200 px red track.
                 If ch_Teki1_1_BonBon_Cnt(i) >= 0 And ch_Teki1_1_BonBon_Cnt(i) <= 10 Then
-                    g.DrawLine(g4, 420 + WG, B480 - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(i), B480 - 40)
+                    g.DrawLine(g4, 420 + WG, Field_Height - 40, 420 + WG + 18 * ch_Teki1_1_BonBon_Cnt(i), Field_Height - 40)
                 End If
                 If ch_Teki1_1_BonBon_Cnt(i) >= 11 And ch_Teki1_1_BonBon_Cnt(i) <= 20 Then
-                    g.DrawLine(g4, 420 + WG, B480 - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), B480 - 40)
+                    g.DrawLine(g4, 420 + WG, Field_Height - 40, 420 + WG + 180 - 18 * (ch_Teki1_1_BonBon_Cnt(i) - 11), Field_Height - 40)
                 End If
             Next i
             f1.Dispose() : sb1.Dispose() : g1.Dispose() : g11.Dispose() : f2.Dispose() : sb2.Dispose()
