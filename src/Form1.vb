@@ -130,7 +130,7 @@ Partial Public Class Form1
     Friend WithEvents PicSt4_Hou0_3_Val05 As PictureBox
     Friend WithEvents PicTitle00_Kabegami00 As PictureBox
     ''' <summary>
-    ''' This holds the context menu that, per the overview, offers stage select, title-bar
+    ''' This holds the context menu that offers stage select, title-bar
     ''' toggling, the about box and exit. The item fields below are WithEvents, so their Click
     ''' handlers follow whichever instance is assigned.
     ''' </summary>
