@@ -677,9 +677,7 @@ Partial Public Class Form1
             '↓　Back4.jpg
             '/------------------------------------------------------------------------------------------------------------------------------------------------------------/
             If m_Back_No = 4 Then
-                ' If ch_Teki1_1_C_V1_Val0_0_0_MAX is 20 or more, indices from 20 up also match the
-                ' next block and take both steps in one frame.
-                If ti1_1 >= 0 And ti1_1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Or ti1_1 >= 50 And ti1_1 <= 55 Then
+                If ti1_1 >= 0 And ti1_1 <= 19 Or ti1_1 >= 50 And ti1_1 <= 55 Then
                     ' Straight fall: the angle is pinned to 90, so only Dy moves the enemy.
                     ch_Teki1_1_Mr1_1(ti1_1) = 180 / 2
                     ch_Teki1_1_Px(ti1_1) += ch_Teki1_1_Dx(ti1_1) * Math.Cos(ch_Teki1_1_Mr1_1(ti1_1) * (2 * Math.PI) / 360)

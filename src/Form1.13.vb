@@ -245,26 +245,26 @@ Partial Public Class Form1
         ' - 91.
         matrix5.RotateAt(-3 * ch_Teki1_1_Rt1_6(ti1_1), New System.Drawing.Point( _
                          ch_Teki1_1_Px(ti1_1) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 4.9 * ch_Teki1_1_Rt1_4(ti1_1) + 15 + 25, _
-                         ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250 + 260 _
+                         ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19 - 250 + 260 _
                          ))
         g5 = System.Drawing.Graphics.FromImage(CanvasWork)
         g5.Transform = matrix5
         g5.DrawImage(PicSt2_Fbs1_10.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 4.9 * ch_Teki1_1_Rt1_4(ti1_1) + 15), _
-                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250, _
+                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19 - 250, _
                      50, _
                      260)
         Dim g6 As System.Drawing.Graphics
         Dim matrix6 As New System.Drawing.Drawing2D.Matrix()
         matrix6.RotateAt(+3 * ch_Teki1_1_Rt1_6(ti1_1), New System.Drawing.Point( _
                          ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 4.9 * ch_Teki1_1_Rt1_4(ti1_1) + 15 + 25, _
-                         ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250 + 260 _
+                         ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19 - 250 + 260 _
                          ))
         g6 = System.Drawing.Graphics.FromImage(CanvasWork)
         g6.Transform = matrix6
         g6.DrawImage(PicSt2_Fbs1_10.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 4.9 * ch_Teki1_1_Rt1_4(ti1_1) + 15), _
-                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250, _
+                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19 - 250, _
                      50, _
                      260)
         ' The caps are drawn after both rings so they cover the ring bases, which end 10 px below
@@ -273,14 +273,14 @@ Partial Public Class Form1
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.7 * ch_Teki1_1_Rt1_3(ti1_1) - 4.9 * ch_Teki1_1_Rt1_4(ti1_1)), _
-                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX, _
+                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19, _
                      80, _
                      100)
         g.Dispose()
         g = System.Drawing.Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt2_Fbs1_1.Image, _
                      CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.7 * ch_Teki1_1_Rt1_3(ti1_1) + 4.9 * ch_Teki1_1_Rt1_4(ti1_1)), _
-                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX, _
+                     ch_Teki1_1_Py(ti1_1) - 15 - 31 - 1 - 35 - 19, _
                      80, _
                      100)
         '小鎖

@@ -29,9 +29,8 @@ Partial Public Class Form1
         Dim g_0_Bkf00 As Graphics = Graphics.FromImage(CanvasWork)
         ' The top moves up by 5*BkfCnt1_1 while the height grows by the same amount, so the bottom
         ' edge stays at Py+4 (-15+19). With BkfCnt1_1=3 the image is 15 high and spans Py-11 to
-        ' Py+4. ch_Teki1_1_C_V1_Val0_0_0_MAX is used here as a pixel offset, so changing it moves
-        ' this image.
-        g_0_Bkf00.DrawImage(PicSt3_Fbs2_0_BKf00.Image, ch_Teki1_1_Px(ti1_1) + 7, ch_Teki1_1_Py(ti1_1) - 15 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1) + ch_Teki1_1_C_V1_Val0_0_0_MAX, 16, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        ' Py+4.
+        g_0_Bkf00.DrawImage(PicSt3_Fbs2_0_BKf00.Image, ch_Teki1_1_Px(ti1_1) + 7, ch_Teki1_1_Py(ti1_1) - 15 - 5 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 19, 16, 5 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         Dim g_0_Bkf01 As Graphics = Graphics.FromImage(CanvasWork)
         ' This works the same way with 6 per count, keeping the bottom fixed at Py-10.
         g_0_Bkf01.DrawImage(PicSt3_Fbs2_0_BKf01.Image, ch_Teki1_1_Px(ti1_1) - 4, ch_Teki1_1_Py(ti1_1) - 15 - 6 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 5, 38, 6 * ch_Teki1_1_BkfCnt1_1(ti1_1))

@@ -113,11 +113,8 @@ Partial Public Class Form1
                         End If
 
                         '［戦艦５］初期蟹。
-                        If i >= ch_Teki1_1_C_V1_Val0_0_0_MAX And i <= 22 Then
-                            ' The crab range starts at ch_Teki1_1_C_V1_Val0_0_0_MAX rather than a
-                            ' literal. It must be at least 19, or slots would also match an
-                            ' earlier range and be drawn twice. It must be at most 22, or no slot
-                            ' draws the crab. Drawing below goes back to front: Tg0_1, flames,
+                        If i >= 19 And i <= 22 Then
+                            ' Drawing below goes back to front: Tg0_1, flames,
                             ' Tg0_0, Tg0_3 and Tg0_4, Tg0_7, Bkf01 flames, Tg0_5, lower Tg0_6,
                             ' Tg0_2, upper Tg0_6, upper Tg0_5. Moving a block changes what covers
                             ' what.

@@ -72,7 +72,7 @@ Partial Public Class Form1
 								
 							End If
 						End If
-						If i >= 15 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+						If i >= 15 And i <= 19 Then
 							If m_Back_No = 2 Then
 								
 								' The last argument is an angle offset: 0, -90 or 90 depending on
@@ -181,43 +181,43 @@ Partial Public Class Form1
 								' half the 24-pixel width, at its fixed lower y. The copies turned
 								' -16 and +16 degrees, plus the straight one, fan out from that
 								' point.
-								Mtx4.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
+								Mtx4.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - 19 + 18))
 								G = System.Drawing.Graphics.FromImage(CanvasWork)
 								G.Transform = Mtx4
-								G.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								Dim Mtx1 As New System.Drawing.Drawing2D.Matrix
 								
 								Dim G1 As System.Drawing.Graphics
-								Mtx1.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
+								Mtx1.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - 19 + 18))
 								G1 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G1.Transform = Mtx1
-								G1.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G1.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' This is the straight copy of the flame, drawn with no transform.
-								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19, 50, 60)
 								
 								Dim Mtx3 As New System.Drawing.Drawing2D.Matrix
 								
 								Dim G3 As System.Drawing.Graphics
-								Mtx3.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
+								Mtx3.RotateAt(16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - 19 + 18))
 								G3 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G3.Transform = Mtx3
-								G3.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G3.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								Dim Mtx2 As New System.Drawing.Drawing2D.Matrix
 								
 								Dim G2 As System.Drawing.Graphics
-								Mtx2.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18))
+								Mtx2.RotateAt(-16, New Point(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13 + 12, ch_Teki1_1_Py(i) - 15 - 19 + 18))
 								G2 = System.Drawing.Graphics.FromImage(CanvasWork)
 								G2.Transform = Mtx2
-								G2.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								G2.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_0_Bkf01.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 13), ch_Teki1_1_Py(i) - 15 - 19 + 18 - (12) * ch_Teki1_1_BkfCnt1_1(i), 24, (12) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19, 50, 60)
 								
 								' The barrel image jitters upward by 0 to 11 pixels only while Py
 								' lies between 120 and Field_Height - 120. Outside that band it is drawn
@@ -252,23 +252,23 @@ Partial Public Class Form1
 								gw.DrawImage(PicSt2_Hou1_0_Bkf00.Image, ch_Teki1_1_Px(i) + 4, ch_Teki1_1_Py(i) - 15 + 14 - (5) * ch_Teki1_1_BkfCnt1_1(i), 22, (5) * ch_Teki1_1_BkfCnt1_1(i))
 								
 								' The two Hou1_3 parts sit 15 + 0.3 * Rt1_2 to each side of Px.
-								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) - 15 - 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19 - 113, 30, 120)
 								
-								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_3.Image, CInt(ch_Teki1_1_Px(i) + 15 + 0.3 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19 - 113, 30, 120)
 								
 								' The outer flames follow their bodies' spread of 30 + 0.6 * Rt1_2
 								' + 2.7 * Rt1_3, shifted 3 pixels in.
-								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - 19 - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i) + 10 - 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 19 - 32, 30, 120)
 								
-								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
+								gw.DrawImage(PicSt2_Hou1_2_Bkf00.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i) + 3), ch_Teki1_1_Py(i) - 15 - 19 - 32 + 30 - (7) * ch_Teki1_1_BkfCnt1_1(i), 24, (7) * ch_Teki1_1_BkfCnt1_1(i))
 								
-								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32, 30, 120)
+								gw.DrawImage(PicSt2_Hou1_2.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i) + 10 + 2.7 * ch_Teki1_1_Rt1_3(i)), ch_Teki1_1_Py(i) - 15 - 19 - 32, 30, 120)
 								
-								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19, 50, 60)
 								
-								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX, 50, 60)
+								gw.DrawImage(PicSt2_Hou1_0.Image, CInt(ch_Teki1_1_Px(i) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(i)), ch_Teki1_1_Py(i) - 15 - 19, 50, 60)
 								
 								If ch_Teki1_1_Py(i) >= 120 And ch_Teki1_1_Py(i) <= Field_Height - 120 Then
 									

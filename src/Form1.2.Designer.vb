@@ -37,7 +37,7 @@ Partial Class Form1
         Me.PicSt1_Fbs0_2_Val00.Location = New System.Drawing.Point(565, 54)
         Me.PicSt1_Fbs0_2_Val00.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt1_Fbs0_2_Val00.Name = "PicSt1_Fbs0_2_Val00"
-        Me.PicSt1_Fbs0_2_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt1_Fbs0_2_Val00.Size = New System.Drawing.Size(19, 15)
         Me.PicSt1_Fbs0_2_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt1_Fbs0_2_Val00.TabIndex = 81
         Me.PicSt1_Fbs0_2_Val00.TabStop = False
@@ -59,7 +59,7 @@ Partial Class Form1
         Me.PicSt1_Fbs0_1_Val01.Location = New System.Drawing.Point(612, 54)
         Me.PicSt1_Fbs0_1_Val01.Margin = New System.Windows.Forms.Padding(3, 2, 3, 2)
         Me.PicSt1_Fbs0_1_Val01.Name = "PicSt1_Fbs0_1_Val01"
-        Me.PicSt1_Fbs0_1_Val01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt1_Fbs0_1_Val01.Size = New System.Drawing.Size(19, 15)
         Me.PicSt1_Fbs0_1_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt1_Fbs0_1_Val01.TabIndex = 83
         Me.PicSt1_Fbs0_1_Val01.TabStop = False
@@ -247,7 +247,7 @@ Partial Class Form1
         '
         Me.PicZak2_1_Bkf01.Location = New System.Drawing.Point(1039, 54)
         Me.PicZak2_1_Bkf01.Name = "PicZak2_1_Bkf01"
-        Me.PicZak2_1_Bkf01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicZak2_1_Bkf01.Size = New System.Drawing.Size(19, 15)
         Me.PicZak2_1_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicZak2_1_Bkf01.TabIndex = 102
         Me.PicZak2_1_Bkf01.TabStop = False
@@ -347,7 +347,7 @@ Partial Class Form1
         '
         Me.PicSt2_Tg0_0.Location = New System.Drawing.Point(1, 74)
         Me.PicSt2_Tg0_0.Name = "PicSt2_Tg0_0"
-        Me.PicSt2_Tg0_0.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt2_Tg0_0.Size = New System.Drawing.Size(19, 14)
         Me.PicSt2_Tg0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Tg0_0.TabIndex = 112
         Me.PicSt2_Tg0_0.TabStop = False
@@ -387,7 +387,7 @@ Partial Class Form1
         '
         Me.PicSt2_Tg0_0_Bkf01.Location = New System.Drawing.Point(100, 74)
         Me.PicSt2_Tg0_0_Bkf01.Name = "PicSt2_Tg0_0_Bkf01"
-        Me.PicSt2_Tg0_0_Bkf01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt2_Tg0_0_Bkf01.Size = New System.Drawing.Size(19, 14)
         Me.PicSt2_Tg0_0_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Tg0_0_Bkf01.TabIndex = 116
         Me.PicSt2_Tg0_0_Bkf01.TabStop = False
@@ -597,7 +597,7 @@ Partial Class Form1
         '
         Me.PicSt2_Tg1_3_Val01.Location = New System.Drawing.Point(565, 74)
         Me.PicSt2_Tg1_3_Val01.Name = "PicSt2_Tg1_3_Val01"
-        Me.PicSt2_Tg1_3_Val01.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt2_Tg1_3_Val01.Size = New System.Drawing.Size(19, 14)
         Me.PicSt2_Tg1_3_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Tg1_3_Val01.TabIndex = 137
         Me.PicSt2_Tg1_3_Val01.TabStop = False
@@ -617,7 +617,7 @@ Partial Class Form1
         '
         Me.PicSt2_Hou1_0.Location = New System.Drawing.Point(612, 74)
         Me.PicSt2_Hou1_0.Name = "PicSt2_Hou1_0"
-        Me.PicSt2_Hou1_0.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt2_Hou1_0.Size = New System.Drawing.Size(19, 14)
         Me.PicSt2_Hou1_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Hou1_0.TabIndex = 139
         Me.PicSt2_Hou1_0.TabStop = False
@@ -807,7 +807,7 @@ Partial Class Form1
         '
         Me.PicSt2_Fbs1_6.Location = New System.Drawing.Point(1039, 75)
         Me.PicSt2_Fbs1_6.Name = "PicSt2_Fbs1_6"
-        Me.PicSt2_Fbs1_6.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicSt2_Fbs1_6.Size = New System.Drawing.Size(19, 13)
         Me.PicSt2_Fbs1_6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Fbs1_6.TabIndex = 158
         Me.PicSt2_Fbs1_6.TabStop = False
@@ -907,7 +907,7 @@ Partial Class Form1
         '
         Me.PicSt2_Fbs1_9_Val00.Location = New System.Drawing.Point(1, 94)
         Me.PicSt2_Fbs1_9_Val00.Name = "PicSt2_Fbs1_9_Val00"
-        Me.PicSt2_Fbs1_9_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicSt2_Fbs1_9_Val00.Size = New System.Drawing.Size(19, 13)
         Me.PicSt2_Fbs1_9_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Fbs1_9_Val00.TabIndex = 168
         Me.PicSt2_Fbs1_9_Val00.TabStop = False
@@ -947,7 +947,7 @@ Partial Class Form1
         '
         Me.PicSt2_Fbs1_1_Val02.Location = New System.Drawing.Point(100, 94)
         Me.PicSt2_Fbs1_1_Val02.Name = "PicSt2_Fbs1_1_Val02"
-        Me.PicSt2_Fbs1_1_Val02.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicSt2_Fbs1_1_Val02.Size = New System.Drawing.Size(19, 13)
         Me.PicSt2_Fbs1_1_Val02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt2_Fbs1_1_Val02.TabIndex = 172
         Me.PicSt2_Fbs1_1_Val02.TabStop = False
@@ -1157,7 +1157,7 @@ Partial Class Form1
         '
         Me.PicSt3_Fbs2_5_Val00.Location = New System.Drawing.Point(565, 94)
         Me.PicSt3_Fbs2_5_Val00.Name = "PicSt3_Fbs2_5_Val00"
-        Me.PicSt3_Fbs2_5_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicSt3_Fbs2_5_Val00.Size = New System.Drawing.Size(19, 13)
         Me.PicSt3_Fbs2_5_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Fbs2_5_Val00.TabIndex = 193
         Me.PicSt3_Fbs2_5_Val00.TabStop = False
@@ -1177,7 +1177,7 @@ Partial Class Form1
         '
         Me.PicSt3_Fbs2_8_Val00.Location = New System.Drawing.Point(612, 94)
         Me.PicSt3_Fbs2_8_Val00.Name = "PicSt3_Fbs2_8_Val00"
-        Me.PicSt3_Fbs2_8_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicSt3_Fbs2_8_Val00.Size = New System.Drawing.Size(19, 13)
         Me.PicSt3_Fbs2_8_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Fbs2_8_Val00.TabIndex = 195
         Me.PicSt3_Fbs2_8_Val00.TabStop = False

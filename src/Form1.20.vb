@@ -32,9 +32,7 @@ Partial Public Class Form1
                                          , ch_Teki1_1_Px(i) - 32, ch_Teki1_1_Py(i) - 42, 94, 114)
                             DisplayPtnKaitenHouObj0_0_0_St4(CanvasWork, i, -90)
                         End If
-                        ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX, not a fixed number. If
-                        ' it reaches 20 or more, those slots are also drawn by the later branches.
-                        If i >= 10 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If i >= 10 And i <= 19 Then
                             gw.DrawImage(PicBack3_0_0_R_Obj.Image _
                                          , ch_Teki1_1_Px(i) - 32, ch_Teki1_1_Py(i) - 42, 94, 114)
                             ' Slots 0 to 9 pass -90 and these pass +90 to the same routine; apart

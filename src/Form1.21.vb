@@ -211,8 +211,8 @@ Partial Public Class Form1
 
             If m_GameTime = 1400 Then PutTeki1_1p(18, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
-            ' The constant is 19, so this line fills slot 19 in sequence.
-            If m_GameTime = 1550 Then PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
+            ' This line fills slot 19 in sequence.
+            If m_GameTime = 1550 Then PutTeki1_1p(19, Field_Width / 2 + WG - 30 / 2, -300, 4, 4)
 
             If m_GameTime = 1750 Then PutTeki1_1p(20, Field_Width / 2 - 180 + WG - 30 / 2, -300, 4, 4)
             If m_GameTime = 1850 Then PutTeki1_1p(21, Field_Width / 2 + 180 + WG - 30 / 2, -300, 4, 4)
@@ -318,8 +318,8 @@ Partial Public Class Form1
                 PutTeki1_1p(23, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
             If m_GameTime = 1710 Then
-                ' Slot 19 is reached through the constant and is paired with slot 24 on the right.
-                PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
+                ' Slot 19 is paired with slot 24 on the right.
+                PutTeki1_1p(19, Field_Width / 2 + WG - 30 / 2 - 290, -300, 4, 4)
                 PutTeki1_1p(24, Field_Width / 2 + WG - 30 / 2 + 290, -300, 4, 4)
             End If
 

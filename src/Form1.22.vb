@@ -321,8 +321,8 @@ Partial Public Class Form1
 
             If m_GameTime = 1650 Then '3ループ目
                 PutTeki1_1p(9, CInt((Field_Width - 30) / 2 + WG - 160), -510, 5, 5)
-                ' MAX is 19, so this continues the 15, 16, 17, 18 run of the right-hand column.
-                PutTeki1_1p(ch_Teki1_1_C_V1_Val0_0_0_MAX, CInt((Field_Width - 30) / 2 + WG + 160), -510, 5, 5)
+                ' This continues the 15, 16, 17, 18 run of the right-hand column.
+                PutTeki1_1p(19, CInt((Field_Width - 30) / 2 + WG + 160), -510, 5, 5)
 
             End If
 

@@ -25,7 +25,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_V1_Val0_0_0_dx(Kazu0, Kazu1) = 9 : ch_Teki1_1_C_V1_Val0_0_0_dy(Kazu0, Kazu1) = 9
                     If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_V1_Val0_0_0_dr(Kazu0, Kazu1) = ch_Teki1_1_Mr1_1(Kazu0) * Math.PI / 180
                 End If
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
                     '画面重心●1
                     ch_Teki1_1_C_V1_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 50 * Math.Cos(Math.PI / 2)
                     ' Cos(PI / 2) is about 6E-17, so x stays at Px + 15 and y becomes Py - 10 + 31
@@ -198,10 +198,8 @@ Partial Public Class Form1
                     ch_Teki1_1_C_V1_Val0_0_0_cnt(Kazu0) = 0
                 End If
             End If
-            ' And binds tighter than Or, so this reads as (19 to 22) or 56. The lower bound is MAX
-            ' itself, so changing MAX also changes which parts fire here and in the matching block
-            ' in the spawn routine.
-            If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Or Kazu0 = 56 Then
+            ' And binds tighter than Or, so this reads as (19 to 22) or 56.
+            If Kazu0 >= 19 And Kazu0 <= 22 Or Kazu0 = 56 Then
                 For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
                     SetPtn2Teki1_1_C_V1_Val0_0_0(Kazu0, i)
                 Next

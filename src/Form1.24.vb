@@ -44,9 +44,7 @@ Partial Public Class Form1
                     End If
                 Next J
             Next I
-            ' This range starts at the J upper bound rather than a fixed number. If that bound is
-            ' above 22, the loop body never runs.
-            For I = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For I = 19 To 22
                 For J = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
                     If ch_Teki1_1_C_V1_Val0_0_0_active(I, J) = 1 Then
                         If ch_Teki1_1_C_V1_Val0_0_0_bonbon(I, J) = 0 Then

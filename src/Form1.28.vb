@@ -25,20 +25,15 @@ Partial Public Class Form1
                     'Scaleパラメータが、1 の場合のアニメーション
                     If m_Back_No = 1 Then
 
-                        ' Stage 1 turns only the columns from ch_Teki1_1_C_V1_Val0_0_0_MAX to 22,
-                        ' plus column 56. If that maximum is above 22, this block matches no
-                        ' column. A m_Back_No outside 1 to 4 leaves every angle fixed.
-                        If Jx >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Jx <= 22 Then
+                        ' Stage 1 turns only the columns from 19 to 22,
+                        ' plus column 56. A m_Back_No outside 1 to 4 leaves every angle fixed.
+                        If Jx >= 19 And Jx <= 22 Then
                             ' Each cell keeps its own frame counter in drt, and it only counts
                             ' while the stage and column group match. A change of m_Back_No does
                             ' not reset drt or dr, so a bullet keeps the angle and timer phase it
                             ' already had.
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            ' Rows from 20 up to ch_Teki1_1_C_V1_Val0_0_0_MAX fall in both this
-                            ' band and the band 20 to 39. Both adjustments apply to them in the
-                            ' same frame, and here the signs are opposite, so those rows cancel
-                            ' out and fly straight.
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 ' 0.005235987755982988 rad is 0.3 degrees per frame, so the 300
                                 ' turning frames add up to 90 degrees per cycle.
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.005235987755982988
@@ -58,7 +53,7 @@ Partial Public Class Form1
                         ' 720 degrees, two full loops per cycle.
                         If Jx = 56 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.041887902047863905
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -78,7 +73,7 @@ Partial Public Class Form1
                         ' the band 20 to 39 the other.
                         If Jx >= 0 And Jx <= 5 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 ' 0.008726646259971648 rad is 0.5 degrees per frame, which is 150
                                 ' degrees per cycle.
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.008726646259971648
@@ -94,7 +89,7 @@ Partial Public Class Form1
                         ' in both bands turn at twice the rate instead of cancelling.
                         If Jx = 7 Or Jx = 9 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 ' 0.020943951023931952 rad is 1.2 degrees per frame, a full 360
                                 ' degrees per cycle.
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
@@ -108,7 +103,7 @@ Partial Public Class Form1
 
                         If Jx = 8 Or Jx = 10 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -123,7 +118,7 @@ Partial Public Class Form1
                         ' whichever band the row is in.
                         If Jx = 12 Or Jx = 14 Or Jx = 26 Or Jx = 28 Or Jx = 30 Or Jx = 32 Or Jx = 34 Or Jx = 36 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -135,7 +130,7 @@ Partial Public Class Form1
 
                         If Jx = 13 Or Jx = 25 Or Jx = 27 Or Jx = 29 Or Jx = 31 Or Jx = 33 Or Jx = 35 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -145,13 +140,9 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        ' If ch_Teki1_1_C_V1_Val0_0_0_MAX is 20 or more, these columns also match
-                        ' later blocks such as 20 to 24 or the odd and even lists. Their timer
-                        ' then advances once per matching block each frame, and their turns add up
-                        ' or cancel.
-                        If Jx >= 15 And Jx <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If Jx >= 15 And Jx <= 19 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.041887902047863905
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -163,7 +154,7 @@ Partial Public Class Form1
 
                         If Jx >= 20 And Jx <= 24 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.041887902047863905
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -175,7 +166,7 @@ Partial Public Class Form1
 
                         If Jx >= 37 And Jx <= 40 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -186,13 +177,10 @@ Partial Public Class Form1
                         End If
 
                         ' Columns 41 to 44 split the rows into four bands: 0 to 9 and 20 to 29
-                        ' add, 10 up to the maximum and 30 to 39 subtract. The band from 10 to
-                        ' ch_Teki1_1_C_V1_Val0_0_0_MAX can overlap 20 to 29 and 30 to 39, and
-                        ' overlapping rows get both steps.
+                        ' add, 10 to 19 and 30 to 39 subtract.
                         If Jx >= 41 And Jx <= 44 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            ' This block uses fixed bands of ten rows instead of 0 to the maximum,
-                            ' so rows 10 to 19 are turned only through the band that starts at 10.
+                            ' Rows 10 to 19 are turned only through the band that starts at 10.
                             If Jy >= 0 And Jy <= 9 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
@@ -201,7 +189,7 @@ Partial Public Class Form1
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
-                            If Jy >= 10 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 10 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -212,7 +200,7 @@ Partial Public Class Form1
                         End If
 
                         ' Here the signs differ from columns 41 to 44: 0 to 9 and 30 to 39 add, 20
-                        ' to 29 and 10 up to the maximum subtract.
+                        ' to 29 and 10 to 19 subtract.
                         If Jx >= 45 And Jx <= 54 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
                             If Jy >= 0 And Jy <= 9 Then
@@ -223,7 +211,7 @@ Partial Public Class Form1
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
-                            If Jy >= 10 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 10 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -243,7 +231,7 @@ Partial Public Class Form1
                         ' 11.
                         If Jx >= 6 And Jx <= 8 Or Jx >= 9 And Jx <= 11 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.008726646259971648
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -255,7 +243,7 @@ Partial Public Class Form1
 
                         If Jx = 12 Or Jx = 14 Or Jx = 26 Or Jx = 28 Or Jx = 30 Or Jx = 32 Or Jx = 34 Or Jx = 36 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -267,7 +255,7 @@ Partial Public Class Form1
 
                         If Jx = 13 Or Jx = 25 Or Jx = 27 Or Jx = 29 Or Jx = 31 Or Jx = 33 Or Jx = 35 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -279,7 +267,7 @@ Partial Public Class Form1
 
                         If Jx >= 50 And Jx <= 54 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.008726646259971648
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -291,7 +279,7 @@ Partial Public Class Form1
 
                         If Jx = 56 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -322,7 +310,7 @@ Partial Public Class Form1
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 100 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.038397243543875255
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
-                            If Jy >= 10 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 10 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 100 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.038397243543875255
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -332,7 +320,7 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        If Jx >= 10 And Jx <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                        If Jx >= 10 And Jx <= 19 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
                             If Jy >= 0 And Jy <= 9 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 100 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.038397243543875255
@@ -342,7 +330,7 @@ Partial Public Class Form1
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 100 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.038397243543875255
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
-                            If Jy >= 10 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 10 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 100 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.038397243543875255
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -362,7 +350,7 @@ Partial Public Class Form1
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
-                            If Jy >= 10 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 10 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -376,7 +364,7 @@ Partial Public Class Form1
                         ' Column 52 does the reverse, so it mirrors its neighbours.
                         If Jx = 50 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.008726646259971648
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -388,7 +376,7 @@ Partial Public Class Form1
 
                         If Jx = 51 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.008726646259971648
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -400,7 +388,7 @@ Partial Public Class Form1
 
                         If Jx = 52 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) -= 0.008726646259971648
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If
@@ -412,7 +400,7 @@ Partial Public Class Form1
 
                         If Jx = 56 Then
                             ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) += 1
-                            If Jy >= 0 And Jy <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If Jy >= 0 And Jy <= 19 Then
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 1 And ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) <= 300 Then ch_Teki1_1_C_V2_Val0_0_0_dr(Jx, Jy) += 0.020943951023931952
                                 If ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) >= 301 Then ch_Teki1_1_C_V2_Val0_0_0_drt(Jx, Jy) = 0
                             End If

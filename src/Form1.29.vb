@@ -157,9 +157,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            ' This range starts at ch_Teki1_1_C_V1_Val0_0_0_MAX rather than a fixed group, so it
-            ' moves with that value. If the value is above 22, the loop body never runs.
-            For k1 = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For k1 = 19 To 22
                 For k2 = 0 To 39
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
@@ -412,9 +410,7 @@ Partial Public Class Form1
                 Next
             Next
 
-            ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX. If that value is below 15, this
-            ' loop draws nothing.
-            For k1 = 15 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            For k1 = 15 To 19
                 For k2 = 0 To 39
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
@@ -853,12 +849,11 @@ Partial Public Class Form1
 
         End If
 
-        ' Stage 4 starts with groups 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX, then fixed ranges from
+        ' Stage 4 starts with groups 0 to 19, then fixed ranges from
         ' group 20 onward.
         If m_Back_No = 4 Then
 
-            ' If ch_Teki1_1_C_V1_Val0_0_0_MAX is negative, this loop draws nothing.
-            For k1 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            For k1 = 0 To 19
                 For k2 = 0 To 39
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý

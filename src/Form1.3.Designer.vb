@@ -139,7 +139,7 @@ Partial Class Form1
         '
         Me.PicGameOver_J02.Location = New System.Drawing.Point(1039, 94)
         Me.PicGameOver_J02.Name = "PicGameOver_J02"
-        Me.PicGameOver_J02.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 13)
+        Me.PicGameOver_J02.Size = New System.Drawing.Size(19, 13)
         Me.PicGameOver_J02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicGameOver_J02.TabIndex = 214
         Me.PicGameOver_J02.TabStop = False
@@ -239,7 +239,7 @@ Partial Class Form1
         '
         Me.PicShot2_1_2.Location = New System.Drawing.Point(1, 113)
         Me.PicShot2_1_2.Name = "PicShot2_1_2"
-        Me.PicShot2_1_2.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicShot2_1_2.Size = New System.Drawing.Size(19, 15)
         Me.PicShot2_1_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot2_1_2.TabIndex = 224
         Me.PicShot2_1_2.TabStop = False
@@ -279,7 +279,7 @@ Partial Class Form1
         '
         Me.PicShot3_2_2.Location = New System.Drawing.Point(100, 113)
         Me.PicShot3_2_2.Name = "PicShot3_2_2"
-        Me.PicShot3_2_2.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicShot3_2_2.Size = New System.Drawing.Size(19, 15)
         Me.PicShot3_2_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot3_2_2.TabIndex = 228
         Me.PicShot3_2_2.TabStop = False
@@ -489,7 +489,7 @@ Partial Class Form1
         '
         Me.PicShot1_2_5.Location = New System.Drawing.Point(565, 113)
         Me.PicShot1_2_5.Name = "PicShot1_2_5"
-        Me.PicShot1_2_5.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicShot1_2_5.Size = New System.Drawing.Size(19, 15)
         Me.PicShot1_2_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot1_2_5.TabIndex = 249
         Me.PicShot1_2_5.TabStop = False
@@ -509,7 +509,7 @@ Partial Class Form1
         '
         Me.PicShot2_1_5.Location = New System.Drawing.Point(612, 113)
         Me.PicShot2_1_5.Name = "PicShot2_1_5"
-        Me.PicShot2_1_5.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicShot2_1_5.Size = New System.Drawing.Size(19, 15)
         Me.PicShot2_1_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot2_1_5.TabIndex = 251
         Me.PicShot2_1_5.TabStop = False
@@ -699,7 +699,7 @@ Partial Class Form1
         '
         Me.PicShot2_2_7.Location = New System.Drawing.Point(1039, 113)
         Me.PicShot2_2_7.Name = "PicShot2_2_7"
-        Me.PicShot2_2_7.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicShot2_2_7.Size = New System.Drawing.Size(19, 15)
         Me.PicShot2_2_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot2_2_7.TabIndex = 270
         Me.PicShot2_2_7.TabStop = False
@@ -799,7 +799,7 @@ Partial Class Form1
         '
         Me.PicShot2_1_8_Stf1_1_8.Location = New System.Drawing.Point(1, 134)
         Me.PicShot2_1_8_Stf1_1_8.Name = "PicShot2_1_8_Stf1_1_8"
-        Me.PicShot2_1_8_Stf1_1_8.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicShot2_1_8_Stf1_1_8.Size = New System.Drawing.Size(19, 14)
         Me.PicShot2_1_8_Stf1_1_8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot2_1_8_Stf1_1_8.TabIndex = 280
         Me.PicShot2_1_8_Stf1_1_8.TabStop = False
@@ -839,7 +839,7 @@ Partial Class Form1
         '
         Me.PicShot1_1_9.Location = New System.Drawing.Point(100, 134)
         Me.PicShot1_1_9.Name = "PicShot1_1_9"
-        Me.PicShot1_1_9.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicShot1_1_9.Size = New System.Drawing.Size(19, 14)
         Me.PicShot1_1_9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicShot1_1_9.TabIndex = 284
         Me.PicShot1_1_9.TabStop = False
@@ -1059,7 +1059,7 @@ Partial Class Form1
         '
         Me.PicSt3_Tg0_1.Location = New System.Drawing.Point(565, 134)
         Me.PicSt3_Tg0_1.Name = "PicSt3_Tg0_1"
-        Me.PicSt3_Tg0_1.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt3_Tg0_1.Size = New System.Drawing.Size(19, 14)
         Me.PicSt3_Tg0_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Tg0_1.TabIndex = 306
         Me.PicSt3_Tg0_1.TabStop = False
@@ -1079,7 +1079,7 @@ Partial Class Form1
         '
         Me.PicSt3_Tg0_3.Location = New System.Drawing.Point(612, 134)
         Me.PicSt3_Tg0_3.Name = "PicSt3_Tg0_3"
-        Me.PicSt3_Tg0_3.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt3_Tg0_3.Size = New System.Drawing.Size(19, 14)
         Me.PicSt3_Tg0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Tg0_3.TabIndex = 308
         Me.PicSt3_Tg0_3.TabStop = False

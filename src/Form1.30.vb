@@ -47,7 +47,7 @@ Partial Public Class Form1
         If ch_Teki1_1_C_V2_Val1_0_0_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
                 If Kazu0 >= 15 And Kazu0 <= 18 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Slots 0 to 19 form the left side and subtract the spread, while slots 20
                         ' to 39 add it. Left x = Px - 10 - 0.7 * Rt1_2 and right x = Px + 40 + 0.7
                         ' * Rt1_2, so with Px = 100 and Rt1_2 = 10 the pair starts at 83 and 147,
@@ -69,10 +69,8 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
 
-                ' The lower bound is the constant 19, so this group covers 19 to 22 and moves if
-                ' that constant changes.
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 40
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 34 + 90
                     End If
@@ -86,7 +84,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
                 If Kazu0 >= 23 And Kazu0 <= 29 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) + 40
                         ' The constants reduce to y = Py - 12 for every slot in this group.
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 27 - 130 + 160
@@ -103,7 +101,7 @@ Partial Public Class Form1
                 ' Group 56 is also placed by backgrounds 2 and 4, each with its own offsets and
                 ' speed.
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) + 40
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 27 - 130 + 160
                     End If
@@ -121,7 +119,7 @@ Partial Public Class Form1
             ' no position, speed or heading here.
             If m_Back_No = 2 Then
                 If Kazu0 >= 6 And Kazu0 <= 11 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 + 50
                     End If
@@ -136,7 +134,7 @@ Partial Public Class Form1
                 End If
 
                 If Kazu0 >= 37 And Kazu0 <= 40 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' For groups 37 to 40 the code also shifts x by 2.8 * Rt1_3, outward on
                         ' each side.
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.8 * ch_Teki1_1_Rt1_3(Kazu0) + 40
@@ -152,7 +150,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
                 If Kazu0 >= 41 And Kazu0 <= 44 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 + 60
                     End If
@@ -166,15 +164,14 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
                 If Kazu0 >= 48 And Kazu0 <= 54 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 20 - 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 10 - 2.7 * ch_Teki1_1_Rt1_3(Kazu0) + 15
-                        ' The constant 19 serves here as a plain offset: Py - 15 - 19 - 32 + 120 =
-                        ' Py + 54.
-                        ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 120
+                        ' Py - 15 - 19 - 32 + 120 = Py + 54.
+                        ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 32 + 120
                     End If
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 + 20 + 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 10 + 2.7 * ch_Teki1_1_Rt1_3(Kazu0) + 15
-                        ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 32 + 120
+                        ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 32 + 120
                     End If
 
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dx(Kazu0, Kazu1) = 16
@@ -183,7 +180,7 @@ Partial Public Class Form1
                 End If
 
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Here 15 * 2 adds 30, so left x = Px - 15 - 0.6 * Rt1_2 and right x = Px
                         ' + 45 + 0.6 * Rt1_2.
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 30 - 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 15 * 2
@@ -202,7 +199,7 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 If Kazu0 >= 9 And Kazu0 <= 11 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.2 * ch_Teki1_1_Rt1_3(Kazu0) + 10 + 12 + 13
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 39 - 41 + 56 + 29 + 64
                     End If
@@ -216,7 +213,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
                 If Kazu0 >= 50 And Kazu0 <= 54 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 22 + 60
                     End If
@@ -232,7 +229,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 4 Then
                 If Kazu0 >= 41 And Kazu0 <= 43 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 10 - 25 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 25
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 25 + 50
                     End If
@@ -246,7 +243,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = Math.PI / 2
                 End If
                 If Kazu0 = 53 Or Kazu0 = 54 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.4 * ch_Teki1_1_Rt1_2(Kazu0) + 35 - 19
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 85 + 92
                     End If
@@ -259,11 +256,11 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dy(Kazu0, Kazu1) = 16
                     ' The two headings add up to π (1.9199 + 1.2217 ≈ 3.1416), so the left and
                     ' right enemies mirror each other about the π/2 heading the other groups use.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.9198621771937625
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.9198621771937625
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.2217304763960306
                 End If
                 If Kazu0 = 55 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) + 50 - 27
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 52 + 100
                     End If
@@ -274,11 +271,11 @@ Partial Public Class Form1
 
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dx(Kazu0, Kazu1) = 16
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dy(Kazu0, Kazu1) = 16
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.9198621771937625
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.9198621771937625
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.2217304763960306
                 End If
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_C_V2_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 3.2 * ch_Teki1_1_Rt1_2(Kazu0) - 11.3 * ch_Teki1_1_Rt1_3(Kazu0) + 45 - 12
                         ch_Teki1_1_C_V2_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 35 - 65 - 46 - 48 + 200
                     End If
@@ -291,7 +288,7 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dy(Kazu0, Kazu1) = 16
                     ' This pair also adds up to π and mirrors about π/2, like the pair for groups
                     ' 53 to 55.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.8500490071139892
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.8500490071139892
                     If Kazu1 >= 20 And Kazu1 <= 39 Then ch_Teki1_1_C_V2_Val1_0_0_dr(Kazu0, Kazu1) = 1.2915436464758039
                 End If
 

@@ -38,10 +38,10 @@ Partial Public Class Form1
         ' starting angle.
         If (m_Back_No = 1) Then
             '1面区間
-            If (Kazu0 >= 15 And Kazu0 <= 18) Or (Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22) Or (Kazu0 >= 23 And Kazu0 <= 29) Or (Kazu0 = 56) Then
+            If (Kazu0 >= 15 And Kazu0 <= 18) Or (Kazu0 >= 19 And Kazu0 <= 22) Or (Kazu0 >= 23 And Kazu0 <= 29) Or (Kazu0 = 56) Then
                 ' Each call passes shot indices 0 to 19 of this group; slots 20 to 39 are not set
                 ' here.
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn2Teki1_1_C_V2_Val1_0_0(Kazu0, i)
                 Next i
                 ' Stage 1 wraps the counter at 73 and the other stages at 95. After this step the
@@ -55,7 +55,7 @@ Partial Public Class Form1
         If (m_Back_No = 2) Then
             '2面区間
             If (Kazu0 >= 6 And Kazu0 <= 11) Or (Kazu0 >= 37 And Kazu0 <= 44) Or (Kazu0 >= 48 And Kazu0 <= 54) Or (Kazu0 = 56) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn2Teki1_1_C_V2_Val1_0_0(Kazu0, i)
                 Next i
                 If (ch_Teki1_1_C_V2_Val1_0_0_cnt(Kazu0) >= 95) Then
@@ -67,7 +67,7 @@ Partial Public Class Form1
         If (m_Back_No = 3) Then
             '3面区間
             If (Kazu0 >= 9 And Kazu0 <= 11) Or (Kazu0 >= 50 And Kazu0 <= 54) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn2Teki1_1_C_V2_Val1_0_0(Kazu0, i)
                 Next i
                 If (ch_Teki1_1_C_V2_Val1_0_0_cnt(Kazu0) >= 95) Then
@@ -79,7 +79,7 @@ Partial Public Class Form1
         If (m_Back_No = 4) Then
             '4面区間
             If (Kazu0 >= 41 And Kazu0 <= 43) Or (Kazu0 >= 53 And Kazu0 <= 55) Or (Kazu0 = 56) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     Call SetPtn2Teki1_1_C_V2_Val1_0_0(Kazu0, i)
                 Next i
                 If (ch_Teki1_1_C_V2_Val1_0_0_cnt(Kazu0) >= 95) Then
@@ -109,10 +109,10 @@ Partial Public Class Form1
                 If (ch_Teki1_1_C_V2_Val1_0_0_active(m, i) = 1) Then
                     If (m_Back_No = 1) Then
                         '赤敵機
-                        If (m >= ch_Teki1_1_C_V1_Val0_0_0_MAX And m <= 22) Or (m >= 23 And m <= 29) Then
+                        If (m >= 19 And m <= 22) Or (m >= 23 And m <= 29) Then
                             '1面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 ' drt counts frames for each shot. At 1 to 300 the shot turns; at
                                 ' 301 drt drops to 0 and the shot does not turn that frame. One
                                 ' cycle is therefore 301 frames. Each index i falls in exactly one
@@ -143,7 +143,7 @@ Partial Public Class Form1
                         If (m = 56) Then
                             '1面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ' A factor of 3.6 is 1.8 degrees a frame, which is 540 degrees
                                     ' (one and a half turns) over 300 frames.
@@ -170,7 +170,7 @@ Partial Public Class Form1
                         If (m >= 6 And m <= 11) Then
                             '2面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -191,7 +191,7 @@ Partial Public Class Form1
                         If (m >= 37 And m <= 40) Then
                             '2面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -231,7 +231,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) = 0
                                 End If
                             End If
-                            If (i >= 10 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 10 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -272,7 +272,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) = 0
                                 End If
                             End If
-                            If (i >= 10 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 10 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) -= Math.PI / 360 * 4.8
                                 End If
@@ -294,7 +294,7 @@ Partial Public Class Form1
                         If (m = 56) Then
                             '2面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -317,7 +317,7 @@ Partial Public Class Form1
                         If (m >= 9 And m <= 11) Then
                             '3面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -354,7 +354,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) = 0
                                 End If
                             End If
-                            If (i >= 10 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 10 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) -= Math.PI / 360 * 4.8
                                 End If
@@ -378,7 +378,7 @@ Partial Public Class Form1
                         If (m >= 41 And m <= 43) Then
                             '4面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If
@@ -401,7 +401,7 @@ Partial Public Class Form1
                         If (m = 53 Or m = 54) Then
                             '4面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) -= Math.PI / 360 * 3.6
                                 End If
@@ -423,7 +423,7 @@ Partial Public Class Form1
                         If (m = 55) Then
                             '4面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ' A factor of 2.2 is 1.1 degrees a frame, 330 degrees over 300
                                     ' frames. Shots 0 to 19 lose angle and 20 to 39 gain it.
@@ -447,7 +447,7 @@ Partial Public Class Form1
                         If (m = 56) Then
                             '4面区間
                             ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) += 1
-                            If (i >= 0 And i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0 And i <= 19) Then
                                 If (ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) >= 1 And ch_Teki1_1_C_V2_Val1_0_0_drt(m, i) <= 300) Then
                                     ch_Teki1_1_C_V2_Val1_0_0_dr(m, i) += Math.PI / 360 * 3.6
                                 End If

@@ -67,10 +67,7 @@ Partial Public Class Form1
                     End If
                 Next
             Next
-            ' This range starts at the constant, so rows 19 to 22 are drawn. If the constant
-            ' changes, this block moves and can overlap or leave a gap with the blocks for rows 15
-            ' to 18 and 23 to 29.
-            For ch_idx = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For ch_idx = 19 To 22
                 For ch_jdx = 0 To 39
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)

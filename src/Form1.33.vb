@@ -15,11 +15,9 @@ Partial Public Class Form1
         If ch_Teki1_1_C_V2_Val2_0_0_active(Kazu0, Kazu1) = 0 Then
             'ｽﾃｰｼﾞ(1)
             If m_Back_No = 1 Then
-                ' The constant 19 serves here as the lowest stage-1 enemy index and, just below,
-                ' as the last left-hand slot. Changing ch_Teki1_1_C_V1_Val0_0_0_MAX moves both.
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
                     '------------------------------
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Reduces to Px - 45 - 1.2 * Rt1_2 on the left and Px + 75 + 1.2 * Rt1_2
                         ' on the right, both at Py + 36. With Px = 100 and Rt1_2 = 10 that gives
                         ' 43 and 187. Each unit of Rt1_2 pushes the pair 2.4 further apart.
@@ -265,8 +263,8 @@ Partial Public Class Form1
             ' Advances enemy Kazu0's counter by one per call and fires the pair whose count has
             ' come up. The counter is raised before the checks, so the first call sees 1. VB's And
             ' binds tighter than Or, so this condition reads (15–18) or (19–22).
-            If Kazu0 >= 15 And Kazu0 <= 18 Or Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            If Kazu0 >= 15 And Kazu0 <= 18 Or Kazu0 >= 19 And Kazu0 <= 22 Then
+                For i As Integer = 0 To 19
                     '------------------------------
                     SetPtn2Teki1_1_C_V2_Val2_0_0(Kazu0, i)
                     '------------------------------
@@ -287,7 +285,7 @@ Partial Public Class Form1
             ' Stage 2 covers both groups, 37–40 and 41–44, with one timing. Only the placement
             ' differs between them.
             If Kazu0 >= 37 And Kazu0 <= 44 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     '------------------------------
                     SetPtn2Teki1_1_C_V2_Val2_0_0(Kazu0, i)
                     '------------------------------
@@ -305,7 +303,7 @@ Partial Public Class Form1
         'ｽﾃｰｼﾞ(3)
         If m_Back_No = 3 Then
             If Kazu0 >= 50 And Kazu0 <= 54 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     '------------------------------
                     SetPtn2Teki1_1_C_V2_Val2_0_0(Kazu0, i)
                     '------------------------------
@@ -325,7 +323,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' Each And pair forms one range, as at stage 1: 41–43, 53–55, or 56.
             If Kazu0 >= 41 And Kazu0 <= 43 Or Kazu0 >= 53 And Kazu0 <= 55 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     '------------------------------
                     SetPtn2Teki1_1_C_V2_Val2_0_0(Kazu0, i)
                     '------------------------------

@@ -28,7 +28,7 @@ Partial Public Class Form1
                     ' outside the listed ranges, dr is never changed here and the enemy flies
                     ' straight.
                     If m_Back_No = 1 Then
-                        If I >= ch_Teki1_1_C_V1_Val0_0_0_MAX And I <= 22 Then
+                        If I >= 19 And I <= 22 Then
                             ' The counter goes up by one each frame before any test, so the first
                             ' turning frame sees 1. The heading turns on counts 1 to 300. At 301
                             ' that frame's turn is skipped and the counter drops to 0, so there
@@ -37,7 +37,7 @@ Partial Public Class Form1
                             ' Columns 0 to 19 and 20 to 39 turn in opposite directions, so the two
                             ' halves of a row curve as mirror images. Every column falls in one
                             ' range, so the counter reset always runs.
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ' 300 steps of this size add about 8.38 radians to the heading
                                     ' per cycle.
@@ -61,7 +61,7 @@ Partial Public Class Form1
                     If m_Back_No = 2 Then
                         If I >= 37 And I <= 40 Then
                             ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) += 1
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ' 300 steps of this size add about 13.61 radians per cycle.
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) += 0.04537856055185257
@@ -102,7 +102,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) = 0
                                 End If
                             End If
-                            If j >= 10 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 10 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) -= Math.PI / 180 * 2
                                 End If
@@ -140,7 +140,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) = 0
                                 End If
                             End If
-                            If j >= 10 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 10 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) -= Math.PI / 180 * 2
                                 End If
@@ -178,7 +178,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) = 0
                                 End If
                             End If
-                            If j >= 10 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 10 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) -= Math.PI / 180 * 2
                                 End If
@@ -216,7 +216,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) = 0
                                 End If
                             End If
-                            If j >= 10 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 10 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) -= Math.PI / 180 * 2
                                 End If
@@ -236,7 +236,7 @@ Partial Public Class Form1
 
                         If I = 53 Or I = 54 Then
                             ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) += 1
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) -= Math.PI / 180 * 2
                                 End If
@@ -259,7 +259,7 @@ Partial Public Class Form1
 
                         If I = 55 Then
                             ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) += 1
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ' 300 steps of this size add about 6.28 radians, close to one
                                     ' full turn per cycle.
@@ -281,7 +281,7 @@ Partial Public Class Form1
 
                         If I = 56 Then
                             ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) += 1
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 If ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) >= 1 And ch_Teki1_1_C_V2_Val2_0_0_drt(I, j) <= 300 Then
                                     ch_Teki1_1_C_V2_Val2_0_0_dr(I, j) += Math.PI / 180 * 2
                                 End If

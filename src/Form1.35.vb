@@ -10,7 +10,7 @@ Partial Public Class Form1
         ' Shot
         If m_Back_No = 1 Then
 
-            For Teki1_1_C_V2_i As Integer = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For Teki1_1_C_V2_i As Integer = 19 To 22
 
                 ' 40 slots per enemy: 0..19 are the left half and 20..39 the right half, matching
                 ' the split used in Put.
@@ -330,10 +330,10 @@ Partial Public Class Form1
         ' inside the array bounds.
         If ch_Teki1_1_C_V2_Val3_0_0_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
-                ' Stage 1 places shots only for enemies 19 to 22. Left slots run up to the shared
-                ' constant, and right slots run 20 to 39.
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                ' Stage 1 places shots only for enemies 19 to 22. Left slots run up to 19,
+                ' and right slots run 20 to 39.
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Stage 1: the left shot is at Px - 15 - 0.4*Rt1_2 and the right shot at
                         ' Px + 45 + 0.4*Rt1_2, mirrored about Px + 15. Example: Px = 100, Rt1_2 =
                         ' 10 gives 81 and 149. Both shots use y = Py - 20.
@@ -357,7 +357,7 @@ Partial Public Class Form1
             End If
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 44 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Stage 2: the left shot is at Px - 49 - 0.5*Rt1_2 - 2.8*Rt1_3 and the
                         ' right shot at Px + 79 plus the same terms, again mirrored about Px + 15.
                         ' Both shots use y = Py + 21.
@@ -381,7 +381,7 @@ Partial Public Class Form1
 
                 ' Stages 3 and 4 place shots only for enemy 56.
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Stage 3: the left shot is at Px - 35 and the right at Px + 65, each
                         ' pushed outward by the Rt terms and mirrored about Px + 15. Both shots
                         ' use y = Py - 23.
@@ -406,7 +406,7 @@ Partial Public Class Form1
 
             If m_Back_No = 4 Then
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Stage 4: the left shot is at Px - 75 - 3.2*Rt1_2 - 11.3*Rt1_3 and the
                         ' right at Px + 105 plus the same terms, mirrored about Px + 15. Both
                         ' shots use y = Py - 19.
@@ -421,7 +421,7 @@ Partial Public Class Form1
                         ch_Teki1_1_C_V2_Val3_0_0_dx(Kazu0, Kazu1) = 13
                         ch_Teki1_1_C_V2_Val3_0_0_dy(Kazu0, Kazu1) = 13
                     End If
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' 122 and 58 degrees are symmetric about 90 (180 - 122 = 58), so the two
                         ' halves splay out equally. The other stages send both halves at 90.
                         ch_Teki1_1_C_V2_Val3_0_0_dr(Kazu0, Kazu1) = 122 * (Math.PI / 180)
@@ -473,8 +473,8 @@ Partial Public Class Form1
         ch_Teki1_1_C_V2_Val3_0_0_cnt(Kazu0) += 1
 
         If m_Back_No = 1 Then
-            If (Kazu0 >= 15 And Kazu0 <= 18) Or (Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22) Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            If (Kazu0 >= 15 And Kazu0 <= 18) Or (Kazu0 >= 19 And Kazu0 <= 22) Then
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_C_V2_Val3_0_0(Kazu0, i)
                 Next i
                 ' Stage 1 cycle: the count goes 1..73, so the checks 5*i match at 5, 10, ... 70,
@@ -485,7 +485,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 >= 41 And Kazu0 <= 44 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_C_V2_Val3_0_0(Kazu0, i)
                 Next i
                 ' Stages 2 to 4 cycle: the count goes 1..95. Since 95 = 5*19, the last pair (i =
@@ -496,7 +496,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_C_V2_Val3_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_V2_Val3_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_C_V2_Val3_0_0_cnt(Kazu0) = 0
@@ -504,7 +504,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_C_V2_Val3_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_C_V2_Val3_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_C_V2_Val3_0_0_cnt(Kazu0) = 0

@@ -23,10 +23,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                     '---------------------------------------------------16,17,18,19,20,21,22
                     If m_Back_No = 1 Then
-                        ' The lower bound is the shared constant ch_Teki1_1_C_V1_Val0_0_0_MAX
-                        ' (19). It is also the last slot index in SetTeki1_1_CLR_V3_Val0_0_0 and
-                        ' the first row drawn for stage 1, so changing it moves all three.
-                        If i >= ch_Teki1_1_C_V1_Val0_0_0_MAX And i <= 22 Then
+                        If i >= 19 And i <= 22 Then
                             ' The counter is raised before the checks, so it runs 1 to 301. On
                             ' frames 1 to 300 the heading turns one degree each. Frame 301 skips
                             ' the turn and resets the counter, so one cycle is 301 frames with 300
@@ -223,7 +220,7 @@ Partial Public Class Form1
         '-----------------------------------------------------
         '-----------------------------------------------------15,16,17,18,19,20,21,22
         If m_Back_No = 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 For j = 0 To 39
                     If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_C_V2_Val3_0_0_bonbon(i, j) = 0 Then
@@ -445,7 +442,7 @@ Partial Public Class Form1
                 ' With the increment done first and the reset done after the loop, cnt runs 1 to
                 ' 73 here. Only i = 1 to 14 ever match 5 * i (cnt 5, 10, ... 70). i = 0 and i = 15
                 ' to 19 never fire, so each cycle puts out 14 shots per stream, one every 5 calls.
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_CLR_V3_Val0_0_0(Kazu0, i)
                 Next
                 ' The reset comes after the firing loop, so the call that reaches 73 still runs

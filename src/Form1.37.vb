@@ -155,10 +155,8 @@ Partial Public Class Form1
             ' Only enemies 37 to 40 and 56 fire this volley. Other enemy indices just advance
             ' their counter without ever being reset here.
             If (Kazu0 >= 37 And Kazu0 <= 40) Or Kazu0 = 56 Then
-                ' Each pass fires slots i, 20+i and 40+i, so ch_Teki1_1_C_V1_Val0_0_0_MAX must
-                ' stay at or below 19. PutTeki1_1_CLR_V3_Val0_0_1 reads active(Kazu0, Kazu1)
-                ' before any range check, so a larger value indexes past the 60 columns.
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                ' Each pass fires slots i, 20+i and 40+i.
+                For i = 0 To 19
                     SetPtn2Teki1_1_CLR_V3_Val0_0_1(Kazu0, i)
                 Next
                 ' This reset runs after the volley loop, so a volley matching cnt on this call
@@ -181,10 +179,7 @@ Partial Public Class Form1
                                 ' Angles are in radians and y grows downward, so PI/2 is straight
                                 ' down. With dx = dy = 14, each move then adds about 0 to x and 14
                                 ' to y. Angles below PI/2 give a positive cos and drift right.
-                                If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_CLR_V3_Val0_0_1_dr(i, j) = (System.Math.PI / 2)
-                                ' These checks must stay after the PI/2 line. When MAX reaches 20
-                                ' or more, they overwrite its angle for the second and third
-                                ' thirds of the slots.
+                                If j >= 0 And j <= 19 Then ch_Teki1_1_CLR_V3_Val0_0_1_dr(i, j) = (System.Math.PI / 2)
                                 If j >= 20 And j <= 39 Then ch_Teki1_1_CLR_V3_Val0_0_1_dr(i, j) = 1.43116998663535
                                 If j >= 40 And j <= 59 Then ch_Teki1_1_CLR_V3_Val0_0_1_dr(i, j) = 1.2915436464758039
                             End If
@@ -305,9 +300,8 @@ Partial Public Class Form1
                         ' PutTeki1_1_LRS_V3_Val0_0_1 adds the same terms from Px + 63, so the two
                         ' spawn points mirror each other around the enemy.
                         ch_Teki1_1_LRS_V3_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(Kazu0) - 3.7 * ch_Teki1_1_Rt1_3(Kazu0) - 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 32
-                        ' The offsets sum to Py + 18 - MAX. The spawn height therefore moves up as
-                        ' ch_Teki1_1_C_V1_Val0_0_0_MAX grows.
-                        ch_Teki1_1_LRS_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 100
+                        ' The offsets sum to Py - 1.
+                        ch_Teki1_1_LRS_V3_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 100
                     End If
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ch_Teki1_1_LRS_V3_Val0_0_0_dx(Kazu0, Kazu1) = 14
@@ -347,11 +341,11 @@ Partial Public Class Form1
             ' Only enemy 56 fires this volley. The counter of any other index still rises on every
             ' call.
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_LRS_V3_Val0_0_0(Kazu0, i)
                 Next
                 ' This reset runs after the volley loop, so a volley matching cnt on this call
-                ' still fires. Because 95 is a multiple of 5, i = 19 (if within MAX) fires just
+                ' still fires. Because 95 is a multiple of 5, i = 19 fires just
                 ' before the reset.
                 If ch_Teki1_1_LRS_V3_Val0_0_0_cnt(Kazu0) >= 95 Then ch_Teki1_1_LRS_V3_Val0_0_0_cnt(Kazu0) = 0
             End If
@@ -371,7 +365,7 @@ Partial Public Class Form1
                                 ' All three angles are above PI/2, so cos is negative and these
                                 ' bullets drift left as they fall. Later lines override this one
                                 ' for overlapping j, as in the CLR move.
-                                If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j) = 1.710422666954443
+                                If j >= 0 And j <= 19 Then ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j) = 1.710422666954443
                                 If j >= 20 And j <= 39 Then ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j) = 1.8500490071139892
                                 If j >= 40 And j <= 59 Then ch_Teki1_1_LRS_V3_Val0_0_0_dr(i, j) = 1.9896753472735356
                             End If
@@ -460,7 +454,7 @@ Partial Public Class Form1
                 If Kazu0 = 56 Then
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ch_Teki1_1_LRS_V3_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(Kazu0) + 3.7 * ch_Teki1_1_Rt1_3(Kazu0) + 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 80 - 32
-                        ch_Teki1_1_LRS_V3_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 100
+                        ch_Teki1_1_LRS_V3_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 100
                     End If
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
                         ch_Teki1_1_LRS_V3_Val0_0_1_dx(Kazu0, Kazu1) = 14

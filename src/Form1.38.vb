@@ -6,8 +6,7 @@ Partial Public Class Form1
 
     Public Sub SetPtn2Teki1_1_LRS_V3_Val0_0_1(Kazu0 As Integer, i As Integer)
         ' Bullet i fires when the counter reaches 5*i, so each group index gets its own tick, five
-        ' ticks apart. Slots i, 20+i and 40+i go out together as three bullets. Because 40+i must
-        ' stay within 0..59, ch_Teki1_1_C_V1_Val0_0_0_MAX must be 19 or less.
+        ' ticks apart. Slots i, 20+i and 40+i go out together as three bullets.
         If ch_Teki1_1_LRS_V3_Val0_0_1_cnt(Kazu0) = 5 * i Then
             PutTeki1_1_LRS_V3_Val0_0_1(Kazu0, i)
             PutTeki1_1_LRS_V3_Val0_0_1(Kazu0, 20 + i)
@@ -22,7 +21,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_LRS_V3_Val0_0_1(Kazu0, i)
                 Next i
                 ' The reset runs after the spawn loop, so a count of 95 still fires slot 19 (5*19
@@ -42,12 +41,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_LRS_V3_Val0_0_1_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
-                            If I >= 0 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If I >= 0 And I <= 19 Then
                                 ' Each group of 20 slots gets a fixed heading in radians: about
-                                ' 82°, 74° and 66°, 8° apart, which fans the volley out. When
-                                ' ch_Teki1_1_C_V1_Val0_0_0_MAX is above 19, the If blocks below
-                                ' overwrite the first one for the higher slots, so their order
-                                ' matters.
+                                ' 82°, 74° and 66°, 8° apart, which fans the volley out.
                                 ch_Teki1_1_LRS_V3_Val0_0_1_dr(K, I) = 1.43116998663535
                             End If
                             If I >= 20 And I <= 39 Then
@@ -163,8 +159,8 @@ Partial Public Class Form1
                         ' gives Px + 73. The pair sits 116 px apart, symmetric about Px + 15. Each
                         ' Rt1 term pushes the two spawn points further apart.
                         ch_Teki1_1_LRS_V3_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.5 * (ch_Teki1_1_Rt1_2(Kazu0)) - 3.7 * (ch_Teki1_1_Rt1_3(Kazu0)) - 4.9 * (ch_Teki1_1_Rt1_4(Kazu0)) + 22
-                        ' This works out to Py + 5 - ch_Teki1_1_C_V1_Val0_0_0_MAX.
-                        ch_Teki1_1_LRS_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 87
+                        ' This works out to Py - 14.
+                        ch_Teki1_1_LRS_V3_Val1_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 87
                     End If
 
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
@@ -207,7 +203,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_LRS_V3_Val1_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_LRS_V3_Val1_0_0_cnt(Kazu0) >= 95 Then
@@ -224,7 +220,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_LRS_V3_Val1_0_0_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
-                            If I >= 0 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If I >= 0 And I <= 19 Then
                                 ' This is the mirror of the fan to the left: about 130°, 138° and
                                 ' 146°, or 180° minus 50°, 42° and 34°. It sends bullets down and
                                 ' to the left.
@@ -316,7 +312,7 @@ Partial Public Class Form1
                         ' This is the right-hand spawn point, Px + 73 plus the Rt1 terms,
                         ' mirroring Px - 43 on the left.
                         ch_Teki1_1_LRS_V3_Val1_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.5 * (ch_Teki1_1_Rt1_2(Kazu0)) + 3.7 * (ch_Teki1_1_Rt1_3(Kazu0)) + 4.9 * (ch_Teki1_1_Rt1_4(Kazu0)) + 80 - 22
-                        ch_Teki1_1_LRS_V3_Val1_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 87
+                        ch_Teki1_1_LRS_V3_Val1_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 87
                     End If
 
                     If Kazu1 >= 0 And Kazu1 <= 59 Then
@@ -353,7 +349,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_LRS_V3_Val1_0_1(Kazu0, i)
                 Next i
                 If ch_Teki1_1_LRS_V3_Val1_0_1_cnt(Kazu0) >= 95 Then
@@ -370,7 +366,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_LRS_V3_Val1_0_1_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
-                            If I >= 0 And I <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If I >= 0 And I <= 19 Then
                                 ' This fan goes down and to the right: about 50°, 42° and 34°, 8°
                                 ' apart. Each angle is 180° minus its left-hand counterpart.
                                 ch_Teki1_1_LRS_V3_Val1_0_1_dr(K, I) = 0.8726646259971648

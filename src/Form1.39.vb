@@ -26,7 +26,7 @@ Partial Public Class Form1
         ch_Teki1_1_CLR_V4_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_CLR_V4_Val0_0_0(Kazu0, i)
                 Next i
                 If ch_Teki1_1_CLR_V4_Val0_0_0_cnt(Kazu0) < 73 Then
@@ -45,12 +45,10 @@ Partial Public Class Form1
                 If ch_Teki1_1_CLR_V4_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
                         If i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 ' For object 56 on stage 1 the angle is reassigned on every call
                                 ' from the slot's lane, so the angle Put stores is replaced on the
-                                ' first move. These checks run in order, so if
-                                ' ch_Teki1_1_C_V1_Val0_0_0_MAX is 20 or more, the later ranges win
-                                ' for the overlapping slots.
+                                ' first move.
                                 ch_Teki1_1_CLR_V4_Val0_0_0_dr(i, j) = 0.5 * PI
                             End If
                             If j >= 20 And j <= 39 Then
@@ -210,7 +208,7 @@ Partial Public Class Form1
         ch_Teki1_1_CLR_V4_Val0_0_1_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_CLR_V4_Val0_0_1(Kazu0, i)
                 Next i
                 If ch_Teki1_1_CLR_V4_Val0_0_1_cnt(Kazu0) < 73 Then
@@ -229,7 +227,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_CLR_V4_Val0_0_1_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
                         If i = 56 Then
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If j >= 0 And j <= 19 Then
                                 ch_Teki1_1_CLR_V4_Val0_0_1_dr(i, j) = 0.5 * PI
                             End If
                             If j >= 20 And j <= 39 Then
@@ -321,9 +319,9 @@ Partial Public Class Form1
     Sub PutTeki1_1_A_V5_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
         If ch_Teki1_1_A_V5_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
-                ' On stage 1 this group serves objects from ch_Teki1_1_C_V1_Val0_0_0_MAX to 22,
+                ' On stage 1 this group serves objects from 19 to 22,
                 ' the same bounds SetTeki1_1_A_V5_Val0_0_0 uses.
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
                     If Kazu1 >= 0 And Kazu1 <= 99 Then
                         ' The x offsets sum to -15 - 1.2 * Rt1_2 - 9.8 * Rt1_3. The cosine term is
                         ' not scaled, so it moves x by at most 1. In y the constants sum to 231,
@@ -438,8 +436,8 @@ Partial Public Class Form1
     Sub SetTeki1_1_A_V5_Val0_0_0(ByVal Kazu0 As Integer)
         ch_Teki1_1_A_V5_Val0_0_0_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
-            If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            If Kazu0 >= 19 And Kazu0 <= 22 Then
+                For i = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_0(Kazu0, i)
                 Next i
                 '+5の20を3にする
@@ -450,10 +448,10 @@ Partial Public Class Form1
             End If
         End If
         ' Stages 2 to 4 use a 95-call cycle instead of 73. Steps can then reach a count of 95,
-        ' which allows i up to 19 if ch_Teki1_1_C_V1_Val0_0_0_MAX reaches it.
+        ' which allows i up to 19.
         If m_Back_No = 2 Then
             If (Kazu0 >= 41 And Kazu0 <= 44) Or Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_0(Kazu0, i)
                 Next i
                 '+5の20を3にする
@@ -465,7 +463,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             If Kazu0 >= 50 And Kazu0 <= 54 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_0(Kazu0, i)
                 Next i
                 '+5の20を3にする
@@ -477,7 +475,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If (Kazu0 >= 41 And Kazu0 <= 43) Or Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_0(Kazu0, i)
                 Next i
                 '+5の20を3にする

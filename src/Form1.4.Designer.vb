@@ -18,7 +18,7 @@ Partial Class Form1
         '
         Me.PicSt3_Tg1_7.Location = New System.Drawing.Point(1039, 134)
         Me.PicSt3_Tg1_7.Name = "PicSt3_Tg1_7"
-        Me.PicSt3_Tg1_7.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt3_Tg1_7.Size = New System.Drawing.Size(19, 14)
         Me.PicSt3_Tg1_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt3_Tg1_7.TabIndex = 327
         Me.PicSt3_Tg1_7.TabStop = False
@@ -118,7 +118,7 @@ Partial Class Form1
         '
         Me.PicBack3_0_0_R_Bou.Location = New System.Drawing.Point(1, 154)
         Me.PicBack3_0_0_R_Bou.Name = "PicBack3_0_0_R_Bou"
-        Me.PicBack3_0_0_R_Bou.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicBack3_0_0_R_Bou.Size = New System.Drawing.Size(19, 14)
         Me.PicBack3_0_0_R_Bou.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicBack3_0_0_R_Bou.TabIndex = 337
         Me.PicBack3_0_0_R_Bou.TabStop = False
@@ -158,7 +158,7 @@ Partial Class Form1
         '
         Me.PicSt4_Zak1_Bkf00.Location = New System.Drawing.Point(100, 154)
         Me.PicSt4_Zak1_Bkf00.Name = "PicSt4_Zak1_Bkf00"
-        Me.PicSt4_Zak1_Bkf00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt4_Zak1_Bkf00.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Zak1_Bkf00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Zak1_Bkf00.TabIndex = 341
         Me.PicSt4_Zak1_Bkf00.TabStop = False
@@ -368,7 +368,7 @@ Partial Class Form1
         '
         Me.PicSt4_Tg1_0.Location = New System.Drawing.Point(565, 154)
         Me.PicSt4_Tg1_0.Name = "PicSt4_Tg1_0"
-        Me.PicSt4_Tg1_0.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt4_Tg1_0.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Tg1_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Tg1_0.TabIndex = 362
         Me.PicSt4_Tg1_0.TabStop = False
@@ -388,7 +388,7 @@ Partial Class Form1
         '
         Me.PicSt4_Tg1_2.Location = New System.Drawing.Point(612, 154)
         Me.PicSt4_Tg1_2.Name = "PicSt4_Tg1_2"
-        Me.PicSt4_Tg1_2.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt4_Tg1_2.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Tg1_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Tg1_2.TabIndex = 364
         Me.PicSt4_Tg1_2.TabStop = False
@@ -578,7 +578,7 @@ Partial Class Form1
         '
         Me.PicSt4_Tg1_2_Val00.Location = New System.Drawing.Point(1039, 154)
         Me.PicSt4_Tg1_2_Val00.Name = "PicSt4_Tg1_2_Val00"
-        Me.PicSt4_Tg1_2_Val00.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 14)
+        Me.PicSt4_Tg1_2_Val00.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Tg1_2_Val00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Tg1_2_Val00.TabIndex = 383
         Me.PicSt4_Tg1_2_Val00.TabStop = False
@@ -678,7 +678,7 @@ Partial Class Form1
         '
         Me.PicSt4_Fbs3_4.Location = New System.Drawing.Point(1, 174)
         Me.PicSt4_Fbs3_4.Name = "PicSt4_Fbs3_4"
-        Me.PicSt4_Fbs3_4.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt4_Fbs3_4.Size = New System.Drawing.Size(19, 15)
         Me.PicSt4_Fbs3_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Fbs3_4.TabIndex = 393
         Me.PicSt4_Fbs3_4.TabStop = False
@@ -698,7 +698,7 @@ Partial Class Form1
         '
         Me.PicSt4_Fbs3_6.Location = New System.Drawing.Point(52, 174)
         Me.PicSt4_Fbs3_6.Name = "PicSt4_Fbs3_6"
-        Me.PicSt4_Fbs3_6.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt4_Fbs3_6.Size = New System.Drawing.Size(19, 15)
         Me.PicSt4_Fbs3_6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Fbs3_6.TabIndex = 395
         Me.PicSt4_Fbs3_6.TabStop = False
@@ -718,7 +718,7 @@ Partial Class Form1
         '
         Me.PicSt4_Fbs3_8.Location = New System.Drawing.Point(100, 174)
         Me.PicSt4_Fbs3_8.Name = "PicSt4_Fbs3_8"
-        Me.PicSt4_Fbs3_8.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt4_Fbs3_8.Size = New System.Drawing.Size(19, 15)
         Me.PicSt4_Fbs3_8.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Fbs3_8.TabIndex = 397
         Me.PicSt4_Fbs3_8.TabStop = False
@@ -928,7 +928,7 @@ Partial Class Form1
         '
         Me.PicSt4_Hou0_3.Location = New System.Drawing.Point(565, 174)
         Me.PicSt4_Hou0_3.Name = "PicSt4_Hou0_3"
-        Me.PicSt4_Hou0_3.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt4_Hou0_3.Size = New System.Drawing.Size(19, 15)
         Me.PicSt4_Hou0_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Hou0_3.TabIndex = 418
         Me.PicSt4_Hou0_3.TabStop = False
@@ -948,7 +948,7 @@ Partial Class Form1
         '
         Me.PicSt4_Hou0_5.Location = New System.Drawing.Point(612, 174)
         Me.PicSt4_Hou0_5.Name = "PicSt4_Hou0_5"
-        Me.PicSt4_Hou0_5.Size = New System.Drawing.Size(ch_Teki1_1_C_V1_Val0_0_0_MAX, 15)
+        Me.PicSt4_Hou0_5.Size = New System.Drawing.Size(19, 15)
         Me.PicSt4_Hou0_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PicSt4_Hou0_5.TabIndex = 420
         Me.PicSt4_Hou0_5.TabStop = False

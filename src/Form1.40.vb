@@ -11,7 +11,7 @@ Partial Public Class Form1
                 If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 4 Then
                         'ellipse
-                        If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI / 2.0 + (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
+                        If j >= 0 And j <= 19 Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI / 2.0 + (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
                         ' Bands of 20 slots keep a fixed spread around straight down (90, 100, 80,
                         ' 110 and 70 degrees), each turned by 3 * Rt1_5 degrees. Rt1_5 is read
                         ' every frame, so all live bullets of emitter i swing together. Later
@@ -29,7 +29,7 @@ Partial Public Class Form1
                             ' so y falls each frame, with a spread of 6 and 12 degrees either
                             ' side. These angles ignore Rt1_5. Other emitters keep their spawn
                             ' angle in stage 3.
-                            If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI * 1.5
+                            If j >= 0 And j <= 19 Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI * 1.5
                             If j >= 20 And j <= 39 Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI * 276.0 / 180.0
                             If j >= 40 And j <= 59 Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI * 264.0 / 180.0
                             If j >= 60 And j <= 79 Then ch_Teki1_1_A_V5_Val0_0_0_dr(i, j) = Math.PI * 282.0 / 180.0
@@ -75,7 +75,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub DrawTeki1_1_A_V5_Val0_0_0(ByVal CanvasWork As Bitmap)
         If m_Back_No = 1 Then
-            For i As Integer = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i As Integer = 19 To 22
                 For j As Integer = 0 To 99
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
@@ -224,7 +224,7 @@ Partial Public Class Form1
         ' any range test below.
         If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Then
                     If Kazu1 >= 0 And Kazu1 <= 99 Then
                         ' The constants sum to +45 and the two Rt1_3 terms to 9.8 * Rt1_3. The
                         ' cosine term is unscaled, so it moves x by at most 1.
@@ -326,8 +326,8 @@ Partial Public Class Form1
     Public Sub SetTeki1_1_A_V5_Val0_0_1(ByVal Kazu0 As Integer)
         ch_Teki1_1_A_V5_Val0_0_1_cnt(Kazu0) += 1
         If m_Back_No = 1 Then
-            If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+            If Kazu0 >= 19 And Kazu0 <= 22 Then
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_1(Kazu0, i)
                 Next
                 ' cnt is raised before the spawn checks and cleared only after them, so the checks
@@ -339,7 +339,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' And binds tighter than Or, so this reads as (41 to 44) Or 56.
             If Kazu0 >= 41 And Kazu0 <= 44 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_1(Kazu0, i)
                 Next
                 ' This is the same cycle as stage 1 but 95 calls long, so fans up to i = 19 (cnt
@@ -349,7 +349,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If Kazu0 >= 41 And Kazu0 <= 43 Or Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i As Integer = 0 To 19
                     SetPtn2Teki1_1_A_V5_Val0_0_1(Kazu0, i)
                 Next
                 If ch_Teki1_1_A_V5_Val0_0_1_cnt(Kazu0) >= 95 Then ch_Teki1_1_A_V5_Val0_0_1_cnt(Kazu0) = 0
@@ -366,7 +366,7 @@ Partial Public Class Form1
             For j As Integer = 0 To 99
                 If ch_Teki1_1_A_V5_Val0_0_1_active(i, j) = 1 Then
                     'ellipse
-                    If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI / 2.0 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
+                    If j >= 0 And j <= 19 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI / 2.0 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
                     If j >= 20 And j <= 39 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI / 1.8 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
                     If j >= 40 And j <= 59 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI / 2.25 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0
                     If j >= 60 And j <= 79 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI * 110.0 / 180.0 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0

@@ -18,14 +18,14 @@ Partial Public Class Form1
 #Region "メソッド定義"
     ''' <summary>
     ''' Draws shots from the A_V5 arrays that have active = 1 and bonbon = 0, with one sprite per
-    ''' stage. Stage 1 uses rows 19 to 22 (MAX to MAX + 3), stage 2 uses rows 41 to 44 and 56, and
+    ''' stage. Stage 1 uses rows 19 to 22, stage 2 uses rows 41 to 44 and 56, and
     ''' stage 4 uses rows 41 to 43 and 56. Only slots 0 to 99 are read.
     ''' </summary>
     Public Sub DrawTeki1_1_A_V5_Val0_0_1(ByVal CanvasWork As Bitmap)
         ' 敵弾のタイプ0 のサブルーチン
         If m_Back_No = 1 Then
             ' 敵A_弾5_1_画像を表示する
-            For Kazu0 As Integer = ch_Teki1_1_C_V1_Val0_0_0_MAX To ch_Teki1_1_C_V1_Val0_0_0_MAX + 3
+            For Kazu0 As Integer = 19 To 19 + 3
                 For Kazu1 As Integer = 0 To 99
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
@@ -151,12 +151,12 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Resets every entry shot in rows 0 to 64 (MAX + 45), shots 0 to 107, and every row counter.
+    ''' Resets every entry shot in rows 0 to 64, shots 0 to 107, and every row counter.
     ''' The arrays must already be at least that size, since nothing here resizes them.
     ''' </summary>
     Public Sub InitTeki1_1_V18_108_En_Val0_0_0()
         ' 敵エントリー_1のタイプ0 の初期化
-        For Kazu0 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX + 45
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 107
                 ' Inactive shots are parked at x = Field_Width + 2550, y = (Field_Height - 10) / 2, the same spot
                 ' Move uses when it clears a shot.
@@ -364,7 +364,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_V18_108_En_Val0_0_0()
         ' 敵エントリー_1のタイプ0 を移動する
-        For Kazu0 As Integer = 9 To ch_Teki1_1_C_V1_Val0_0_0_MAX + 45
+        For Kazu0 As Integer = 9 To 19 + 45
             For Kazu1 As Integer = 0 To 107
                 If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ' エントリー移動

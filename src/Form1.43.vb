@@ -197,7 +197,7 @@ Partial Public Class Form1
             If m_Back_No = 1 Then
                 'マップ１
                 '段幕１
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Or Kazu0 = 56 Then
+                If Kazu0 >= 19 And Kazu0 <= 22 Or Kazu0 = 56 Then
                     '出現位置
                     ch_Teki1_1_V36_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10 - 68
                     ch_Teki1_1_V36_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 - 16

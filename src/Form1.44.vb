@@ -19,7 +19,7 @@ Partial Public Class Form1
             If m_Back_No = 1 Then
                 ' VB's And binds tighter than Or, so this reads as (19 <= Kazu0 <= 22) Or Kazu0 =
                 ' 56. Both parts give x = Px + 78 and y = Py - 6.
-                If Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22 Or Kazu0 = 56 Then                   'ビル小、アンテナ
+                If Kazu0 >= 19 And Kazu0 <= 22 Or Kazu0 = 56 Then                   'ビル小、アンテナ
                     ch_Teki1_1_V36_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10.0 + 68.0
                     ch_Teki1_1_V36_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10.0 - 16.0
                     If Kazu1 >= 0 And Kazu1 <= 35 Then                                                          '14

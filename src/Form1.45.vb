@@ -33,7 +33,7 @@ Partial Public Class Form1
             Dim h As Integer
 
             If m_Back_No = 1 Then
-                If m >= ch_Teki1_1_C_V1_Val0_0_0_MAX And m <= 22 Then img = PicSt1_Tg0_3_Val00.Image : w = 22 : h = 40
+                If m >= 19 And m <= 22 Then img = PicSt1_Tg0_3_Val00.Image : w = 22 : h = 40
                 If m >= 23 And m <= 29 Then img = PicZak1_1_Val01.Image : w = 16 : h = 34
                 If m = 56 Then img = PicSt1_Fbs0_3_Val00.Image : w = 24 : h = 46
             End If
@@ -107,9 +107,7 @@ Partial Public Class Form1
 
             Dim m As Integer
 
-            ' The first row comes from ch_Teki1_1_C_V1_Val0_0_0_MAX, which is 19, so this loop
-            ' covers rows 19 to 22. Changing that constant moves the start of this block.
-            For m = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For m = 19 To 22
 
                 Dim i As Integer
 

@@ -31,7 +31,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Each pair is mirrored about Px + 15, and the Rt1 terms push both shots
 						' outward by the same amount. For stage 1: left = Px + 15 - 200 - k, right
 						' (the other branch) = Px - 85 + 100 + k + 200 = Px + 15 + 200 + k.
@@ -42,9 +42,7 @@ Partial Public Class Form1
 					
 					'弾の座標設定
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
-						' Slots 20 to 39 are the right-hand partners of slots 0 to 19. The
-						' hard-coded 20 and 39 only split the 40 slots cleanly while the maximum
-						' constant is 19.
+						' Slots 20 to 39 are the right-hand partners of slots 0 to 19.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + ( 0.9 * ch_Teki1_1_Rt1_2(Kazu0)) + ( 3.1 * ch_Teki1_1_Rt1_3(Kazu0)) + ( 4 * ch_Teki1_1_Rt1_4(Kazu0)) + ( 2 * ch_Teki1_1_Rt1_5(Kazu0)) + 200
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 27 - 13 - 27 - 27 + 40
 					End If
@@ -77,7 +75,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - ( 0.5 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 2.8 * ch_Teki1_1_Rt1_3(Kazu0)) - ( 3.3 * ch_Teki1_1_Rt1_4(Kazu0))
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 49 + 68 + 35
 					End If
@@ -107,18 +105,18 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - ( 2.5 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 3.7 * ch_Teki1_1_Rt1_3(Kazu0)) - ( 4.9 * ch_Teki1_1_Rt1_4(Kazu0))
 						' The fixed constant in this y sum makes the shot height depend on its
 						' value: with 19 it gives Py - 66, and changing the constant moves these
 						' shots.
-						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
 					End If
 					
 					'弾の座標設定
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + ( 2.5 * ch_Teki1_1_Rt1_2(Kazu0)) + ( 3.7 * ch_Teki1_1_Rt1_3(Kazu0)) + ( 4.9 * ch_Teki1_1_Rt1_4(Kazu0)) + 80
-						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
 					End If
 					
 					'弾のサイズ設定
@@ -144,7 +142,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' This stage uses five Rt1 terms. The same weighted sum k must be used on
 						' both sides, or the pair stops being symmetric about Px + 15.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - ( 0.3 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 0.8 * ch_Teki1_1_Rt1_3(Kazu0)) - ( 3.1 * ch_Teki1_1_Rt1_4(Kazu0)) - ( 2.8 * ch_Teki1_1_Rt1_5(Kazu0)) - ( 2.6 * ch_Teki1_1_Rt1_6(Kazu0))
@@ -178,7 +176,7 @@ Partial Public Class Form1
 				If Kazu0 >= 26 And Kazu0 <= 28 Then
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - ( 1.2 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 2.9 * ch_Teki1_1_Rt1_3(Kazu0)) - ( 2.1 * ch_Teki1_1_Rt1_4(Kazu0))
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 17 - 20 + 14 + 20
 					End If
@@ -207,7 +205,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' The battleship shots use no Rt1 terms, so they always sit 26 either side
 						' of Px + 15, at height Py + 9.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 - 26
@@ -239,7 +237,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Same mirroring about Px + 15 applies: left Px - 135 - k, right Px + 165
 						' + k, both at Py - 41.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - ( 1.2 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 4.5 * ch_Teki1_1_Rt1_3(Kazu0)) - ( 2.1 * ch_Teki1_1_Rt1_4(Kazu0))
@@ -270,7 +268,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' Only the first Rt1 term widens this pair: left Px - 55 - k, right Px +
 						' 85 + k.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - ( 0.4 * ch_Teki1_1_Rt1_2(Kazu0))
@@ -302,7 +300,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - ( 0.7 * ch_Teki1_1_Rt1_2(Kazu0))
 						ch_Teki1_1_YW_V2_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 52 + 50 - 24
 					End If
@@ -331,7 +329,7 @@ Partial Public Class Form1
 					
 					
 					'弾の座標設定
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' The outer gap is Px - 75 - k on the left and Px + 105 + k on the right,
 						' at height Py - 94.
 						ch_Teki1_1_YW_V2_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - ( 3.2 * ch_Teki1_1_Rt1_2(Kazu0)) - ( 11.3 * ch_Teki1_1_Rt1_3(Kazu0))
@@ -427,7 +425,7 @@ Partial Public Class Form1
 			If Kazu0 = 56 Then
 				
 				'弾移動
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				
@@ -446,7 +444,7 @@ Partial Public Class Form1
 			If (Kazu0 >= 41 And Kazu0 <= 44) Or Kazu0 = 56 Then
 				
 				'弾移動
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				
@@ -463,7 +461,7 @@ Partial Public Class Form1
 			If Kazu0 = 56 Then
 				
 				'弾移動
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				
@@ -480,7 +478,7 @@ Partial Public Class Form1
 			If (Kazu0 >= 26 And Kazu0 <= 28) Or (Kazu0 >= 29 And Kazu0 <= 40) Or (Kazu0 >= 41 And Kazu0 <= 43) Or (Kazu0 >= 53 And Kazu0 <= 55) Or Kazu0 = 56 Then
 				
 				'弾移動
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_0(Kazu0, i)
 				Next 
 				

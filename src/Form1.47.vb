@@ -27,11 +27,9 @@ Partial Public Class Form1
                             ' 4-13 turn quickly, 14-300 turn slowly, and frame 301 turns nothing
                             ' and wraps drt to 0.
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            ' Columns 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX turn one way and columns
-                            ' 20 to 39 turn the other. The second range starts at a literal 20, so
-                            ' changing MAX without it makes the halves overlap or leaves columns
-                            ' that never turn.
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            ' Columns 0 to 19 turn one way and columns
+                            ' 20 to 39 turn the other.
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = Math.PI
                                 End If
@@ -73,7 +71,7 @@ Partial Public Class Form1
                     If m_Back_No = 2 Then
                         If c >= 41 And c <= 44 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = Math.PI
                                 End If
@@ -106,7 +104,7 @@ Partial Public Class Form1
                         ' stage advances drt twice per frame.
                         If c = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = Math.PI
                                 End If
@@ -140,7 +138,7 @@ Partial Public Class Form1
                     If m_Back_No = 3 Then
                         If c = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = Math.PI
                                 End If
@@ -174,7 +172,7 @@ Partial Public Class Form1
                     If m_Back_No = 4 Then
                         If c >= 26 And c <= 28 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ' The two start values in this block sum to 3 * PI, as the PI
                                     ' + 0 pair does up to a full turn, so the halves still mirror
@@ -211,7 +209,7 @@ Partial Public Class Form1
                         ' disjoint, or a row would advance drt twice in one frame.
                         If c >= 29 And c <= 40 Or c >= 41 And c <= 43 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = 3.3161255787892263
                                 End If
@@ -245,7 +243,7 @@ Partial Public Class Form1
                         End If
                         If c >= 53 And c <= 55 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ' The start values here again sum to 3 * PI. The fast phase
                                     ' turns 11 * PI / 18 over frames 4-14. The slow phase turns PI
@@ -279,7 +277,7 @@ Partial Public Class Form1
                         End If
                         If c = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) = ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) + 1
-                            If c2 >= 0 And c2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If c2 >= 0 And c2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_0_drt(c, c2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_0_dr(c, c2) = Math.PI
                                 End If

@@ -14,7 +14,7 @@ Partial Public Class Form1
 				If Kazu0 = 56 Then
 					
 					'砲台100(5)
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' On every branch the left and right start x mirror each other about Px +
 						' 15, and the pose terms push them further apart. Example with Rt1_2 = 10
 						' and the rest 0: left is Px - 194, right is Px + 224. Edit both sides
@@ -44,15 +44,15 @@ Partial Public Class Form1
 				If Kazu0 = 56 Then
 					
 					'80
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(Kazu0) - 3.7 * ch_Teki1_1_Rt1_3(Kazu0) - 4.9 * ch_Teki1_1_Rt1_4(Kazu0)
-						' The net y offset is -66 while MAX is 19.
-						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+						' The net y offset is -66.
+						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
 					End If
 					'80
 					If Kazu1 >= 20 And Kazu1 <= 39 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(Kazu0) + 3.7 * ch_Teki1_1_Rt1_3(Kazu0) + 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 80
-						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
 					End If
 					If Kazu1 >= 0 And Kazu1 <= 39 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_dx(Kazu0, Kazu1) = 14
@@ -68,7 +68,7 @@ Partial Public Class Form1
 				If Kazu0 = 56 Then
 					
 					'砲台100
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) - 0.8 * ch_Teki1_1_Rt1_3(Kazu0) - 3.1 * ch_Teki1_1_Rt1_4(Kazu0) - 2.8 * ch_Teki1_1_Rt1_5(Kazu0) - 2.6 * ch_Teki1_1_Rt1_6(Kazu0)
 						' The net y offset is -42.
 						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 28 - 16 - 28 + 45
@@ -93,7 +93,7 @@ Partial Public Class Form1
 				'75
 				If Kazu0 >= 26 And Kazu0 <= 28 Then
 					
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 2.9 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0)
 						' The net y offset is -8.
 						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 17 - 20 + 14 + 20
@@ -114,7 +114,7 @@ Partial Public Class Form1
 				'100
 				If Kazu0 >= 41 And Kazu0 <= 43 Then
 					
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 4.5 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0)
 						' The net y offset is -41.
 						ch_Teki1_1_YW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 25 - 65 + 34 + 25
@@ -134,7 +134,7 @@ Partial Public Class Form1
 				
 				If Kazu0 = 56 Then
 					
-					If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+					If Kazu1 >= 0 And Kazu1 <= 19 Then
 						' The +45 - 45 cancels, leaving Px - 75 before the pose terms; the right
 						' side works out to Px + 105 plus the pose terms.
 						ch_Teki1_1_YW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 30 - 45 - 3.2 * ch_Teki1_1_Rt1_2(Kazu0) - 11.3 * ch_Teki1_1_Rt1_3(Kazu0) + 45 - 45
@@ -203,7 +203,7 @@ Partial Public Class Form1
 				Dim i As Integer
 				
 				'編隊出現2(ch_Teki1_1_YW_V2_Val0_0_1)
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_1(Kazu0, i)
 				Next 
 				
@@ -220,7 +220,7 @@ Partial Public Class Form1
 				Dim i As Integer
 				
 				'編隊出現2(ch_Teki1_1_YW_V2_Val0_0_1)
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_1(Kazu0, i)
 				Next 
 				
@@ -235,7 +235,7 @@ Partial Public Class Form1
 				Dim i As Integer
 				
 				'編隊出現2(ch_Teki1_1_YW_V2_Val0_0_1)
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_1(Kazu0, i)
 				Next 
 				
@@ -252,7 +252,7 @@ Partial Public Class Form1
 				Dim i As Integer
 				
 				'編隊出現2(ch_Teki1_1_YW_V2_Val0_0_1)
-				For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+				For i = 0 To 19
 					SetPtn2Teki1_1_YW_V2_Val0_0_1(Kazu0, i)
 				Next 
 				

@@ -31,12 +31,9 @@ Partial Public Class Form1
                             ' range tests, so an enemy starting at drt 0 gets its starting heading
                             ' on its first tick.
                             ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) += 1
-                            ' Columns 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX turn by decreasing dr, and
-                            ' columns 20 to 39 below turn by increasing it. The second range is
-                            ' written as literals, so the two halves stay disjoint only while the
-                            ' constant is 19. A larger value would give columns from 20 up both
-                            ' turns in one tick.
-                            If (tc2 >= 0 And tc2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            ' Columns 0 to 19 turn by decreasing dr, and
+                            ' columns 20 to 39 below turn by increasing it.
+                            If (tc2 >= 0 And tc2 <= 19) Then
                                 If (ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) <= 3) Then
                                     ch_Teki1_1_YW_V2_Val0_0_1_dr(tc1, tc2) = Math.PI
                                 End If
@@ -75,7 +72,7 @@ Partial Public Class Form1
                     If (m_Back_No = 2) Then
                         If tc1 = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) += 1
-                            If (tc2 >= 0 And tc2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (tc2 >= 0 And tc2 <= 19) Then
                                 If (ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) <= 3) Then
                                     ' Stages 2 and 3 start 10 degrees off the horizontal, at pi
                                     ' minus 10 degrees here and 10 degrees for the mirror half,
@@ -113,7 +110,7 @@ Partial Public Class Form1
                     If (m_Back_No = 3) Then
                         If tc1 = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) += 1
-                            If (tc2 >= 0 And tc2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (tc2 >= 0 And tc2 <= 19) Then
                                 If (ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) <= 3) Then
                                     ch_Teki1_1_YW_V2_Val0_0_1_dr(tc1, tc2) = Math.PI - Math.PI / 180 * 10
                                 End If
@@ -153,7 +150,7 @@ Partial Public Class Form1
                         If (tc1 >= 26 And tc1 <= 28) Or (tc1 >= 41 And tc1 <= 43) Then
 
                             ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) += 1
-                            If (tc2 >= 0 And tc2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (tc2 >= 0 And tc2 <= 19) Then
                                 If (ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) <= 3) Then
                                     ch_Teki1_1_YW_V2_Val0_0_1_dr(tc1, tc2) = Math.PI
                                 End If
@@ -187,7 +184,7 @@ Partial Public Class Form1
                         If (tc1 = 56) Then
 
                             ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) += 1
-                            If (tc2 >= 0 And tc2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (tc2 >= 0 And tc2 <= 19) Then
                                 If (ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_1_drt(tc1, tc2) <= 3) Then
                                     ' Row 56 on stage 4 starts 20 degrees past pi, with minus 20
                                     ' degrees for the mirror half. It turns 2.1 degrees a tick in

@@ -23,10 +23,8 @@ Partial Public Class Form1
 
                 '1
                 If Kazu0 = 56 Then
-                    ' Slots 0 to MAX form the left-hand bullet and 20 to 39 the right-hand one.
-                    ' With MAX at 19 the two ranges meet exactly. A larger MAX would make the
-                    ' right-hand branch below overwrite left slots from 20 up.
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    ' Slots 0 to 19 form the left-hand bullet and 20 to 39 the right-hand one.
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left and right x mirror each other about Px + 15: Px + 15 - 200 - W here
                         ' and Px + 15 + 200 + W below, where W is the weighted Rt1 sum. Larger Rt1
                         ' values spread the pair wider.
@@ -63,18 +61,17 @@ Partial Public Class Form1
 
                 '1
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(Kazu0) - 3.7 * ch_Teki1_1_Rt1_3(Kazu0) - 4.9 * ch_Teki1_1_Rt1_4(Kazu0)
-                        ' This y offset subtracts MAX, so with MAX = 19 it nets -66. Raising MAX
-                        ' also moves these bullets.
-                        ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+                        ' This y offset nets -66.
+                        ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
                     End If
 
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ' The mirror offset here is ±80 about Px + 15: left is Px - 65 - W and
                         ' right is Px + 95 + W.
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(Kazu0) + 3.7 * ch_Teki1_1_Rt1_3(Kazu0) + 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 80
-                        ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX + 35
+                        ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 + 35
                     End If
 
                     '絶対共通
@@ -95,7 +92,7 @@ Partial Public Class Form1
 
                 '1
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) - 0.8 * ch_Teki1_1_Rt1_3(Kazu0) - 3.1 * ch_Teki1_1_Rt1_4(Kazu0) - 2.8 * ch_Teki1_1_Rt1_5(Kazu0) - 2.6 * ch_Teki1_1_Rt1_6(Kazu0)
                         ' Net offset is -42. x mirrors ±200 about Px + 15, as for the first
                         ' background.
@@ -126,7 +123,7 @@ Partial Public Class Form1
 
                 '26,27,28
                 If Kazu0 >= 26 And Kazu0 <= 28 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 2.9 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0)
                         ' Net offset is -8. x mirrors ±80 about Px + 15, as for the second
                         ' background.
@@ -151,7 +148,7 @@ Partial Public Class Form1
 
                 '41,42,43
                 If Kazu0 >= 41 And Kazu0 <= 43 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 60 - 75 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 4.5 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0)
                         ' Net offset is -41. x mirrors ±150 about Px + 15.
                         ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 25 - 65 + 34 + 25
@@ -175,7 +172,7 @@ Partial Public Class Form1
 
                 '56
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_YW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0)
                         ' Net offset is -238. Only the Rt1_2 term widens this pair.
                         ch_Teki1_1_YW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 35 - 65 - 46 - 85 - 39 + 45 - 13
@@ -246,7 +243,7 @@ Partial Public Class Form1
         'グリーンK
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_YW_V2_Val0_0_2(Kazu0, i)
                 Next
                 ' The check comes after the loop, so cnt 95 still fires i = 19 before the reset.
@@ -260,7 +257,7 @@ Partial Public Class Form1
         '闇火山
         If m_Back_No = 2 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_YW_V2_Val0_0_2(Kazu0, i)
                 Next
                 If Me.ch_Teki1_1_YW_V2_Val0_0_2_cnt(Kazu0) >= 95 Then
@@ -272,7 +269,7 @@ Partial Public Class Form1
         'ドラゴン城
         If m_Back_No = 3 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_YW_V2_Val0_0_2(Kazu0, i)
                 Next
                 If Me.ch_Teki1_1_YW_V2_Val0_0_2_cnt(Kazu0) >= 95 Then
@@ -286,7 +283,7 @@ Partial Public Class Form1
             ' Only these Kazu0 values get positions in PutTeki for this background. Any other
             ' Kazu0 or background value spawns nothing here, but still advances the counter.
             If (Kazu0 >= 26 And Kazu0 <= 28) Or (Kazu0 >= 41 And Kazu0 <= 43) Or (Kazu0 = 56) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     SetPtn2Teki1_1_YW_V2_Val0_0_2(Kazu0, i)
                 Next
                 If Me.ch_Teki1_1_YW_V2_Val0_0_2_cnt(Kazu0) >= 95 Then

@@ -32,7 +32,7 @@ Partial Public Class Form1
 							'//     ;行き_青 1～3 0ｄ 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							'//     ;行き_黄 23～25 0ｄ 0～960 26～35 ▲9 - 960～1440 36～300 ▲1 - 1440～1500 301でストップ
 							ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) += 1
-							If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '//;初期順1 0～19 青
+							If j >= 0 And j <= 19 Then '//;初期順1 0～19 青
 								' Ticks 1 to 3 set the heading outright. This also discards
 								' the turn built up in the previous cycle, so dr never grows
 								' without bound.
@@ -58,9 +58,7 @@ Partial Public Class Form1
 							End If
 							' Columns 20 to 39 start at the opposite heading and turn the
 							' other way. That mirrors the path of columns 0 to 19 left to
-							' right, since cos(π − t) = −cos t while sin(π − t) = sin t. These
-							' bounds are literals and do not follow
-							' ch_Teki1_1_C_V1_Val0_0_0_MAX.
+							' right, since cos(π − t) = −cos t while sin(π − t) = sin t.
 							If j >= 0 + 1 * 20 And j <= 19 + 1 * 20 Then '//;初期順2 20～39 黄
 								If ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) >= 1 And ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) <= 3 Then
 									ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) = 0
@@ -82,7 +80,7 @@ Partial Public Class Form1
 						If i = 56 Then '//;分類1 '//;通常1
 							'//     ;帰り_黄 1～3 - 6sd 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) += 1
-							If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '//;青
+							If j >= 0 And j <= 19 Then '//;青
 								If ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) >= 1 And ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) <= 3 Then
 									' Starting 10° past π here and at −10° for the other half
 									' keeps the two halves mirror images of each other.
@@ -122,7 +120,7 @@ Partial Public Class Form1
 						If i = 56 Then '//;分類1 '//;通常1
 							'//     ;帰り_黄 1～3 + 6sd 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) += 1
-							If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '//;青
+							If j >= 0 And j <= 19 Then '//;青
 								If ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) >= 1 And ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) <= 3 Then
 									ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) = (Math.PI + (Math.PI / 180 * 10))
 								End If
@@ -162,7 +160,7 @@ Partial Public Class Form1
 							'//     ;帰り_緑 31～33 1ｄ 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							'//     ;帰り_赤 46～48 1ｄ 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) += 1
-							If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '//;左
+							If j >= 0 And j <= 19 Then '//;左
 								If ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) >= 1 And ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) <= 3 Then
 									ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) = (Math.PI + (Math.PI / 180 * -10))
 								End If
@@ -194,7 +192,7 @@ Partial Public Class Form1
 						If i = 56 Then '//;分類1 '//;通常1
 							'//     ;行き_橙 59～61 6ｄ 0～960 4～13 ▲9 - 960～1440 14～300 ▲1 - 1440～1500 301でストップ
 							ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) += 1
-							If j >= 0 And j <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then '//;緑
+							If j >= 0 And j <= 19 Then '//;緑
 								If ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) >= 1 And ch_Teki1_1_YW_V2_Val0_0_2_drt(i, j) <= 3 Then
 									ch_Teki1_1_YW_V2_Val0_0_2_dr(i, j) = (Math.PI + (Math.PI / 180 * 20))
 								End If

@@ -13,7 +13,7 @@ Partial Public Class Form1
             If m_Back_No = 1 Then
                 If Kazu0 = 56 Then
                     '初期配置　S/C1　（ステージ）
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left shot of the pair, for example Px - 185 - 0.9 * Rt1_2 - ... when all
                         ' Rt terms are 0. The y offset sums to -15 - 27 - 13 - 27 - 27 + 40 = -69.
                         ch_Teki1_1_YW_V2_Val0_0_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0) - 2 * ch_Teki1_1_Rt1_5(Kazu0)
@@ -39,7 +39,7 @@ Partial Public Class Form1
             If m_Back_No = 4 Then
                 If Kazu0 >= 41 And Kazu0 <= 43 Then
                     '右足 Right foot
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Feet left shot starts at Px - 85 minus the Rt terms. The y offset is -10
                         ' + 33 + 38 + 22 = +83, below Py.
                         ch_Teki1_1_YW_V2_Val0_0_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) - 1.5 * ch_Teki1_1_Rt1_3(Kazu0)              '右足
@@ -60,7 +60,7 @@ Partial Public Class Form1
                 End If
                 '胴体
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Body left shot: -85 - 100 + 100 - 89 = Px - 174 before the Rt term. The
                         ' y offset is -35 - 65 - 46 - 85 - 39 = -270.
                         ch_Teki1_1_YW_V2_Val0_0_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) + 100 - 89
@@ -101,8 +101,7 @@ Partial Public Class Form1
     Public Sub SetPtn2Teki1_1_YW_V2_Val0_0_3(Kazu0 As Integer, i As Integer)
         If ch_Teki1_1_YW_V2_Val0_0_3_cnt(Kazu0) = 5 * i Then
             Call PutTeki1_1_YW_V2_Val0_0_3(Kazu0, i)
-            ' Right-hand slots are the left index plus 20, so ch_Teki1_1_C_V1_Val0_0_0_MAX + 1
-            ' must stay 20. Otherwise the 0..19 and 20..39 halves stop pairing.
+            ' Right-hand slots are the left index plus 20.
             Call PutTeki1_1_YW_V2_Val0_0_3(Kazu0, 20 + i)
         End If
     End Sub
@@ -114,7 +113,7 @@ Partial Public Class Form1
             If Kazu0 = 56 Then
                 '初期配置　S/C1　（ステージ）
                 Dim i As Integer
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_YW_V2_Val0_0_3(Kazu0, i)
                 Next
                 ' The reset runs after the loop so that the pair due at cnt 95 (i = 19, 5 * 19 =
@@ -131,7 +130,7 @@ Partial Public Class Form1
             ' its own counter.
             If (Kazu0 >= 41 And Kazu0 <= 43) Or Kazu0 = 56 Then
                 Dim i As Integer
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_YW_V2_Val0_0_3(Kazu0, i)
                 Next
                 If ch_Teki1_1_YW_V2_Val0_0_3_cnt(Kazu0) >= 95 Then
@@ -154,7 +153,7 @@ Partial Public Class Form1
                         ' launch heading and moves straight.
                         If i1 = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) += 1
-                            If i2 >= 0 And i2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i2 >= 0 And i2 <= 19 Then
                                 ' drt counts frames since launch. Frames 1-3 hold a fixed heading,
                                 ' 4-13 turn fast, and 14-300 turn slowly. At 301 drt goes back to
                                 ' 0, so the next frame restarts at 1 and resets the heading.
@@ -195,7 +194,7 @@ Partial Public Class Form1
                         '右足 Right foot
                         If i1 >= 41 And i1 <= 43 Then
                             ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) += 1
-                            If i2 >= 0 And i2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i2 >= 0 And i2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_3_dr(i1, i2) = Math.PI
                                 End If
@@ -231,7 +230,7 @@ Partial Public Class Form1
                         '胴体
                         If i1 = 56 Then
                             ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) += 1
-                            If i2 >= 0 And i2 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i2 >= 0 And i2 <= 19 Then
                                 If ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) >= 1 And ch_Teki1_1_YW_V2_Val0_0_3_drt(i1, i2) <= 3 Then
                                     ch_Teki1_1_YW_V2_Val0_0_3_dr(i1, i2) = 3.6651914291880923
                                 End If

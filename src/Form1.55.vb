@@ -11,14 +11,12 @@ Partial Public Class Form1
         ch_Teki1_1_BW_V2_Val0_0_0_cnt(Kazu0) += 1
 
         If m_Back_No = 1 Then
-            ' The lower bound reuses the pattern maximum, 19, so this range is 19 to 22. Changing
-            ' that constant moves this range too.
-            If (Kazu0 >= ch_Teki1_1_C_V1_Val0_0_0_MAX And Kazu0 <= 22) _
+            If (Kazu0 >= 19 And Kazu0 <= 22) _
             Or (Kazu0 >= 23 And Kazu0 <= 29) _
             Or Kazu0 = 56 Then
 
                 ' 0 To 19 is inclusive, so 20 patterns are drawn.
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_BW_V2_Val0_0_0(Kazu0, i) 'パターン貼り付け 敵地上
                 Next
 
@@ -35,7 +33,7 @@ Partial Public Class Form1
             Or (Kazu0 >= 37 And Kazu0 <= 44) _
             Or (Kazu0 >= 45 And Kazu0 <= 54) _
             Or Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_BW_V2_Val0_0_0(Kazu0, i) 'パターン貼り付け 敵地上
                 Next
 
@@ -49,7 +47,7 @@ Partial Public Class Form1
             If (Kazu0 >= 6 And Kazu0 <= 8) _
             Or (Kazu0 >= 9 And Kazu0 <= 11) _
             Or (Kazu0 >= 50 And Kazu0 <= 54) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_BW_V2_Val0_0_0(Kazu0, i) 'パターン貼り付け 敵地上
                 Next
 
@@ -64,7 +62,7 @@ Partial Public Class Form1
             Or (Kazu0 >= 29 And Kazu0 <= 40) _
             Or (Kazu0 >= 41 And Kazu0 <= 43) _
             Or (Kazu0 >= 53 And Kazu0 <= 55) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For i = 0 To 19
                     Call SetPtn2Teki1_1_BW_V2_Val0_0_0(Kazu0, i) 'パターン貼り付け 敵地上
                 Next
 

@@ -23,15 +23,15 @@ Partial Public Class Form1
                     If m_Back_No = 1 Then
 
                         '"上部破壊物1"
-                        If (ChXA >= ch_Teki1_1_C_V1_Val0_0_0_MAX And ChXA <= 22 Or ChXA >= 13 And ChXA <= 29) Then
+                        If (ChXA >= 19 And ChXA <= 22 Or ChXA >= 13 And ChXA <= 29) Then
                             ' And binds tighter than Or in the test above, so it holds for 13 to
-                            ' 29 and also for ch_Teki1_1_C_V1_Val0_0_0_MAX to 22. Within one stage
+                            ' 29 and also for 19 to 22. Within one stage
                             ' the ChXA ranges do not overlap, so the timer advances by exactly one
                             ' per frame. A range added on top of another would step it twice.
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            ' This branch covers ChXB from 0 to ch_Teki1_1_C_V1_Val0_0_0_MAX. The
+                            ' This branch covers ChXB from 0 to 19. The
                             ' branch below covers 20 to 39 and turns the opposite way.
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 ' The path has three phases. Ticks 1 to 3 hold dr at 220 degrees,
                                 ' so the projectile flies straight for three frames. Ticks 4 to 23
                                 ' turn 7 degrees per frame, 20 frames for 140 degrees, ending at
@@ -88,7 +88,7 @@ Partial Public Class Form1
                             ' 9 degrees per frame, 180 in all, ending at 90 or 450. Ticks 24 to
                             ' 300 turn 1.4 degrees per frame, 387.8 in all.
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -127,7 +127,7 @@ Partial Public Class Form1
                         If ChXA >= 0 And ChXA <= 5 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 3.839724354387525
                                 End If
@@ -163,7 +163,7 @@ Partial Public Class Form1
                         If ChXA >= 37 And ChXA <= 40 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 3.839724354387525
                                 End If
@@ -201,7 +201,7 @@ Partial Public Class Form1
                         If ChXA >= 41 And ChXA <= 44 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -236,7 +236,7 @@ Partial Public Class Form1
                         If ChXA >= 45 And ChXA <= 54 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 3.839724354387525
                                 End If
@@ -271,7 +271,7 @@ Partial Public Class Form1
                         If ChXA = 56 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -311,7 +311,7 @@ Partial Public Class Form1
                         If ChXA >= 9 And ChXA <= 11 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -349,7 +349,7 @@ Partial Public Class Form1
                         If ChXA >= 6 And ChXA <= 8 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 3.839724354387525
                                 End If
@@ -385,7 +385,7 @@ Partial Public Class Form1
                         If ChXA >= 50 And ChXA <= 54 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -426,7 +426,7 @@ Partial Public Class Form1
                         If ChXA >= 26 And ChXA <= 28 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.71238898038469
                                 End If
@@ -461,7 +461,7 @@ Partial Public Class Form1
                         If ChXA >= 29 And ChXA <= 40 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.537856055185257
                                 End If
@@ -500,7 +500,7 @@ Partial Public Class Form1
                         If ChXA >= 41 And ChXA <= 43 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ' The start is 235 degrees, mirrored by 305 below. The 7
                                     ' degree fast turn brings it to 95, and the 1.4 degree slow
@@ -539,7 +539,7 @@ Partial Public Class Form1
                         If ChXA >= 53 And ChXA <= 55 Then
 
                             ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) += 1
-                            If ChXB >= 0 And ChXB <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If ChXB >= 0 And ChXB <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) >= 1 And ch_Teki1_1_BW_V2_Val0_0_0_drt(ChXA, ChXB) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_0_dr(ChXA, ChXB) = 4.537856055185257
                                 End If

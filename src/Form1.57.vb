@@ -18,9 +18,7 @@ Partial Public Class Form1
             Dim g As Graphics
             Dim pointRotation As Drawing2D.Matrix
 
-            ' The first row comes from another table's MAX value. If that value is above 22, this
-            ' loop runs zero times and no row of this range is drawn.
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 For j = 0 To 39
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then

@@ -15,7 +15,7 @@ Partial Public Class Form1
         If ch_Teki1_1_BW_V2_Val0_0_1_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Every left and right pair in this method is mirrored about Px + 15. Here
                         ' the left column is Px - 30 - S and the right is Px + 60 + S, where S is
                         ' the group's weighted sum of Rt1 radii. Change the left and right
@@ -47,7 +47,7 @@ Partial Public Class Form1
 
             If m_Back_No = 2 Then
                 If Kazu0 >= 41 And Kazu0 <= 44 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left is Px - 65 - S, right is Px + 95 + S, and the row is Py - 21.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.8 * ch_Teki1_1_Rt1_3(Kazu0) - 3.3 * ch_Teki1_1_Rt1_4(Kazu0) + 120 - 20
                         ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 49 + 68
@@ -69,18 +69,17 @@ Partial Public Class Form1
 
                 End If
                 If Kazu0 >= 48 And Kazu0 <= 54 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Only Rt1_2 is used here. Left is Px - 0.3 * Rt1_2, right is Px + 30 +
                         ' 0.3 * Rt1_2.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 15 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) + 15
-                        ' The column row uses the constant MAX, so changing MAX also moves these
-                        ' bullets. With MAX at 19 the row is Py - 147.
-                        ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113
+                        ' The row is Py - 147.
+                        ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 113
                     End If
 
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 15 + 0.3 * ch_Teki1_1_Rt1_2(Kazu0) + 15
-                        ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 113
+                        ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 19 - 113
                     End If
 
                     If Kazu1 >= 0 And Kazu1 <= 39 Then
@@ -98,7 +97,7 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 If (Kazu0 >= 9 And Kazu0 <= 11) Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left is Px - 20 - S, right is Px + 50 + S, and the row is Py - 90.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.8 * ch_Teki1_1_Rt1_2(Kazu0) - 3.2 * ch_Teki1_1_Rt1_3(Kazu0) + 35
                         ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 39 - 41
@@ -121,7 +120,7 @@ Partial Public Class Form1
 
                 End If
                 If (Kazu0 >= 50 And Kazu0 <= 54) Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left is Px - 61 - S, right is Px + 91 + S, and the row is Py - 67.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) - 0.4 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 16
                         ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 22 - 30
@@ -146,7 +145,7 @@ Partial Public Class Form1
 
             If m_Back_No = 4 Then
                 If (Kazu0 >= 26 And Kazu0 <= 28) Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left is Px - 5 - S, right is Px + 35 + S, and the row is Py - 42.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 2.9 * ch_Teki1_1_Rt1_3(Kazu0) + 20
                         ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 17 - 20
@@ -168,7 +167,7 @@ Partial Public Class Form1
 
                 End If
                 If (Kazu0 >= 41 And Kazu0 <= 43) Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' Left is Px - 71 - S, right is Px + 101 + S, and the row is Py - 106.
                         ch_Teki1_1_BW_V2_Val0_0_1_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.5 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0) - 0.8 * ch_Teki1_1_Rt1_5(Kazu0)
                         ch_Teki1_1_BW_V2_Val0_0_1_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 25 - 65 + 34 - 40
@@ -236,7 +235,7 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i As Integer = 0 To 19 Step 1
                     SetPtn2Teki1_1_BW_V2_Val0_0_1(Kazu0, i)
                 Next
 
@@ -252,7 +251,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If ((Kazu0 >= 41 And Kazu0 <= 44) Or (Kazu0 >= 48 And Kazu0 <= 54)) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i As Integer = 0 To 19 Step 1
                     SetPtn2Teki1_1_BW_V2_Val0_0_1(Kazu0, i)
                 Next
 
@@ -265,7 +264,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If ((Kazu0 >= 9 And Kazu0 <= 11) Or (Kazu0 >= 50 And Kazu0 <= 54)) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i As Integer = 0 To 19 Step 1
                     SetPtn2Teki1_1_BW_V2_Val0_0_1(Kazu0, i)
                 Next
 
@@ -278,7 +277,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If ((Kazu0 >= 26 And Kazu0 <= 28) Or (Kazu0 >= 41 And Kazu0 <= 43)) Then
 
-                For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX Step 1
+                For i As Integer = 0 To 19 Step 1
                     SetPtn2Teki1_1_BW_V2_Val0_0_1(Kazu0, i)
                 Next
 

@@ -10,8 +10,8 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_BW_V2_Val0_0_1()
         Dim i2, i3 As Integer
         For i2 = 0 To 64
-            ' With MAX = 19 this runs over slots 0 to 39: two halves of 20.
-            For i3 = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX * 2 + 1
+            ' This runs over slots 0 to 39: two halves of 20.
+            For i3 = 0 To 19 * 2 + 1
                 If ch_Teki1_1_BW_V2_Val0_0_1_active(i2, i3) = 1 Then
 
                     If m_Back_No = 1 Then
@@ -19,10 +19,10 @@ Partial Public Class Form1
                             ' The counter only advances on rows listed for the current stage. Rows
                             ' outside every listed range keep their heading and fly straight.
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            ' Slots 0 to MAX turn one way, with dr falling. Slots MAX+1 to 2*MAX+1
+                            ' Slots 0 to 19 turn one way, with dr falling. Slots 20 to 39
                             ' turn the other way by the same amounts, so each row fires a mirrored
                             ' pair of curves.
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 ' Ticks 1 to 3 hold the heading at 3π/2, where the sine is -1. A
                                 ' bullet with positive dy therefore moves toward smaller y for
                                 ' these frames, with almost no x motion.
@@ -49,7 +49,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -72,7 +72,7 @@ Partial Public Class Form1
                         ' Rows 45 to 47 are not steered.
                         If (i2 >= 41 And i2 <= 44) Or i2 >= 48 And i2 <= 54 Then
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -86,7 +86,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -107,7 +107,7 @@ Partial Public Class Form1
                     If m_Back_No = 3 Then
                         If i2 >= 9 And i2 <= 11 Then
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -121,7 +121,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -138,7 +138,7 @@ Partial Public Class Form1
                         End If
                         If i2 >= 50 And i2 <= 54 Then
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -152,7 +152,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = Math.PI * 3 / 2
                                 End If
@@ -173,7 +173,7 @@ Partial Public Class Form1
                     If m_Back_No = 4 Then
                         If i2 >= 26 And i2 <= 28 Then
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ' The two start headings, this one and the one set at 189, add
                                     ' up to 3π, so the halves set off mirrored about 3π/2.
@@ -189,7 +189,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = 4.991641660703783
                                 End If
@@ -206,7 +206,7 @@ Partial Public Class Form1
                         End If
                         If i2 >= 41 And i2 <= 43 Then
                             ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) += 1
-                            If i3 >= 0 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 And i3 <= 0 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ' This heading is 5π/4 and the one at 220 is 7π/4, again
                                     ' mirrored about 3π/2. At 0.1222 per frame the first phase
@@ -223,7 +223,7 @@ Partial Public Class Form1
                                     ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) = 0
                                 End If
                             End If
-                            If i3 >= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 And i3 <= 0 + ch_Teki1_1_C_V1_Val0_0_0_MAX + 1 + ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If i3 >= 0 + 19 + 1 And i3 <= 0 + 19 + 1 + 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) >= 1 And ch_Teki1_1_BW_V2_Val0_0_1_drt(i2, i3) <= 3 Then
                                     ch_Teki1_1_BW_V2_Val0_0_1_dr(i2, i3) = 5.497787143782138
                                 End If

@@ -391,9 +391,8 @@ Partial Public Class Form1
         ' rather than restarted.
         If ch_Jiki1_1_Shot1_1_Active(m_Suu) = 0 Then
             ' The first band places the centre shot. Slots 20-39 and 60-79 start 16 px left of
-            ' centre, and 40-59 and 80-99 start 16 px right. Where the first band's upper bound
-            ' reaches 20 or more, the later bands overwrite its position.
-            If m_Suu >= 0 And m_Suu <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+            ' centre, and 40-59 and 80-99 start 16 px right.
+            If m_Suu >= 0 And m_Suu <= 19 Then
                 ch_Jiki1_1_Shot1_1_Px(m_Suu) = ch_Jiki1_1_Px + 25
                 ch_Jiki1_1_Shot1_1_Py(m_Suu) = ch_Jiki1_1_Py - 20
             End If
@@ -446,7 +445,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Py_St += 1
                     ' Only indices 0..19 can ever fire. Index 20 would need step 61, which the
                     ' wrap at 60 never reaches.
-                    For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For i As Integer = 0 To 19
                         Call Set_Ptn1_Jiki_No_1_Shot1_1(i)
                     Next
                     ' The reset comes after the loop. Step 60 matches no volley because 1 + 3 * j
@@ -460,7 +459,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_1_Py_Ft = 1 Then
                 If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 12 Then
                     ch_Jiki1_1_Shot1_1_Py_St += 1
-                    For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For i As Integer = 0 To 19
                         Call Set_Ptn1_Jiki_No_1_Shot1_1(i)
                     Next
                     If ch_Jiki1_1_Shot1_1_Py_St >= 20 * 3 Then : ch_Jiki1_1_Shot1_1_Py_St = 0 : End If
@@ -472,7 +471,7 @@ Partial Public Class Form1
             If ch_Jiki1_1_Shot1_1_Py_Ft = 1 Then
                 If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 12 Then
                     ch_Jiki1_1_Shot1_1_Py_St += 1
-                    For i As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                    For i As Integer = 0 To 19
                         Call Set_Ptn1_Jiki_No_1_Shot1_1(i)
                     Next
                     If ch_Jiki1_1_Shot1_1_Py_St >= 20 * 3 Then : ch_Jiki1_1_Shot1_1_Py_St = 0 : End If

@@ -319,7 +319,7 @@ Partial Public Class Form1
 
             If m_Back_No = 1 Then
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With every Rt1 term 0: left x = Px - 55, right x = Px + 85, and y = Py -
                         ' 109 for both. Larger Rt1 terms push the two shots further apart.
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0) - 2 * ch_Teki1_1_Rt1_5(Kazu0) + 180 - 50
@@ -327,8 +327,7 @@ Partial Public Class Form1
                     End If
 
                     ' Slots 20 to 39 are the right-hand shot of each pair, with offsets mirrored
-                    ' from the left. Where a slot also falls within 0 to MAX, this block runs
-                    ' second and its values stand.
+                    ' from the left.
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + 0.9 * ch_Teki1_1_Rt1_2(Kazu0) + 3.1 * ch_Teki1_1_Rt1_3(Kazu0) + 4 * ch_Teki1_1_Rt1_4(Kazu0) + 2 * ch_Teki1_1_Rt1_5(Kazu0) + 20 + 50
                         ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 27 - 13 - 27 - 27
@@ -352,7 +351,7 @@ Partial Public Class Form1
             If m_Back_No = 2 Then
 
                 If Kazu0 >= 41 And Kazu0 <= 44 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With Rt1 terms 0: left x = Px - 85, right x = Px + 115, y = Py - 21.
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.8 * ch_Teki1_1_Rt1_3(Kazu0) - 3.3 * ch_Teki1_1_Rt1_4(Kazu0) + 120 - 40
                         ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 25 - 49 + 68
@@ -375,16 +374,16 @@ Partial Public Class Form1
 
 
                 If Kazu0 = 56 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 - 40 - 2.5 * ch_Teki1_1_Rt1_2(Kazu0) - 3.7 * ch_Teki1_1_Rt1_3(Kazu0) - 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 15 + 25
-                        ' y = Py - 332 - MAX, so these shots start higher as MAX grows. With Rt1
+                        ' y = Py - 351. With Rt1
                         ' terms 0: left x = Px - 25, right x = Px + 55.
-                        ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250
+                        ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 - 250
                     End If
 
                     If Kazu1 >= 20 And Kazu1 <= 39 Then
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 25 + 40 + 2.5 * ch_Teki1_1_Rt1_2(Kazu0) + 3.7 * ch_Teki1_1_Rt1_3(Kazu0) + 4.9 * ch_Teki1_1_Rt1_4(Kazu0) + 15 + 25
-                        ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - ch_Teki1_1_C_V1_Val0_0_0_MAX - 250
+                        ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 31 - 1 - 35 - 19 - 250
                     End If
 
                     If Kazu1 >= 0 And Kazu1 <= 39 Then
@@ -401,7 +400,7 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
                 If Kazu0 >= 50 And Kazu0 <= 54 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With Rt1 terms 0: left x = Px - 84, right x = Px + 114, y = Py - 59.
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 - 60 - 0.7 * ch_Teki1_1_Rt1_2(Kazu0) - 0.4 * ch_Teki1_1_Rt1_3(Kazu0) + 60 - 39
                         ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 22 - 30 + 8
@@ -426,7 +425,7 @@ Partial Public Class Form1
             If m_Back_No = 4 Then
 
                 If Kazu0 >= 26 And Kazu0 <= 28 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With Rt1 terms 0: left x = Px - 5, right x = Px + 35, y = Py - 42.
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 5 - 20 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 2.9 * ch_Teki1_1_Rt1_3(Kazu0) + 20
                         ch_Teki1_1_BW_V2_Val0_0_2_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 17 - 20
@@ -449,7 +448,7 @@ Partial Public Class Form1
 
 
                 If Kazu0 >= 41 And Kazu0 <= 43 Then
-                    If Kazu1 >= 0 And Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                    If Kazu1 >= 0 And Kazu1 <= 19 Then
                         ' With Rt1 terms 0: left x = Px - 71, right x = Px + 101 (the right side
                         ' adds an extra 86), y = Py - 106.
                         ch_Teki1_1_BW_V2_Val0_0_2_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 28 - 43 - 1.2 * ch_Teki1_1_Rt1_2(Kazu0) - 3.5 * ch_Teki1_1_Rt1_3(Kazu0) - 2.1 * ch_Teki1_1_Rt1_4(Kazu0) - 0.8 * ch_Teki1_1_Rt1_5(Kazu0)
@@ -531,10 +530,8 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                ' Each k spawns the pair k and 20 + k when the counter equals 5 * k. MAX must stay
-                ' at or below 19: above that, 20 + k passes 39 and 5 * k passes 95, which the
-                ' counter never reaches.
-                For k = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                ' Each k spawns the pair k and 20 + k when the counter equals 5 * k.
+                For k = 0 To 19
                     SetPtn2Teki1_1_BW_V2_Val0_0_2(Kazu0, k)
                 Next k
 
@@ -547,7 +544,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' VB evaluates And before Or, so this test reads as parents 41 to 44, or parent 56.
             If Kazu0 >= 41 And Kazu0 <= 44 Or Kazu0 = 56 Then
-                For k = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For k = 0 To 19
                     SetPtn2Teki1_1_BW_V2_Val0_0_2(Kazu0, k)
                 Next k
 
@@ -559,7 +556,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             If Kazu0 >= 50 And Kazu0 <= 54 Then
-                For k = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For k = 0 To 19
                     SetPtn2Teki1_1_BW_V2_Val0_0_2(Kazu0, k)
                 Next k
 
@@ -572,7 +569,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' And binds tighter than Or here too: parents 26 to 28, or parents 41 to 43.
             If Kazu0 >= 26 And Kazu0 <= 28 Or Kazu0 >= 41 And Kazu0 <= 43 Then
-                For k = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
+                For k = 0 To 19
                     SetPtn2Teki1_1_BW_V2_Val0_0_2(Kazu0, k)
                 Next k
 

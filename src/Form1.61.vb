@@ -38,7 +38,7 @@ Partial Public Class Form1
         If ch_Teki1_1_BW_V2_Val0_0_3_active(Kazu0, Kazu1) = 0 Then
             If m_Back_No = 1 Then
                 If Kazu0 = 56 Then
-                    If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0) And (Kazu1 <= 19) Then
                         ' With all Rt1 terms at zero, the left start is Px - 80 and Py - 109.
                         ch_Teki1_1_BW_V2_Val0_0_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.9 * ch_Teki1_1_Rt1_2(Kazu0) - 3.1 * ch_Teki1_1_Rt1_3(Kazu0) - 4 * ch_Teki1_1_Rt1_4(Kazu0) - 2 * ch_Teki1_1_Rt1_5(Kazu0) + 180 - 75
                         ch_Teki1_1_BW_V2_Val0_0_3_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 15 - 27 - 13 - 27 - 27
@@ -63,7 +63,7 @@ Partial Public Class Form1
 
             If m_Back_No = 2 Then
                 If (Kazu0 >= 41) And Kazu0 <= 44 Then
-                    If (Kazu1 >= 0) And (Kazu1 <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                    If (Kazu1 >= 0) And (Kazu1 <= 19) Then
                         ' With the Rt1 terms at zero, the stage 2 left start is Px - 105 and the
                         ' right start is Px + 135, both at Py - 21.
                         ch_Teki1_1_BW_V2_Val0_0_3_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 75 - 90 - 0.5 * ch_Teki1_1_Rt1_2(Kazu0) - 2.8 * ch_Teki1_1_Rt1_3(Kazu0) - 3.3 * ch_Teki1_1_Rt1_4(Kazu0) + 120 - 60
@@ -122,12 +122,12 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             If Kazu0 = 56 Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX ' Max
+                For i = 0 To 19 ' Max
                     SetPtn2Teki1_1_BW_V2_Val0_0_3(Kazu0, i)  '展開位置を決める関数
                 Next
                 ' cnt is raised before this test, so it runs from 1 to 95 and then returns to 0.
                 ' Pairs with i from 1 to 19 therefore come out 5 ticks apart on a 95-tick cycle.
-                If ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) >= 5 * ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) >= 5 * 19 Then
                     ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) = 0
                 End If
             End If
@@ -135,10 +135,10 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If (Kazu0 >= 41) And (Kazu0 <= 44) Then
-                For i = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX ' Max
+                For i = 0 To 19 ' Max
                     SetPtn2Teki1_1_BW_V2_Val0_0_3(Kazu0, i)  '展開位置を決める関数
                 Next
-                If ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) >= 5 * ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                If ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) >= 5 * 19 Then
                     ch_Teki1_1_BW_V2_Val0_0_3_cnt(Kazu0) = 0
                 End If
             End If
@@ -156,7 +156,7 @@ Partial Public Class Form1
                     If m_Back_No = 1 Then
                         If j = 56 Then
                             ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) = ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) + 1
-                            If (i >= 0) And (i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0) And (i <= 19) Then
                                 ' drt is raised once above for both halves, so ticks 1 to 3 always
                                 ' aim straight up, whatever dr held before.
                                 If (ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) >= 1) And (ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) <= 3) Then
@@ -200,7 +200,7 @@ Partial Public Class Form1
                     If m_Back_No = 2 Then
                         If (j >= 41) And (j <= 44) Then
                             ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) = ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) + 1
-                            If (i >= 0) And (i <= ch_Teki1_1_C_V1_Val0_0_0_MAX) Then
+                            If (i >= 0) And (i <= 19) Then
                                 If (ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) >= 1) And (ch_Teki1_1_BW_V2_Val0_0_3_drt(j, i) <= 3) Then
                                     ch_Teki1_1_BW_V2_Val0_0_3_dr(j, i) = 3 / 2 * Math.PI
                                 End If

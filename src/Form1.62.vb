@@ -32,7 +32,7 @@ Partial Public Class Form1
         If m_Game_Level >= 1 Then
             ' The loop starts at the constant, 19, so it covers enemies 19 to 22. Changing that
             ' constant shifts the start of every loop that uses it.
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Py(i) >= 100 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_C_V1_Val0_0_0(i)
@@ -80,7 +80,7 @@ Partial Public Class Form1
         End If
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val0_0_0(i)
@@ -145,7 +145,7 @@ Partial Public Class Form1
         End If
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val1_0_0(i)
@@ -177,7 +177,7 @@ Partial Public Class Form1
         MoveTeki1_1_C_V2_Val1_0_0()
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' Only enemies 19 to 22 fire this pattern and the next.
@@ -190,7 +190,7 @@ Partial Public Class Form1
         MoveTeki1_1_C_V2_Val2_0_0()
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_C_V2_Val3_0_0(i)
@@ -218,7 +218,7 @@ Partial Public Class Form1
         MoveTeki1_1_CLR_V4_Val0_0_1()
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         SetTeki1_1_A_V5_Val0_0_0(i)
@@ -234,7 +234,7 @@ Partial Public Class Form1
         ' This pattern is the only one gated at level 5 or above. It checks rows only (60 to Field_Height
         ' - 100) and ignores the horizontal position.
         If m_Game_Level >= 5 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 100 Then
                         SetTeki1_1_V36_Val0_0_0(i)
@@ -290,7 +290,7 @@ Partial Public Class Form1
         MoveTeki1_1_YW_V2_Val0_0_3()
 
         If m_Game_Level >= 1 Then
-            For i = ch_Teki1_1_C_V1_Val0_0_0_MAX To 22
+            For i = 19 To 22
                 If m_GameTime >= 200 And m_GameTime <= 3200 Then
                     If ch_Teki1_1_Px(i) >= 80 + WG And ch_Teki1_1_Px(i) <= Field_Width - 80 + WG And ch_Teki1_1_Py(i) >= 60 And ch_Teki1_1_Py(i) <= Field_Height - 170 Then
                         ' For enemies 19 to 29 only slot 0_0_0 is started. The other three slots

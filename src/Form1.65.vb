@@ -78,8 +78,8 @@ Partial Public Class Form1
 
         If m_Game_Level >= 1 Then
             'レベル毎
-            For zz = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
-                ' The upper bound is ch_Teki1_1_C_V1_Val0_0_0_MAX (19), so this block covers slots
+            For zz = 0 To 19
+                ' This block covers slots
                 ' 0 to 19. Together with the blocks below it, pattern two is started for every
                 ' slot from 0 to 56.
                 If m_GameTime >= 200 And m_GameTime <= 5200 And ch_Teki1_1_Px(zz) >= 80 + WG And ch_Teki1_1_Px(zz) <= Field_Width - 80 + WG And ch_Teki1_1_Py(zz) >= 60 And ch_Teki1_1_Py(zz) <= Field_Height - 70 Then

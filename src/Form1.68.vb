@@ -498,10 +498,7 @@ GL_Exit:
         'ver1.0071 : 32 / 34
         Call MoveTeki1_1(17)
         Call MoveTeki1_1(18)
-        ' The constant stands for 19 in this sequence. If it changes, some other index runs
-        ' instead of 19; if the new value falls within 0 to 56, that index moves twice per tick
-        ' and 19 not at all.
-        Call MoveTeki1_1(ch_Teki1_1_C_V1_Val0_0_0_MAX)
+        Call MoveTeki1_1(19)
         Call MoveTeki1_1(20)
         Call MoveTeki1_1(21)
         'ver1.0071 : 32 / 34

@@ -20,11 +20,11 @@ Partial Public Class Form1
                     ' degrees, a fan that is even about straight up.
                     If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 5 Then
                         ' Shots are steered in bands by slot index: the first band runs up to
-                        ' ch_Teki1_1_C_V1_Val0_0_0_MAX, then come 20–39, 40–59, 60–79 and 80–99.
+                        ' 19, then come 20–39, 40–59, 60–79 and 80–99.
                         ' The band lines run in that order, so a slot also covered by a later band
                         ' ends up with that band's heading. In every level the first band flies
                         ' straight up.
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.572762640225144
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.852015320544236
                         If a >= 60 And a <= 79 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823
@@ -36,7 +36,7 @@ Partial Public Class Form1
                         ' window starts at 1. This method clears it only at the wrap, so the count
                         ' carries over if the level or ship changes while the shot is in flight.
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' The heading holds 268 degrees for the first 4 calls, then turns 2
                             ' degrees per call from call 5. The 5–12 and 13–300 windows apply the
@@ -74,7 +74,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
                         ' Bands 20–59 behave as in level 6; only the outer bands differ.
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.677482395344803
                             If ch_Jiki1_1_Shot1_1_Drt(a) >= 5 And ch_Jiki1_1_Shot1_1_Drt(a) <= 12 Then ch_Jiki1_1_Shot1_1_Dr(a) -= 0.03490658503988659
@@ -106,7 +106,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 8 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.677482395344803
                             ' The heading holds 268 degrees, then turns −4 per call for calls 5–12
@@ -145,7 +145,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 9 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Each band opens at its own spread angle (250, 290, 225 and 315
                             ' degrees) for 4 calls, then flies straight up at 270. The 5–12 and
@@ -176,7 +176,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 10 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             If ch_Jiki1_1_Shot1_1_Drt(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823
                             ' This is a heading in degrees converted to radians. From call 5 to 14
@@ -224,7 +224,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 41 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
                         ' Drt2 and Dr2 are updated before the bands read Dr2, so each call's
                         ' heading already uses this call's sway step.
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         ' If Dr2 starts at 0, the 262-degree band sways between 242 and 282
                         ' degrees (2 × 10 degrees either way). The outer bands use 4 ×, which
                         ' swings 250 and 290 by up to 40 degrees.
@@ -243,7 +243,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 11 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 15 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 16 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 20 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 21 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.642575810304916 - (5 * ch_Jiki1_1_Shot1_1_Dr2(a))
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.782202150464463 + (5 * ch_Jiki1_1_Shot1_1_Dr2(a))
                         If a >= 60 And a <= 79 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.363323129985823 - (20 * ch_Jiki1_1_Shot1_1_Dr2(a))
@@ -256,7 +256,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
 
                     If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 5 Then
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.572762640225144
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.852015320544236
                         ' At 135 and 45 degrees, these bands point down-left and down-right. At
@@ -266,7 +266,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 6 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         ' The inner bands hold 266 and 274 degrees every call. Only bands 60–99
                         ' use the counter.
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.642575810304916
@@ -289,7 +289,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Each band first flies at a downward or sideways angle, then switches
                             ' to a fixed near-upward heading: 135 → 274, 45 → 266, 115 → 260 and
@@ -321,7 +321,7 @@ Partial Public Class Form1
                     ' Level 8 has no counter. Its headings are fixed at 270, 225, 315, 135 and 45
                     ' degrees, and the last two point down the screen.
                     If ch_Jiki1_1_Shot1_1_No = 8 Then
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 3.9269908169872414
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 5.497787143782138
                         If a >= 60 And a <= 79 Then ch_Jiki1_1_Shot1_1_Dr(a) = 2.356194490192345
@@ -329,7 +329,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 9 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' The inner bands hold 250 and 290 degrees for 3 calls, and the outer
                             ' bands hold 225 and 315 for 5. Each then takes a fixed heading that
@@ -361,7 +361,7 @@ Partial Public Class Form1
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 10 Then
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' This is the same 25-call cycle as ship 1's level 10, except that all
                             ' four bands here use 5-degree steps.
@@ -396,7 +396,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 21 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 30 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 31 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 40 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 41 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         ' The sway works as in ship 1's level 11 but is added with 4 × around 225,
                         ' 315, 135 and 45 degrees. If Dr2 starts at 0, each heading swings up to
                         ' 40 degrees either way.
@@ -408,14 +408,14 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 12 Then
                         ch_Jiki1_1_Shot1_1_Drt2(a) = ch_Jiki1_1_Shot1_1_Drt2(a) + 1
                         ' Dr2 gains 1 degree for 4 calls and loses 1 for calls 5–14. From 15 up to
-                        ' ch_Teki1_1_C_V1_Val0_0_0_MAX it gains 1 per call. The wrap here is at 20
+                        ' 19 it gains 1 per call. The wrap here is at 20
                         ' rather than 21.
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 1 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 4 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 5 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 9 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 10 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 14 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
-                        If ch_Jiki1_1_Shot1_1_Drt2(a) >= 15 And ch_Jiki1_1_Shot1_1_Drt2(a) <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
+                        If ch_Jiki1_1_Shot1_1_Drt2(a) >= 15 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 19 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 20 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         ' In a first cycle from 0, Dr2 reaches +4 degrees at call 4 and −6 at call
                         ' 14, which the 15 × multiplier turns into heading offsets of 60 and −90
                         ' degrees.
@@ -432,7 +432,7 @@ Partial Public Class Form1
                     ' existing values.
                     If ch_Jiki1_1_Shot1_1_No >= 1 And ch_Jiki1_1_Shot1_1_No <= 5 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 20 : ch_Jiki1_1_Shot1_1_Dy(a) = 20
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.572762640225144
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.852015320544236
                         If a >= 60 And a <= 79 Then
@@ -458,7 +458,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 6 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         ' This band repeats the 125-degree curve that levels 1–5 use for slots
                         ' 60–79.
                         If a >= 20 And a <= 39 Then
@@ -491,7 +491,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Band 20–39 goes from 150 to 278 degrees (8 steps of 16), and 40–59
                             ' from 30 to −98. Band 60–79 goes from 120 to 280 after call 10, and
@@ -523,7 +523,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 8 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Band 20–39 goes from 180 to 300 degrees (8 steps of 15), and 40–59
                             ' from 0 to −120. Band 60–79 goes from 90 to 279 (7 steps of 27), and
@@ -555,7 +555,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 9 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Each band holds a fixed opening angle, then a fixed heading near
                             ' straight up: 135 → 275, 45 → 265, 125 → 277 and 55 → 263 degrees.
@@ -586,7 +586,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 10 Then
                         ch_Jiki1_1_Shot1_1_Dx(a) = 30 : ch_Jiki1_1_Shot1_1_Dy(a) = 30
                         ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ' Band 20–39 goes from 180 to 340 degrees and 40–59 from 0 to −160.
                             ' Band 60–79 goes from 90 to 300 (7 steps of 30) and 80–99 from 90 to
@@ -625,7 +625,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 11 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 15 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 16 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 20 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 21 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.572762640225144
                         If a >= 40 And a <= 59 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.852015320544236
                         If a >= 60 And a <= 79 Then
@@ -658,7 +658,7 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 11 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 15 Then ch_Jiki1_1_Shot1_1_Dr2(a) -= (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 16 And ch_Jiki1_1_Shot1_1_Drt2(a) <= 20 Then ch_Jiki1_1_Shot1_1_Dr2(a) += (1 * 3.141592653589793) / 180
                         If ch_Jiki1_1_Shot1_1_Drt2(a) >= 21 Then ch_Jiki1_1_Shot1_1_Drt2(a) = 0
-                        If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
+                        If a >= 0 And a <= 19 Then ch_Jiki1_1_Shot1_1_Dr(a) = 4.71238898038469
                         If a >= 20 And a <= 39 Then
                             ch_Jiki1_1_Shot1_1_Drt(a) = ch_Jiki1_1_Shot1_1_Drt(a) + 1
                             ' Unlike level 11, bands 20–59 curve too, each with its own Drt count.

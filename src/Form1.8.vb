@@ -34,10 +34,8 @@ Partial Public Class Form1
                         ' the last set. A level below 1 draws no shot and no flash.
                         If ch_Jiki1_1_Shot1_1_No = 1 Then
                             ' The wide sprite is drawn for slots up to
-                            ' ch_Teki1_1_C_V1_Val0_0_0_MAX, and the narrow one for slots 20 to 99.
-                            ' Where the two ranges overlap, a slot gets both, with the narrow
-                            ' layer drawn over the wide one.
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            ' 19, and the narrow one for slots 20 to 99.
+                            If a >= 0 And a <= 19 Then
                                 ' The offsets are half the size, so the 50 by 60 image is centred
                                 ' on the same point the rotation turns about. For a shot at (200,
                                 ' 300) it covers x 175..225 and y 270..330.
@@ -61,7 +59,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 2 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -73,7 +71,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 3 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -85,7 +83,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 4 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -97,7 +95,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 5 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -109,7 +107,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 6 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -121,7 +119,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 7 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -133,7 +131,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 8 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -146,7 +144,7 @@ Partial Public Class Form1
                         End If
                         ' This uses >= 9 rather than = 9 so that any higher level still gets art.
                         If ch_Jiki1_1_Shot1_1_No >= 9 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot1_1_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 25), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 50, 60)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -167,7 +165,7 @@ Partial Public Class Form1
                         Dim cv As Graphics = Graphics.FromImage(CanvasWork)
                         cv.Transform = hm
                         If ch_Jiki1_1_Shot1_1_No = 1 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -182,7 +180,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 2 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -194,7 +192,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 3 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -206,7 +204,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 4 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -218,7 +216,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 5 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -230,7 +228,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 6 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -242,7 +240,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 7 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -254,7 +252,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 8 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -266,7 +264,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No >= 9 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot2_1_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 11), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 23), 22, 46)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -286,7 +284,7 @@ Partial Public Class Form1
                         Dim cv As Graphics = Graphics.FromImage(CanvasWork)
                         cv.Transform = hm
                         If ch_Jiki1_1_Shot1_1_No = 1 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -301,7 +299,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 2 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -313,7 +311,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 3 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_3.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -325,7 +323,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 4 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_4.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -337,7 +335,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 5 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_5.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -349,7 +347,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 6 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_6.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -361,7 +359,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 7 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_7.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -373,7 +371,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No = 8 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_8.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then
@@ -385,7 +383,7 @@ Partial Public Class Form1
                             End If
                         End If
                         If ch_Jiki1_1_Shot1_1_No >= 9 Then
-                            If a >= 0 And a <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If a >= 0 And a <= 19 Then
                                 cv.DrawImage(PicShot3_1_9.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 9), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 20), 18, 40)
                             End If
                             If a >= 20 And a <= 99 Then

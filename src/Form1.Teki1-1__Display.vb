@@ -106,7 +106,7 @@ Partial Public Class Form1
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_5.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 1.2 * ch_Teki1_1_Rt1_2(ti1_1) - 0.5 * ch_Teki1_1_Rt1_3(ti1_1)), _
-                    ch_Teki1_1_Py(ti1_1) - 35 + 49 - 43 + 45 + ch_Teki1_1_C_V1_Val0_0_0_MAX - 60 + 3 * ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1), _
+                    ch_Teki1_1_Py(ti1_1) - 35 + 49 - 43 + 45 + 19 - 60 + 3 * ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1), _
                     80, 160)
 
         '戦車（右　リアキャタピラ）
@@ -114,7 +114,7 @@ Partial Public Class Form1
         g = Graphics.FromImage(CanvasWork)
         g.DrawImage(PicSt4_Fbs3_5.Image, _
                     CSng(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 1.2 * ch_Teki1_1_Rt1_2(ti1_1) + 0.5 * ch_Teki1_1_Rt1_3(ti1_1)), _
-                    ch_Teki1_1_Py(ti1_1) - 35 + 49 - 43 + 45 + ch_Teki1_1_C_V1_Val0_0_0_MAX - 60 + 3 * ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1), _
+                    ch_Teki1_1_Py(ti1_1) - 35 + 49 - 43 + 45 + 19 - 60 + 3 * ch_Teki1_1_Rt1_2(ti1_1) + 3 * ch_Teki1_1_Rt1_3(ti1_1), _
                     80, 160)
 
         '戦車（車体）

@@ -41,10 +41,9 @@ Partial Public Class Form1
                             ' The count runs before the tests, so a counter at 0 reads 1 here and
                             ' first snaps the heading to its start value.
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            ' f 0 to MAX (19) turns one way and f 20 to 39 the other, mirroring
-                            ' the pair. MAX must stay 19 so the two halves stay adjacent without
-                            ' overlap.
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            ' f 0 to 19 turns one way and f 20 to 39 the other, mirroring
+                            ' the pair.
+                            If f >= 0 And f <= 19 Then
                                 ' Frames 1-3 hold the start heading 3π/2. Frames 4-23 turn 9° per
                                 ' frame (20 × 0.157 = π, a half turn). Frames 24-300 turn 0.8° per
                                 ' frame (277 × 0.01396 ≈ 3.87 rad). Frame 301 zeros the counter,
@@ -68,7 +67,7 @@ Partial Public Class Form1
                     If m_Back_No = 2 Then
                         If e >= 41 And e <= 44 Then
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If f >= 0 And f <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 1 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 3 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) = 4.71238898038469
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 4 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 23 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.15707963267948966
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 24 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 300 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.013962634015954637
@@ -85,7 +84,7 @@ Partial Public Class Form1
                         ' Row 56 follows the same cycle as in stage 1.
                         If e = 56 Then
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If f >= 0 And f <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 1 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 3 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) = 4.71238898038469
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 4 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 23 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.15707963267948966
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 24 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 300 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.013962634015954637
@@ -103,7 +102,7 @@ Partial Public Class Form1
                     If m_Back_No = 3 Then
                         If e >= 50 And e <= 54 Then
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If f >= 0 And f <= 19 Then
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 1 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 3 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) = 4.71238898038469
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 4 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 23 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.15707963267948966
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 24 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 300 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) -= 0.013962634015954637
@@ -121,7 +120,7 @@ Partial Public Class Form1
                     If m_Back_No = 4 Then
                         If e >= 26 And e <= 28 Then
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If f >= 0 And f <= 19 Then
                                 ' Start headings here are 238° and 302°, that is 270° ± 32°, so
                                 ' the two halves open as a V. Turn rates match the other stages.
                                 If ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) >= 1 And ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) <= 3 Then ch_Teki1_1_BW_V2_Val0_0_2_dr(e, f) = 4.153883619746504
@@ -139,7 +138,7 @@ Partial Public Class Form1
 
                         If e >= 41 And e <= 43 Then
                             ch_Teki1_1_BW_V2_Val0_0_2_drt(e, f) += 1
-                            If f >= 0 And f <= ch_Teki1_1_C_V1_Val0_0_0_MAX Then
+                            If f >= 0 And f <= 19 Then
                                 ' This group starts at 215° and 325° (270° ± 55°). It turns 7° per
                                 ' frame for 20 frames (140° in all), then 1.4° per frame up to
                                 ' frame 300.
