@@ -179,7 +179,7 @@ Partial Public Class Form1
                             g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 32), 30, 30)
                             g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (0.7 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 64), 30, 30)
                             g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (1.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 96), 30, 30)
-                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + ch_Jiki1_1_Bakuhatuen1_1_0_MAX), 30, 30)
+                            g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (2.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 128), 30, 30)
                             g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (3.1 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 160), 30, 30)
                             g.DrawImage(PicSt3_Tg0_5.Image, CInt((ch_Teki1_1_Px(i) + (4.3 * ch_Teki1_1_Rt1_10(i)))), (ch_Teki1_1_Py(i) - 15 + 60 + 192), 30, 30)
 

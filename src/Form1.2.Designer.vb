@@ -509,7 +509,7 @@ Partial Class Form1
         Me.PicSt2_Tg1_0_Bkf01.Name = "PicSt2_Tg1_0_Bkf01"
         Me.PicSt2_Tg1_0_Bkf01.Size = New System.Drawing.Size(13, 14)
         Me.PicSt2_Tg1_0_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicSt2_Tg1_0_Bkf01.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+        Me.PicSt2_Tg1_0_Bkf01.TabIndex = 128
         Me.PicSt2_Tg1_0_Bkf01.TabStop = False
         Me.PicSt2_Tg1_0_Bkf01.Visible = False
         '
