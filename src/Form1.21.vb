@@ -67,8 +67,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_Bakuhatuen1_1_0()
         ' This covers 65 enemy slots with 65 particles each. Every particle array needs bounds of
         ' at least (64, 64), and the count array needs bounds of at least 64.
-        For i As Integer = 0 To 64
-            For n As Integer = 0 To 64
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For n As Integer = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 ' -2550, -3550 parks an unused particle far beyond every off-screen bound.
                 ch_Teki1_1_Bakuhatuen1_1_0_x(i, n) = -2550
                 ch_Teki1_1_Bakuhatuen1_1_0_y(i, n) = -3550
@@ -87,8 +87,8 @@ Partial Public Class Form1
 
         ' Index i runs to 64, so ch_Teki1_1_BonBon_Cnt, ch_Teki1_1_Active, ch_Teki1_1_Px and
         ' ch_Teki1_1_Py must each hold at least 65 entries.
-        For i As Integer = 0 To 64
-            For n As Integer = 0 To 64
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For n As Integer = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 ' While the enemy's explosion counter is 1 to 22 and the enemy is still active,
                 ' every free particle slot is refilled at the enemy. A particle that leaves the
                 ' screen in that window is launched again on the next frame.
@@ -138,8 +138,8 @@ Partial Public Class Form1
         ByVal CanvasWork As Bitmap
     )
         Using g As Graphics = Graphics.FromImage(CanvasWork)
-        For i As Integer = 0 To 64
-            For n As Integer = 0 To 64
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For n As Integer = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i, n) = 1 Then
                     If i >= 0 And i <= 56 Then
                         ' Only enemies 0 to 56 are drawn, and only while their counter is 1 to 22.

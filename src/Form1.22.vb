@@ -482,7 +482,7 @@ Partial Public Class Form1
         Dim A As Integer
         Dim AN As Integer
 
-        For A = 0 To 64
+        For A = 0 To ch_Teki1_1_MAX
             For AN = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX '//発射弾の最大数
                 ' Every entry gets the same x, Field_Width + 2550, which is 2820 when Field_Width is 270.
                 ch_Teki1_1_C_V1_Val0_0_0_x(A, AN) = Field_Width + 2550

@@ -262,7 +262,7 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_C_V1_Val0_0_0()
         ' The first index runs to 64, so every bullet array needs at least 65 parts. Each part
         ' needs MAX + 1 slots.
-        For Kazu0 As Integer = 0 To 64
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To ch_Teki1_1_C_V1_Val0_0_0_MAX
                 If ch_Teki1_1_C_V1_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     '追加コマンド1

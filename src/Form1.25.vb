@@ -11,8 +11,8 @@ Partial Public Class Form1
         ' Both bounds are inclusive, so every array must already be allocated to at least (64,
         ' 39), and cnt to at least 64. A smaller array throws IndexOutOfRangeException, and an
         ' unallocated one throws NullReferenceException.
-        For b As Integer = 0 To 64
-            For e As Integer = 0 To 39
+        For b As Integer = 0 To ch_Teki1_1_MAX
+            For e As Integer = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
                 ch_Teki1_1_C_V2_Val0_0_0_x(b, e) = (Field_Width + 2550)
                 ' "/" divides as Double, so an odd difference keeps its half: Field_Height = 481 gives
                 ' 235.5.

@@ -15,8 +15,8 @@ Partial Public Class Form1
 
         ' The loops cover indices 0 to 64 and 0 to 39 inclusive, so every ch_Teki1_1_C_V2_Val0_0_0
         ' array must be at least 65 by 40.
-        For Jx = 0 To 64
-            For Jy = 0 To 39
+        For Jx = 0 To ch_Teki1_1_MAX
+            For Jy = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                 ' Inactive cells are skipped completely, so their timer and angle stay frozen
                 ' until the cell is switched on again.

@@ -31,7 +31,7 @@ Partial Public Class Form1
                 ' Each group holds 40 slots, 0 to 39. Every loop here uses this bound, so each
                 ' per-enemy array needs at least 40 entries in its second dimension, or indexing
                 ' throws.
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -94,7 +94,7 @@ Partial Public Class Form1
             Next
             ' Groups 12 to 14 draw the same body and side pieces as groups 9 to 11.
             For k1 = 12 To 14
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -131,7 +131,7 @@ Partial Public Class Form1
 
             ' Groups 15 to 18 draw one 16x36 image centred on x,y, with its corner at x-8, y-18.
             For k1 = 15 To 18
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -158,7 +158,7 @@ Partial Public Class Form1
                 Next
             Next
             For k1 = 19 To 22
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -186,7 +186,7 @@ Partial Public Class Form1
 
             ' Groups 23 to 29 reuse the 16x36 image of groups 15 to 18.
             For k1 = 23 To 29
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -212,7 +212,7 @@ Partial Public Class Form1
             Next
 
             For k1 = 30 To 39
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -247,7 +247,7 @@ Partial Public Class Form1
             ' and x put the centres at x-15 and x+15. The pair straddles the enemy's point and
             ' spans 60 px, from x-30 to x+30.
             For k1 = 40 To 49
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -282,7 +282,7 @@ Partial Public Class Form1
 
                 ' Group 56 is one group whose sprite differs per stage. Every stage block ends
                 ' with it, so it is painted over all other groups of that stage.
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     '·“ÁŽê‘ŠŽè
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -313,7 +313,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' Groups 0 to 5 draw one 12x30 image centred on x,y.
             For k1 = 0 To 5
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -340,7 +340,7 @@ Partial Public Class Form1
                 Next
             Next
             For k1 = 6 To 11
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -377,7 +377,7 @@ Partial Public Class Form1
                 Next
             Next
             For k1 = 12 To 14
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -411,7 +411,7 @@ Partial Public Class Form1
             Next
 
             For k1 = 15 To 19
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -444,7 +444,7 @@ Partial Public Class Form1
                 Next
             Next
             For k1 = 20 To 24
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -477,7 +477,7 @@ Partial Public Class Form1
             Next
 
             For k1 = 25 To 36
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -510,7 +510,7 @@ Partial Public Class Form1
             Next
             ' Groups 37 to 40 draw one 24x36 image centred on x,y.
             For k1 = 37 To 40
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -540,7 +540,7 @@ Partial Public Class Form1
             Next
             ' Groups 41 to 44 draw one 34x42 image centred on x,y, with its corner at x-17, y-21.
             For k1 = 41 To 44
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -569,7 +569,7 @@ Partial Public Class Form1
             ' Groups 45 to 54 draw one 28x38 image centred on x,y.
             For k1 = 45 To 54
 
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -603,7 +603,7 @@ Partial Public Class Form1
 
                 ' Stage 2's group 56 sprite is 28x64, the tallest here, centred on x,y with its
                 ' corner at x-14, y-32.
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     '·“ÁŽê‘ŠŽè
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -637,7 +637,7 @@ Partial Public Class Form1
 
             ' Groups 6 to 8 draw one 16x30 image centred on x,y.
             For k1 = 6 To 8
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -665,7 +665,7 @@ Partial Public Class Form1
             Next
             ' Groups 9 to 11 draw one 20x48 image centred on x,y.
             For k1 = 9 To 11
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -693,7 +693,7 @@ Partial Public Class Form1
             Next
             ' Groups 12 to 14 draw one 20x42 image centred on x,y: x-10, y-21.
             For k1 = 12 To 14
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -725,7 +725,7 @@ Partial Public Class Form1
 
             ' Groups 25 to 36 reuse the 20x42 image of groups 12 to 14.
             For k1 = 25 To 36
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -758,7 +758,7 @@ Partial Public Class Form1
             ' x+15, so the copies overlap by 6 px around x. The right copy is drawn last and
             ' covers the left.
             For k1 = 40 To 49
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -788,7 +788,7 @@ Partial Public Class Form1
 
             ' Groups 50 to 54 draw one 16x36 image centred on x,y.
             For k1 = 50 To 54
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -819,7 +819,7 @@ Partial Public Class Form1
             For k1 = 56 To 56
 
                 ' Stage 3's group 56 sprite is 26x40, centred on x,y.
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     '·“ÁŽê‘ŠŽè
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -854,7 +854,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
 
             For k1 = 0 To 19
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -882,7 +882,7 @@ Partial Public Class Form1
             Next
             ' Groups 20 to 25 draw one 8x28 image, the narrowest here, centred on x,y.
             For k1 = 20 To 25
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -910,7 +910,7 @@ Partial Public Class Form1
             Next
             ' Groups 26 to 28 draw one 22x26 image centred on x,y.
             For k1 = 26 To 28
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -939,7 +939,7 @@ Partial Public Class Form1
             Next
             ' Groups 29 to 40 draw one 10x28 image centred on x,y.
             For k1 = 29 To 40
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -967,7 +967,7 @@ Partial Public Class Form1
             Next
             ' Groups 41 to 43 draw one 12x26 image centred on x,y.
             For k1 = 41 To 43
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -994,7 +994,7 @@ Partial Public Class Form1
                 Next
             Next
             For k1 = 44 To 49
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -1037,7 +1037,7 @@ Partial Public Class Form1
             Next
             ' Groups 50 to 52 draw one 20x38 image centred on x,y.
             For k1 = 50 To 52
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -1065,7 +1065,7 @@ Partial Public Class Form1
             Next
             ' Groups 53 to 55 draw one 24x54 image centred on x,y: x-12, y-27.
             For k1 = 53 To 55
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     'Õ±ÆÃ×‚Ì•\Ž¦‚Í“Á’è‚Ì‚Ý
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then
@@ -1096,7 +1096,7 @@ Partial Public Class Form1
             For k1 = 56 To 56
 
                 ' Stage 4's group 56 sprite is 16x36, centred on x,y.
-                For k2 = 0 To 39
+                For k2 = 0 To ch_Teki1_1_C_V2_Val0_0_0_MAX
 
                     '·“ÁŽê‘ŠŽè
                     If ch_Teki1_1_C_V2_Val0_0_0_active(k1, k2) = 1 Then

@@ -18,8 +18,8 @@ Partial Public Class Form1
         ' These loop bounds need every per-slot array to hold at least 65 by 40 entries and cnt at
         ' least 65. Each slot is parked at x = Field_Width + 2550 and y = (Field_Height - 10) / 2, so Field_Height = 480
         ' gives 235.
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                 ch_Teki1_1_C_V2_Val1_0_0_x(i, j) = Field_Width + 2550
                 ch_Teki1_1_C_V2_Val1_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_C_V2_Val1_0_0_dx(i, j) = 0

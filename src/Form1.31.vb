@@ -102,8 +102,8 @@ Partial Public Class Form1
         ' The loops cover groups 0 to 64 and shots 0 to 39, so every per-shot array must be sized
         ' at least (64, 39).
         Dim m, i As Integer
-        For m = 0 To 64
-            For i = 0 To 39
+        For m = 0 To ch_Teki1_1_MAX
+            For i = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                 ' Only active shots move, turn and hit. Inactive slots keep whatever drt and dr
                 ' they last had.
                 If (ch_Teki1_1_C_V2_Val1_0_0_active(m, i) = 1) Then

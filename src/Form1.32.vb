@@ -29,7 +29,7 @@ Partial Public Class Form1
 
             '敵定義　//敵/1général/タイプ毎　ch_Teki1_1_C_V1_Val0_0_0 (0)
             For ch_idx = 15 To 18
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     ' Only the value 1 counts as active here, and any other value leaves the entry
                     ' undrawn.
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
@@ -68,7 +68,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 19 To 22
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -87,7 +87,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 23 To 29
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -108,7 +108,7 @@ Partial Public Class Form1
             ' Row 56 is drawn last on stages 1, 2 and 4, so it is painted over every other enemy
             ' drawn here. It uses a different image on each of these stages.
             For ch_idx = 56 To 56
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -132,7 +132,7 @@ Partial Public Class Form1
         ' drawn in a call.
         If (m_Back_No = 2) Then
             For ch_idx = 6 To 11
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -154,7 +154,7 @@ Partial Public Class Form1
             ' 4 rows 41 to 43 use a third image, so a row only has meaning together with the
             ' stage.
             For ch_idx = 37 To 40
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -173,7 +173,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 41 To 44
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -192,7 +192,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 48 To 54
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -211,7 +211,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 56 To 56
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -233,7 +233,7 @@ Partial Public Class Form1
         End If
         If (m_Back_No = 3) Then
             For ch_idx = 9 To 11
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -252,7 +252,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 50 To 54
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -274,7 +274,7 @@ Partial Public Class Form1
         End If
         If (m_Back_No = 4) Then
             For ch_idx = 41 To 43
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -294,7 +294,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 53 To 55
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -313,7 +313,7 @@ Partial Public Class Form1
                 Next
             Next
             For ch_idx = 56 To 56
-                For ch_jdx = 0 To 39
+                For ch_jdx = 0 To ch_Teki1_1_C_V2_Val1_0_0_MAX
                     If (ch_Teki1_1_C_V2_Val1_0_0_active(ch_idx, ch_jdx) = 1) Then
                         'Stufe1(雑兵) Stufe2(味方) Stufe3(逃げるImg) Stufe4(倒されるImg) Stufe5(ダミー) Stufe6(攻撃用) Stufe7(射撃準備) Stufe8(射撃)
                         If (ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_idx, ch_jdx) = 0) Then 'Bonbon(爆弾) //タイプ毎/0=無効 1～=倒された場合に敵は爆発  Is not handled ボンボンカウント
@@ -343,9 +343,9 @@ Partial Public Class Form1
         Dim ch_idx As Integer
         Dim ch_jdx As Integer
         '敵定義　//敵/1général/タイプ毎　ch_Teki1_1_C_V1_Val0_0_0 (0)
-        For ch_idx = 0 To 64
+        For ch_idx = 0 To ch_Teki1_1_MAX
             '敵定義　//敵/1général/タイプ毎 (0)攻撃実体 (1) Val2(攻撃実体)
-            For ch_jdx = 0 To 39
+            For ch_jdx = 0 To ch_Teki1_1_C_V2_Val2_0_0_MAX
                 ' Field_Width and Field_Height are read at the time of this call, so they must be set first. If
                 ' both are still 0, every entry starts at x = 2550 and y = -5.
                 ch_Teki1_1_C_V2_Val2_0_0_x(ch_idx, ch_jdx) = Field_Width + 2550

@@ -20,8 +20,8 @@ Partial Public Class Form1
     Sub MoveTeki1_1_C_V2_Val2_0_0()
 
         '----- 敵Xの移動 -----
-        For I = 0 To 64
-            For j = 0 To 39
+        For I = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_C_V2_Val2_0_0_MAX
                 '-------------------- 出現 == 1
                 If ch_Teki1_1_C_V2_Val2_0_0_active(I, j) = 1 Then
                     ' Only stages 1 to 4 steer any rows. For any other m_Back_No, and for rows

@@ -304,7 +304,7 @@ Partial Public Class Form1
     ''' rhythm.
     ''' </summary>
     Public Sub InitTeki1_1_C_V2_Val3_0_0()
-        For Teki1_1_C_V2_i As Integer = 0 To 64
+        For Teki1_1_C_V2_i As Integer = 0 To ch_Teki1_1_MAX
             For Teki1_1_C_V2_j As Integer = 0 To 20 * 2 - 1
                 ' Every slot starts at one shared point. x is Field_Width + 2550, and y is (Field_Height - 10) /
                 ' 2 kept as a Double, so for example Field_Height = 480 gives 235. odd values keep the .5.

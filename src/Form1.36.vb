@@ -18,8 +18,8 @@ Partial Public Class Form1
     ''' bounds, and is tested against the player. The arrays must be at least 65 by 40.
     ''' </summary>
     Public Sub MoveTeki1_1_C_V2_Val3_0_0()
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_C_V2_Val3_0_0_MAX
                 If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                     '---------------------------------------------------16,17,18,19,20,21,22
                     If m_Back_No = 1 Then
@@ -221,7 +221,7 @@ Partial Public Class Form1
         '-----------------------------------------------------15,16,17,18,19,20,21,22
         If m_Back_No = 1 Then
             For i = 19 To 22
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val3_0_0_MAX
                     If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_C_V2_Val3_0_0_bonbon(i, j) = 0 Then
                             Dim g As Graphics
@@ -256,7 +256,7 @@ Partial Public Class Form1
         '-----------------------------------------------36
         If m_Back_No = 2 Then
             For i = 41 To 44
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val3_0_0_MAX
                     If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_C_V2_Val3_0_0_bonbon(i, j) = 0 Then
                             Dim g As Graphics
@@ -282,7 +282,7 @@ Partial Public Class Form1
         '-----------------------------------------------36
         If m_Back_No = 3 Then
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val3_0_0_MAX
                     If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_C_V2_Val3_0_0_bonbon(i, j) = 0 Then
                             Dim g As Graphics
@@ -310,7 +310,7 @@ Partial Public Class Form1
         '-----------------------------------------------36
         If m_Back_No = 4 Then
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_C_V2_Val3_0_0_MAX
                     If ch_Teki1_1_C_V2_Val3_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_C_V2_Val3_0_0_bonbon(i, j) = 0 Then
                             Dim g As Graphics
@@ -340,8 +340,8 @@ Partial Public Class Form1
     ''' bounds. The arrays must hold at least 65 by 60 entries, and cnt at least 65.
     ''' </summary>
     Public Sub InitTeki1_1_CLR_V3_Val0_0_0()
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_0_MAX
                 ch_Teki1_1_CLR_V3_Val0_0_0_x(i, j) = Field_Width + 2550
                 ch_Teki1_1_CLR_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V3_Val0_0_0_dx(i, j) = 0
@@ -455,8 +455,8 @@ Partial Public Class Form1
     End Sub
 
     Public Sub MoveTeki1_1_CLR_V3_Val0_0_0()
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_0_MAX
                 If ch_Teki1_1_CLR_V3_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 2 Then
                         '------------------------------32

@@ -8,7 +8,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         For i = 37 To 40
-            For j = 0 To 59
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_0_MAX
                 With Me
                     If ch_Teki1_1_CLR_V3_Val0_0_0_active(i, j) = 1 Then
                         ' Only slots whose bonbon is 0 are drawn. A slot with bonbon set stays
@@ -35,7 +35,7 @@ Partial Public Class Form1
         Next
 
         For i = 56 To 56
-            For j = 0 To 59
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_0_MAX
                 With Me
                     If ch_Teki1_1_CLR_V3_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V3_Val0_0_0_bonbon(i, j) = 0 Then
@@ -60,8 +60,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         'Teki1_1
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_1_MAX
                 With Me
                     ' Every slot of all 65 enemy rows starts parked far outside the screen and
                     ' inactive. The move loop only processes active slots, so these coordinates
@@ -170,8 +170,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_1_MAX
                 With Me
                     If ch_Teki1_1_CLR_V3_Val0_0_1_active(i, j) = 1 Then
                         If m_Back_No = 2 Then
@@ -228,7 +228,7 @@ Partial Public Class Form1
         ' The draw loops cover only rows 37 to 40 and 56, which are the rows that Put positions on
         ' stage 2.
         For i = 37 To 40
-            For j = 0 To 59
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_1_MAX
                 With Me
                     If ch_Teki1_1_CLR_V3_Val0_0_1_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V3_Val0_0_1_bonbon(i, j) = 0 Then
@@ -247,7 +247,7 @@ Partial Public Class Form1
         Next
 
         For i = 56 To 56
-            For j = 0 To 59
+            For j = 0 To ch_Teki1_1_CLR_V3_Val0_0_1_MAX
                 With Me
                     If ch_Teki1_1_CLR_V3_Val0_0_1_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V3_Val0_0_1_bonbon(i, j) = 0 Then
@@ -270,8 +270,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         'Teki1_1
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_LRS_V3_Val0_0_0_MAX
                 With Me
                     ch_Teki1_1_LRS_V3_Val0_0_0_x(i, j) = Field_Width + 2550
                     ch_Teki1_1_LRS_V3_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
@@ -356,8 +356,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_LRS_V3_Val0_0_0_MAX
                 With Me
                     If ch_Teki1_1_LRS_V3_Val0_0_0_active(i, j) = 1 Then
                         If m_Back_No = 2 Then
@@ -402,7 +402,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         For i = 56 To 56
-            For j = 0 To 59
+            For j = 0 To ch_Teki1_1_LRS_V3_Val0_0_0_MAX
                 With Me
                     If ch_Teki1_1_LRS_V3_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_LRS_V3_Val0_0_0_bonbon(i, j) = 0 Then
@@ -427,8 +427,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         'Teki1_1
-        For i = 0 To 64
-            For j = 0 To 59
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_LRS_V3_Val0_0_1_MAX
                 With Me
                     ch_Teki1_1_LRS_V3_Val0_0_1_x(i, j) = Field_Width + 2550
                     ch_Teki1_1_LRS_V3_Val0_0_1_y(i, j) = (Field_Height - 10) / 2

@@ -36,8 +36,8 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_LRS_V3_Val0_0_1()     '斜め移
 
         ' Movement covers all 65 emitters and 60 slots, while drawing covers only emitter 56.
-        For K = 0 To 64
-            For I = 0 To 59
+        For K = 0 To ch_Teki1_1_MAX
+            For I = 0 To ch_Teki1_1_LRS_V3_Val0_0_1_MAX
                 If ch_Teki1_1_LRS_V3_Val0_0_1_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
@@ -96,7 +96,7 @@ Partial Public Class Form1
         Dim grap As Graphics
         If m_Back_No = 2 Then
             For K = 56 To 56
-                For I = 0 To 59
+                For I = 0 To ch_Teki1_1_LRS_V3_Val0_0_1_MAX
                     If ch_Teki1_1_LRS_V3_Val0_0_1_active(K, I) = 1 Then
                         If ch_Teki1_1_LRS_V3_Val0_0_1_bonbon(K, I) = 0 Then
                             Dim mtrx As New System.Drawing.Drawing2D.Matrix
@@ -125,8 +125,8 @@ Partial Public Class Form1
     ''' emitter's spawn counter.
     ''' </summary>
     Public Sub InitTeki1_1_LRS_V3_Val1_0_0()
-        For K = 0 To 64
-            For I = 0 To 59
+        For K = 0 To ch_Teki1_1_MAX
+            For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_0_MAX
                 ch_Teki1_1_LRS_V3_Val1_0_0_x(K, I) = Field_Width + 2550
                 ch_Teki1_1_LRS_V3_Val1_0_0_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_LRS_V3_Val1_0_0_dx(K, I) = 0
@@ -215,8 +215,8 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveTeki1_1_LRS_V3_Val1_0_0()     '斜め移
 
-        For K = 0 To 64
-            For I = 0 To 59
+        For K = 0 To ch_Teki1_1_MAX
+            For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_0_MAX
                 If ch_Teki1_1_LRS_V3_Val1_0_0_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
@@ -265,7 +265,7 @@ Partial Public Class Form1
         Dim grap As Graphics
         If m_Back_No = 2 Then
             For K = 56 To 56
-                For I = 0 To 59
+                For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_0_MAX
                     If ch_Teki1_1_LRS_V3_Val1_0_0_active(K, I) = 1 Then
                         If ch_Teki1_1_LRS_V3_Val1_0_0_bonbon(K, I) = 0 Then
                             Dim mtrx As New System.Drawing.Drawing2D.Matrix
@@ -285,8 +285,8 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub InitTeki1_1_LRS_V3_Val1_0_1()
-        For K = 0 To 64
-            For I = 0 To 59
+        For K = 0 To ch_Teki1_1_MAX
+            For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_1_MAX
                 ch_Teki1_1_LRS_V3_Val1_0_1_x(K, I) = Field_Width + 2550
                 ch_Teki1_1_LRS_V3_Val1_0_1_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_LRS_V3_Val1_0_1_dx(K, I) = 0
@@ -361,8 +361,8 @@ Partial Public Class Form1
     End Sub
     Public Sub MoveTeki1_1_LRS_V3_Val1_0_1()     '斜め移
 
-        For K = 0 To 64
-            For I = 0 To 59
+        For K = 0 To ch_Teki1_1_MAX
+            For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_1_MAX
                 If ch_Teki1_1_LRS_V3_Val1_0_1_active(K, I) = 1 Then
                     If m_Back_No = 2 Then
                         If K = 56 Then
@@ -410,7 +410,7 @@ Partial Public Class Form1
         Dim grap As Graphics
         If m_Back_No = 2 Then
             For K = 56 To 56
-                For I = 0 To 59
+                For I = 0 To ch_Teki1_1_LRS_V3_Val1_0_1_MAX
                     If ch_Teki1_1_LRS_V3_Val1_0_1_active(K, I) = 1 Then
                         If ch_Teki1_1_LRS_V3_Val1_0_1_bonbon(K, I) = 0 Then
                             Dim mtrx As New System.Drawing.Drawing2D.Matrix
@@ -432,9 +432,9 @@ Partial Public Class Form1
 
 
     Public Sub InitTeki1_1_CLR_V4_Val0_0_0()
-        For K = 0 To 64
+        For K = 0 To ch_Teki1_1_MAX
             ' This pattern has 80 slots per emitter, against 60 for the LRS patterns.
-            For I = 0 To 79
+            For I = 0 To ch_Teki1_1_CLR_V4_Val0_0_0_MAX
                 ch_Teki1_1_CLR_V4_Val0_0_0_x(K, I) = Field_Width + 2550
                 ch_Teki1_1_CLR_V4_Val0_0_0_y(K, I) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V4_Val0_0_0_dx(K, I) = 0

@@ -40,8 +40,8 @@ Partial Public Class Form1
     Sub MoveTeki1_1_CLR_V4_Val0_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64    'ｵﾌﾞｼﾞｪｸﾄ
-            For j = 0 To 79 'MAX値
+        For i = 0 To ch_Teki1_1_MAX    'ｵﾌﾞｼﾞｪｸﾄ
+            For j = 0 To ch_Teki1_1_CLR_V4_Val0_0_0_MAX 'MAX値
                 If ch_Teki1_1_CLR_V4_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
                         If i = 56 Then
@@ -106,7 +106,7 @@ Partial Public Class Form1
             ' Only object 56 on stage 1 is drawn here, while Move updates all 65 objects on any
             ' stage.
             For i = 56 To 56      'ｵﾌﾞｼﾞｪｸﾄ
-                For j = 0 To 79 'MAX値
+                For j = 0 To ch_Teki1_1_CLR_V4_Val0_0_0_MAX 'MAX値
                     If ch_Teki1_1_CLR_V4_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V4_Val0_0_0_bonbon(i, j) = 0 Then
                             Dim Gra3 As Graphics
@@ -138,8 +138,8 @@ Partial Public Class Form1
         ' for expired bullets.
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 79
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_CLR_V4_Val0_0_1_MAX
                 ch_Teki1_1_CLR_V4_Val0_0_1_x(i, j) = (Field_Width + 2550)
                 ch_Teki1_1_CLR_V4_Val0_0_1_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_CLR_V4_Val0_0_1_dx(i, j) = 0
@@ -222,8 +222,8 @@ Partial Public Class Form1
     Sub MoveTeki1_1_CLR_V4_Val0_0_1()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64    'ｵﾌﾞｼﾞｪｸﾄ
-            For j = 0 To 79 'MAX値
+        For i = 0 To ch_Teki1_1_MAX    'ｵﾌﾞｼﾞｪｸﾄ
+            For j = 0 To ch_Teki1_1_CLR_V4_Val0_0_1_MAX 'MAX値
                 If ch_Teki1_1_CLR_V4_Val0_0_1_active(i, j) = 1 Then
                     If m_Back_No = 1 Then
                         If i = 56 Then
@@ -273,7 +273,7 @@ Partial Public Class Form1
         Dim j As Integer
         If m_Back_No = 1 Then
             For i = 56 To 56      'ｵﾌﾞｼﾞｪｸﾄ
-                For j = 0 To 79 'MAX値
+                For j = 0 To ch_Teki1_1_CLR_V4_Val0_0_1_MAX 'MAX値
                     If ch_Teki1_1_CLR_V4_Val0_0_1_active(i, j) = 1 Then
                         If ch_Teki1_1_CLR_V4_Val0_0_1_bonbon(i, j) = 0 Then
                             Dim Gra3 As Graphics
@@ -298,8 +298,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_A_V5_Val0_0_0()
         Dim i As Integer
         Dim j As Integer
-        For i = 0 To 64
-            For j = 0 To 99
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                 ch_Teki1_1_A_V5_Val0_0_0_x(i, j) = (Field_Width + 2550)
                 ch_Teki1_1_A_V5_Val0_0_0_y(i, j) = (Field_Height - 10) / 2
                 ch_Teki1_1_A_V5_Val0_0_0_dx(i, j) = 0

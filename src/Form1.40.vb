@@ -6,8 +6,8 @@ Partial Public Class Form1
     ''' then test against the ship. The hit test therefore uses the new position.
     ''' </summary>
     Public Sub MoveTeki1_1_A_V5_Val0_0_0()
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 99
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                 If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                     If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 4 Then
                         'ellipse
@@ -76,7 +76,7 @@ Partial Public Class Form1
     Public Sub DrawTeki1_1_A_V5_Val0_0_0(ByVal CanvasWork As Bitmap)
         If m_Back_No = 1 Then
             For i As Integer = 19 To 22
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -101,7 +101,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 2 Then
             For i As Integer = 41 To 44
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -119,7 +119,7 @@ Partial Public Class Form1
                 Next
             Next
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -139,7 +139,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 3 Then
             For i As Integer = 50 To 54
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -159,7 +159,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             For i As Integer = 41 To 43
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -177,7 +177,7 @@ Partial Public Class Form1
                 Next
             Next
             For i As Integer = 56 To 56
-                For j As Integer = 0 To 99
+                For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_0_MAX
                     If ch_Teki1_1_A_V5_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_0_bonbon(i, j) = 0 Then
                             'GraStage
@@ -201,8 +201,8 @@ Partial Public Class Form1
     ''' timer cnt. The parked position matches the one Move uses for retired bullets.
     ''' </summary>
     Public Sub InitTeki1_1_A_V5_Val0_0_1()
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 99
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                 ch_Teki1_1_A_V5_Val0_0_1_x(i, j) = Field_Width + 2550
                 ch_Teki1_1_A_V5_Val0_0_1_y(i, j) = (Field_Height - 10) / 2.0
                 ch_Teki1_1_A_V5_Val0_0_1_dx(i, j) = 0
@@ -362,8 +362,8 @@ Partial Public Class Form1
     ''' It has no stage 3 branch.
     ''' </summary>
     Public Sub MoveTeki1_1_A_V5_Val0_0_1()
-        For i As Integer = 0 To 64
-            For j As Integer = 0 To 99
+        For i As Integer = 0 To ch_Teki1_1_MAX
+            For j As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                 If ch_Teki1_1_A_V5_Val0_0_1_active(i, j) = 1 Then
                     'ellipse
                     If j >= 0 And j <= 19 Then ch_Teki1_1_A_V5_Val0_0_1_dr(i, j) = Math.PI / 2.0 - (3 * ch_Teki1_1_Rt1_5(i)) * Math.PI / 180.0

@@ -26,7 +26,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             ' 敵A_弾5_1_画像を表示する
             For Kazu0 As Integer = 19 To 19 + 3
-                For Kazu1 As Integer = 0 To 99
+                For Kazu1 As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim g As Graphics
@@ -60,7 +60,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             ' 敵B_弾3_1_画像を表示する
             For Kazu0 As Integer = 41 To 44
-                For Kazu1 As Integer = 0 To 99
+                For Kazu1 As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim m As New System.Drawing.Drawing2D.Matrix
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 Next
             Next
             For Kazu0 As Integer = 56 To 56
-                For Kazu1 As Integer = 0 To 99
+                For Kazu1 As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim g As Graphics
@@ -106,7 +106,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' 敵D_弾5_1_画像を表示する
             For Kazu0 As Integer = 41 To 43
-                For Kazu1 As Integer = 0 To 99
+                For Kazu1 As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim m As New System.Drawing.Drawing2D.Matrix
@@ -127,7 +127,7 @@ Partial Public Class Form1
                 Next
             Next
             For Kazu0 As Integer = 56 To 56
-                For Kazu1 As Integer = 0 To 99
+                For Kazu1 As Integer = 0 To ch_Teki1_1_A_V5_Val0_0_1_MAX
                     If ch_Teki1_1_A_V5_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_A_V5_Val0_0_1_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim g As Graphics
@@ -157,7 +157,7 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V18_108_En_Val0_0_0()
         ' 敵エントリー_1のタイプ0 の初期化
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
-            For Kazu1 As Integer = 0 To 107
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                 ' Inactive shots are parked at x = Field_Width + 2550, y = (Field_Height - 10) / 2, the same spot
                 ' Move uses when it clears a shot.
                 ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = Field_Width + 2550
@@ -365,7 +365,7 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_V18_108_En_Val0_0_0()
         ' 敵エントリー_1のタイプ0 を移動する
         For Kazu0 As Integer = 9 To 19 + 45
-            For Kazu1 As Integer = 0 To 107
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                 If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                     ' エントリー移動
                     ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) += (ch_Teki1_1_V18_108_En_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1)))

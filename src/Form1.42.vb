@@ -20,7 +20,7 @@ Partial Public Class Form1
             ' the Fbs sprite.
             For Kazu0 As Integer = 9 To 11
 
-                For Kazu1 As Integer = 0 To 107
+                For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim mtx As New Drawing2D.Matrix
@@ -49,7 +49,7 @@ Partial Public Class Form1
 
             For Kazu0 As Integer = 25 To 36
 
-                For Kazu1 As Integer = 0 To 107
+                For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim mtx As New Drawing2D.Matrix
@@ -71,7 +71,7 @@ Partial Public Class Form1
 
             For Kazu0 As Integer = 56 To 56
 
-                For Kazu1 As Integer = 0 To 107
+                For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim mtx As New Drawing2D.Matrix
@@ -98,7 +98,7 @@ Partial Public Class Form1
             ' In stage 4, rows 41 to 43 use the Tg sprite and row 56 the Fbs sprite.
             For Kazu0 As Integer = 41 To 43
 
-                For Kazu1 As Integer = 0 To 107
+                For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim mtx As New Drawing2D.Matrix
@@ -121,7 +121,7 @@ Partial Public Class Form1
 
             For Kazu0 As Integer = 56 To 56
 
-                For Kazu1 As Integer = 0 To 107
+                For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_0_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(Kazu0, Kazu1) = 0 Then
                             Dim mtx As New Drawing2D.Matrix
@@ -151,8 +151,8 @@ Partial Public Class Form1
 
         ' Sets every slot, rows 0 to 64 and slots 0 to 107, to inactive and parked, and clears
         ' each row's wave timer. The arrays must hold at least these bounds.
-        For Kazu0 As Integer = 0 To 64
-            For Kazu1 As Integer = 0 To 107
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                 ' The parked position lies 2550 past Field_Width, beyond the right edge used by the
                 ' off-screen test in the move routine.
                 ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = Field_Width + 2550
@@ -386,8 +386,8 @@ Partial Public Class Form1
 
         ' These rows cover every turret row that the wave routine fires from: 9 to 11, 41 to 43
         ' and 56.
-        For Kazu0 As Integer = 9 To 64
-            For Kazu1 As Integer = 0 To 107
+        For Kazu0 As Integer = 9 To ch_Teki1_1_MAX
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                 If ch_Teki1_1_V18_108_En_Val0_0_1_active(Kazu0, Kazu1) = 1 Then
                     ' With dx and dy both 16, each step is 16 px along dr. For example, dr = PI/2
                     ' adds 16 to y, which is straight down.

@@ -25,7 +25,7 @@ Partial Public Class Form1
             '指定の敵に対して
             For cnt0 = 9 To 11
                 '指定の敵の弾すべてを描く
-                For cnt1 As Integer = 0 To 107
+                For cnt1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                     ' Only active shots whose bonbon is 0 are drawn.
                     If ch_Teki1_1_V18_108_En_Val0_0_1_active(cnt0, cnt1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(cnt0, cnt1) = 0 Then
@@ -58,7 +58,7 @@ Partial Public Class Form1
             '小物で撃つ
             For cnt0 = 56 To 56
                 '指定の敵の弾すべてを描く
-                For cnt1 As Integer = 0 To 107
+                For cnt1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_1_active(cnt0, cnt1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(cnt0, cnt1) = 0 Then
                             '敵の弾を回転させる
@@ -89,7 +89,7 @@ Partial Public Class Form1
             '指定の敵に対して
             For cnt0 = 41 To 43
                 '指定の敵の弾すべてを描く
-                For cnt1 As Integer = 0 To 107
+                For cnt1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_1_active(cnt0, cnt1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(cnt0, cnt1) = 0 Then
                             '敵の弾を回転させる
@@ -115,7 +115,7 @@ Partial Public Class Form1
             '小物で撃つ
             For cnt0 = 56 To 56
                 '指定の敵の弾すべてを描く
-                For cnt1 As Integer = 0 To 107
+                For cnt1 As Integer = 0 To ch_Teki1_1_V18_108_En_Val0_0_1_MAX
                     If ch_Teki1_1_V18_108_En_Val0_0_1_active(cnt0, cnt1) = 1 Then
                         If ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(cnt0, cnt1) = 0 Then
                             '敵の弾を回転させる
@@ -160,10 +160,10 @@ Partial Public Class Form1
 
         '初期化する
         '指定の敵に対して
-        For a = 0 To 64
+        For a = 0 To ch_Teki1_1_MAX
             '指定の敵の弾すべてを初期化する
             Dim b As Integer
-            For b = 0 To 35
+            For b = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                 '変数を初期化する
                 '敵を消す（T1V36V1無効に出現させない）
                 ch_Teki1_1_V36_Val0_0_0_x(a, b) = Field_Width + 2550
@@ -418,7 +418,7 @@ Partial Public Class Form1
             'マップ１
             ch_Teki1_1_V36_Val0_0_0_cnt(Kazu0) += 1
             Dim ie2 As Integer
-            For ie2 = 0 To 35
+            For ie2 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                 Call Put_Ptn_Teki1_1_V36_Val0_0_0(Kazu0, ie2)
             Next
             ' The reset comes after the firing loop, so shot 35 still fires at count 72. The next
@@ -436,10 +436,10 @@ Partial Public Class Form1
 
         '全データ移動
         '敵に対して
-        For cnt0 = 0 To 64
+        For cnt0 = 0 To ch_Teki1_1_MAX
             '指定の敵の弾すべてを移動させる
             Dim cnt1 As Integer
-            For cnt1 = 0 To 35
+            For cnt1 = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
                 '用意されている敵の画面状に表示
                 If ch_Teki1_1_V36_Val0_0_0_active(cnt0, cnt1) = 1 Then
                     '弾が存在する時
@@ -509,10 +509,10 @@ Partial Public Class Form1
 
         '初期化する
         '指定の敵に対して
-        For a = 0 To 64
+        For a = 0 To ch_Teki1_1_MAX
             '指定の敵の弾すべてを初期化する
             Dim b As Integer
-            For b = 0 To 35
+            For b = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
                 '変数を初期化する
                 '敵を消す（T1V36V1無効に出現させない）
                 ch_Teki1_1_V36_Val0_0_1_x(a, b) = Field_Width + 2550

@@ -185,8 +185,8 @@ Partial Public Class Form1
     Sub MoveTeki1_1_V36_Val0_0_1()
         ' Both arrays are walked over indices 0..64 and 0..35. Every V36 array must be sized to at
         ' least (64, 35), or this loop throws IndexOutOfRangeException.
-        For Kazu0 As Integer = 0 To 64                                                                          '検　討：敵機1(2)人型:65機まで
-            For Kazu1 As Integer = 0 To 35
+        For Kazu0 As Integer = 0 To ch_Teki1_1_MAX                                                                          '検　討：敵機1(2)人型:65機まで
+            For Kazu1 As Integer = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
                 If ch_Teki1_1_V36_Val0_0_1_active(Kazu0, Kazu1) = 1 Then                                        'ゲーム表示(0=表示しない 1=表示する)
                     ' dx and dy are both 14, so each shot moves 14 px per frame along dr. For
                     ' example, slot 9 gives +14 on x and about 0 on y.

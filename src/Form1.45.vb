@@ -26,7 +26,7 @@ Partial Public Class Form1
 
         Dim m As Integer
 
-        For m = 0 To 64
+        For m = 0 To ch_Teki1_1_MAX
 
             Dim img As Image = Nothing
             Dim w As Integer
@@ -61,7 +61,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_0_MAX
 
                     If ch_Teki1_1_V36_Val0_0_0_active(m, i) = 1 And ch_Teki1_1_V36_Val0_0_0_bonbon(m, i) = 0 Then
 
@@ -113,7 +113,7 @@ Partial Public Class Form1
 
                 ' Slots 0 to 35 are read for every row, so the second dimension must hold at least
                 ' 36.
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     ' A slot is drawn only when active is exactly 1 and bonbon is 0. Any other
                     ' value in either table hides the sprite.
@@ -160,7 +160,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -192,7 +192,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -229,7 +229,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -259,7 +259,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -289,7 +289,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -319,7 +319,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -386,7 +386,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -416,7 +416,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -447,7 +447,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -478,7 +478,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -508,7 +508,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -547,7 +547,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -577,7 +577,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -607,7 +607,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -637,7 +637,7 @@ Partial Public Class Form1
 
                 Dim i As Integer
 
-                For i = 0 To 35
+                For i = 0 To ch_Teki1_1_V36_Val0_0_1_MAX
 
                     If ch_Teki1_1_V36_Val0_0_1_active(m, i) = 1 Then
 
@@ -679,11 +679,11 @@ Partial Public Class Form1
 
         ' Row bound 64 means the first dimension of every YW table, and the length of the counter
         ' array, must be at least 65.
-        For n = 0 To 64
+        For n = 0 To ch_Teki1_1_MAX
 
             Dim i As Integer
 
-            For i = 0 To 39
+            For i = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
 
                 ' Every slot starts at the same point, 2550 pixels past Field_Width. With Field_Width = 270 the
                 ' start x is 2820.

@@ -13,8 +13,8 @@ Partial Public Class Form1
     Public Sub MoveTeki1_1_YW_V2_Val0_0_0()
         Dim c As Integer
         Dim c2 As Integer
-        For c = 0 To 64
-            For c2 = 0 To 39
+        For c = 0 To ch_Teki1_1_MAX
+            For c2 = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                 ' Inactive bullets skip everything, including the drt update. The drt value a
                 ' bullet holds when it becomes active therefore decides where in the cycle it
                 ' starts.

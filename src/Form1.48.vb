@@ -16,7 +16,7 @@ Partial Public Class Form1
         ' m_Back_No other than 1 to 4 draws nothing.
         If m_Back_No = 1 Then
             For k = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     ' An entry is drawn only when active is exactly 1 and bonbon is exactly 0. Any
                     ' other value skips it.
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
@@ -53,7 +53,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             For k = 41 To 44
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -73,7 +73,7 @@ Partial Public Class Form1
             ' Row 56 is drawn after rows 41 to 44, so where sprites overlap it appears on top of
             ' them. Keep this loop last to keep that layering.
             For k = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             For k = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -115,7 +115,7 @@ Partial Public Class Form1
 
         If m_Back_No = 4 Then
             For k = 26 To 28
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -133,7 +133,7 @@ Partial Public Class Form1
                 Next
             Next
             For k = 29 To 40
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -151,7 +151,7 @@ Partial Public Class Form1
                 Next
             Next
             For k = 41 To 43
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -169,7 +169,7 @@ Partial Public Class Form1
                 Next
             Next
             For k = 53 To 55
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -189,7 +189,7 @@ Partial Public Class Form1
             ' Row 56 is drawn last on this background, so its larger 66x48 sprite covers any
             ' overlapping sprites from rows 26 to 55.
             For k = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_YW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_YW_V2_Val0_0_0_active(k, j) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_0_bonbon(k, j) = 0 Then
                             mx = New Drawing2D.Matrix
@@ -214,8 +214,8 @@ Partial Public Class Form1
     ''' arrays must be at least 65 by 40, and cnt at least 65 long.
     ''' </summary>
     Public Sub InitTeki1_1_YW_V2_Val0_0_1()
-        For k = 0 To 64
-            For j = 0 To 39
+        For k = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                 ' Every entry starts at the same x, offset 2550 from Field_Width. For example, Field_Width = 100
                 ' gives x = 2650.
                 ch_Teki1_1_YW_V2_Val0_0_1_x(k, j) = Field_Width + 2550

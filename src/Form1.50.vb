@@ -14,8 +14,8 @@ Partial Public Class Form1
         ' Every cell of a 65-by-40 grid is visited, so all group 1 arrays must be allocated to at
         ' least that size before the first call. Only cells whose active is 1 move, and an
         ' m_Back_No outside 1 to 4 gives no steering.
-        For tc1 As Integer = 0 To 64
-            For tc2 As Integer = 0 To 39
+        For tc1 As Integer = 0 To ch_Teki1_1_MAX
+            For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                 If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
 
                     '********************************************
@@ -284,7 +284,7 @@ Partial Public Class Form1
         ' are not drawn here. An enemy whose bonbon is not 0 is skipped.
         If (m_Back_No = 1) Then
             For tc1 As Integer = 56 To 56
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
                             Dim g As System.Drawing.Graphics
@@ -324,7 +324,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 2) Then
             For tc1 As Integer = 56 To 56
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
                             Dim g As System.Drawing.Graphics
@@ -353,7 +353,7 @@ Partial Public Class Form1
 
         If (m_Back_No = 3) Then
             For tc1 As Integer = 56 To 56
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
                             Dim g As System.Drawing.Graphics
@@ -385,7 +385,7 @@ Partial Public Class Form1
             ' Stage 4 draws three row sets, each with its own sprite size, always offset by half
             ' that size.
             For tc1 As Integer = 26 To 28
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
 
@@ -411,7 +411,7 @@ Partial Public Class Form1
             Next
 
             For tc1 As Integer = 41 To 43
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
 
@@ -437,7 +437,7 @@ Partial Public Class Form1
             Next
 
             For tc1 As Integer = 56 To 56
-                For tc2 As Integer = 0 To 39
+                For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_1_MAX
                     If (ch_Teki1_1_YW_V2_Val0_0_1_active(tc1, tc2) = 1) Then
                         If (ch_Teki1_1_YW_V2_Val0_0_1_bonbon(tc1, tc2) = 0) Then
                             Dim g As System.Drawing.Graphics
@@ -471,8 +471,8 @@ Partial Public Class Form1
     ''' by 40, and the per-row count at least 65 long, before the call.
     ''' </summary>
     Sub InitTeki1_1_YW_V2_Val0_0_2()
-        For tc1 As Integer = 0 To 64
-            For tc2 As Integer = 0 To 39
+        For tc1 As Integer = 0 To ch_Teki1_1_MAX
+            For tc2 As Integer = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
                 ch_Teki1_1_YW_V2_Val0_0_2_x(tc1, tc2) = Field_Width + 2550
                 ch_Teki1_1_YW_V2_Val0_0_2_y(tc1, tc2) = (Field_Height - 10) / 2
                 ch_Teki1_1_YW_V2_Val0_0_2_dx(tc1, tc2) = 0

@@ -22,7 +22,7 @@ Partial Public Class Form1
 		' Rows run 0 to 64 (56 + 8) and columns 0 to 39, so every _0_2 array must be allocated
 		' to at least (64, 39).
 		For i = 0 To 56 + 8 '//;敵
-			For j = 0 To 39
+			For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 				If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 
 					' Only the listed rows are steered per stage. All active rows still move,
@@ -275,7 +275,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 
 		If m_Back_No = 1 Then '//;Back1
 			For i = 56 To 56 Step 1 '//;敵 >>上のMOVEと同じ値にすること
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim gr As Graphics
@@ -306,7 +306,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 
 		If m_Back_No = 2 Then '//;Back2
 			For i = 56 To 56 Step 1 '//;敵 >>上のMOVEと同じ値にすること
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim gr As Graphics
@@ -328,7 +328,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 
 		If m_Back_No = 3 Then '//;Back3
 			For i = 56 To 56 Step 1 '//;敵 >>上のMOVEと同じ値にすること
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim gr As Graphics
@@ -352,7 +352,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 			' Rows 26 to 28 and 41 to 43 are looped separately because each group draws a
 			' different image. Keep them matching the row test in Move.
 			For i = 0 + 1 * 26 To 2 + 1 * 26 Step 1
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim ms As New System.Drawing.Drawing2D.Matrix()
@@ -372,7 +372,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 				Next j
 			Next i
 			For i = 0 + 1 * 41 To 2 + 1 * 41 Step 1
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim ms As New System.Drawing.Drawing2D.Matrix()
@@ -392,7 +392,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 				Next j
 			Next i
 			For i = 56 To 56 Step 1 '//;敵 >>上のMOVEと同じ値にすること
-				For j = 0 To 39
+				For j = 0 To ch_Teki1_1_YW_V2_Val0_0_2_MAX
 					If ch_Teki1_1_YW_V2_Val0_0_2_active(i, j) = 1 Then '//;稼働
 						If ch_Teki1_1_YW_V2_Val0_0_2_bonbon(i, j) = 0 Then
 							Dim gr As Graphics
@@ -422,7 +422,7 @@ ByVal CanvasWork As System.Drawing.Bitmap
 	Public Sub InitTeki1_1_YW_V2_Val0_0_3()
 
 		For i = 0 To 56 + 8 '//;敵
-			For j = 0 To 39
+			For j = 0 To ch_Teki1_1_YW_V2_Val0_0_3_MAX
 				ch_Teki1_1_YW_V2_Val0_0_3_x(i, j) = Field_Width + 2550
 				ch_Teki1_1_YW_V2_Val0_0_3_y(i, j) = (Field_Height - 10) / 2
 				ch_Teki1_1_YW_V2_Val0_0_3_dx(i, j) = 0

@@ -143,8 +143,8 @@ Partial Public Class Form1
         Dim i1 As Integer
         Dim i2 As Integer
         ' These bounds require every shot array to be dimensioned to at least (64, 39).
-        For i1 = 0 To 64
-            For i2 = 0 To 39
+        For i1 = 0 To ch_Teki1_1_MAX
+            For i2 = 0 To ch_Teki1_1_YW_V2_Val0_0_3_MAX
                 'Active=1:表示
                 If ch_Teki1_1_YW_V2_Val0_0_3_active(i1, i2) = 1 Then
                     'ゲーム面
@@ -310,7 +310,7 @@ Partial Public Class Form1
         Dim i2 As Integer
         If m_Back_No = 1 Then
             For i1 = 56 To 56
-                For i2 = 0 To 39
+                For i2 = 0 To ch_Teki1_1_YW_V2_Val0_0_3_MAX
                     'Active=1:表示
                     If ch_Teki1_1_YW_V2_Val0_0_3_active(i1, i2) = 1 Then
                         ' Only slots with bonbon = 0 are drawn, and Put resets bonbon to 0 on
@@ -345,7 +345,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             ' ステップ1
             For i1 = 41 To 43
-                For i2 = 0 To 39
+                For i2 = 0 To ch_Teki1_1_YW_V2_Val0_0_3_MAX
                     'Active=1:表示
                     If ch_Teki1_1_YW_V2_Val0_0_3_active(i1, i2) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_3_bonbon(i1, i2) = 0 Then
@@ -375,7 +375,7 @@ Partial Public Class Form1
             Next
             ' ステップ2
             For i1 = 56 To 56
-                For i2 = 0 To 39
+                For i2 = 0 To ch_Teki1_1_YW_V2_Val0_0_3_MAX
                     'Active=1:表示
                     If ch_Teki1_1_YW_V2_Val0_0_3_active(i1, i2) = 1 Then
                         If ch_Teki1_1_YW_V2_Val0_0_3_bonbon(i1, i2) = 0 Then
@@ -416,8 +416,8 @@ Partial Public Class Form1
         '初期化
         Dim i1 As Integer
         Dim i2 As Integer
-        For i1 = 0 To 64
-            For i2 = 0 To 39
+        For i1 = 0 To ch_Teki1_1_MAX
+            For i2 = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                 '状態値;位置座標X
                 ch_Teki1_1_BW_V2_Val0_0_0_x(i1, i2) = Field_Width + 2550
                 '状態値;位置座標Y

@@ -11,8 +11,8 @@ Partial Public Class Form1
         ' Both bounds are inclusive, so each array must be at least 65 by 40. ChXA picks the
         ' group, and the stage blocks choose their path by it. ChXB picks the projectile within
         ' the group.
-        For ChXA As Integer = 0 To 64
-            For ChXB As Integer = 0 To 39
+        For ChXA As Integer = 0 To ch_Teki1_1_MAX
+            For ChXB As Integer = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                 ' Inactive slots are skipped entirely, so their timer, angle and position stay as
                 ' they were.
                 If ch_Teki1_1_BW_V2_Val0_0_0_active(ChXA, ChXB) = 1 Then

@@ -19,7 +19,7 @@ Partial Public Class Form1
             Dim pointRotation As Drawing2D.Matrix
 
             For i = 19 To 22
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -58,7 +58,7 @@ Partial Public Class Form1
             ' Rows 23 to 29 are drawn after the first range, so they cover any overlapping enemies
             ' drawn before them.
             For i = 23 To 29
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -83,7 +83,7 @@ Partial Public Class Form1
             ' Only row 56 uses this sprite in stage 1. Stage 2 draws the same row with a different
             ' sprite.
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -119,7 +119,7 @@ Partial Public Class Form1
             ' The stage 2 ranges are 0 to 5, 37 to 40, 41 to 44, 45 to 54 and 56. Rows 6 to 36 and
             ' row 55 are not drawn in this stage.
             For i = 0 To 5
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -142,7 +142,7 @@ Partial Public Class Form1
             Next
 
             For i = 37 To 40
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -165,7 +165,7 @@ Partial Public Class Form1
             Next
 
             For i = 41 To 44
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -188,7 +188,7 @@ Partial Public Class Form1
             Next
 
             For i = 45 To 54
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -211,7 +211,7 @@ Partial Public Class Form1
             Next
 
             For i = 56 To 56
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -245,7 +245,7 @@ Partial Public Class Form1
             Dim pointRotation As Drawing2D.Matrix
 
             For i = 9 To 11
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -270,7 +270,7 @@ Partial Public Class Form1
             ' This block follows rows 9 to 11 on purpose. Reordering the blocks changes which
             ' sprites cover which.
             For i = 6 To 8
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -293,7 +293,7 @@ Partial Public Class Form1
             Next
 
             For i = 50 To 54
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -327,7 +327,7 @@ Partial Public Class Form1
             Dim pointRotation As Drawing2D.Matrix
 
             For i = 26 To 28
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -352,7 +352,7 @@ Partial Public Class Form1
             Next
 
             For i = 29 To 40
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -375,7 +375,7 @@ Partial Public Class Form1
             Next
 
             For i = 41 To 43
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -398,7 +398,7 @@ Partial Public Class Form1
             Next
 
             For i = 53 To 55
-                For j = 0 To 39
+                For j = 0 To ch_Teki1_1_BW_V2_Val0_0_0_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_0_active(i, j) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_0_bonbon(i, j) = 0 Then
                             pointRotation = New Drawing2D.Matrix()
@@ -434,8 +434,8 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
 
-        For i = 0 To 64
-            For j = 0 To 39
+        For i = 0 To ch_Teki1_1_MAX
+            For j = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
                 ' Every enemy starts at the same x, 2550 past Field_Width, until it is placed again.
                 ch_Teki1_1_BW_V2_Val0_0_1_x(i, j) = Field_Width + (10 * 255)
                 ' y starts at the midpoint of Field_Height - 10. For example, Field_Height = 110 gives 50. The

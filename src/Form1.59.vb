@@ -9,9 +9,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub MoveTeki1_1_BW_V2_Val0_0_1()
         Dim i2, i3 As Integer
-        For i2 = 0 To 64
+        For i2 = 0 To ch_Teki1_1_MAX
             ' This runs over slots 0 to 39: two halves of 20.
-            For i3 = 0 To 19 * 2 + 1
+            For i3 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
                 If ch_Teki1_1_BW_V2_Val0_0_1_active(i2, i3) = 1 Then
 
                     If m_Back_No = 1 Then

@@ -365,7 +365,7 @@ Partial Public Class Form1
     Public Sub InitJiki1_1Shot1_1()
         ' 100 slots (0-99) match the five bands of 20 used by PutJiki1_1Shot1_1. Stb's second
         ' index runs 0..64.
-        For i As Integer = 0 To 99
+        For i As Integer = 0 To ch_Jiki1_1_Shot1_1_MAX
             ch_Jiki1_1_Shot1_1_Px(i) = -5550
             ch_Jiki1_1_Shot1_1_Py(i) = -5550
             ch_Jiki1_1_Shot1_1_Dx(i) = 0
@@ -377,7 +377,7 @@ Partial Public Class Form1
             ch_Jiki1_1_Shot1_1_Active(i) = 0
             ch_Jiki1_1_Shot1_1_Acnt(i) = 0
             ch_Jiki1_1_Shot1_1_Stf(i) = 0
-            For j As Integer = 0 To 64
+            For j As Integer = 0 To ch_Teki1_1_MAX
                 ch_Jiki1_1_Shot1_1_Stb(i, j) = 0
             Next
         Next

@@ -19,7 +19,7 @@ Partial Public Class Form1
             ' across all 40 slots per parent.
             For k0 = 56 To 56
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     ' Only active shots that are not exploding (bonbon 0) are drawn.
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
@@ -68,7 +68,7 @@ Partial Public Class Form1
             ' width and height.
             For k0 = 41 To 44
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -101,7 +101,7 @@ Partial Public Class Form1
 
             For k0 = 48 To 54
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -139,7 +139,7 @@ Partial Public Class Form1
 
             For k0 = 9 To 11
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
 
             For k0 = 50 To 54
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -210,7 +210,7 @@ Partial Public Class Form1
 
             For k0 = 26 To 28
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -243,7 +243,7 @@ Partial Public Class Form1
 
             For k0 = 41 To 43
 
-                For k1 = 0 To 39
+                For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_1_MAX
 
                     If ch_Teki1_1_BW_V2_Val0_0_1_active(k0, k1) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_1_bonbon(k0, k1) = 0 Then
@@ -287,9 +287,9 @@ Partial Public Class Form1
 
         ' Resets all 65 parents by 40 slots. Every slot becomes inactive, so the next Put call for
         ' it goes through. x and y hold fixed values until a spawn overwrites them.
-        For k0 = 0 To 64
+        For k0 = 0 To ch_Teki1_1_MAX
 
-            For k1 = 0 To 39
+            For k1 = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                 ch_Teki1_1_BW_V2_Val0_0_2_x(k0, k1) = Field_Width + 2550
                 ch_Teki1_1_BW_V2_Val0_0_2_y(k0, k1) = (Field_Height - 10) / 2
                 ch_Teki1_1_BW_V2_Val0_0_2_dx(k0, k1) = 0

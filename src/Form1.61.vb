@@ -11,7 +11,7 @@ Partial Public Class Form1
 
     Sub InitTeki1_1_BW_V2_Val0_0_3()
         Dim j, i As Integer
-        For j = 0 To 64
+        For j = 0 To ch_Teki1_1_MAX
             For i = 0 To 40 - 1
                 ' Parks the slot far to the right of the background, at its vertical middle.
                 ch_Teki1_1_BW_V2_Val0_0_3_x(j, i) = Field_Width + 2550
@@ -150,7 +150,7 @@ Partial Public Class Form1
     '------------------------------------------------------------
     Sub MoveTeki1_1_BW_V2_Val0_0_3()
         Dim j, i As Integer
-        For j = 0 To 64
+        For j = 0 To ch_Teki1_1_MAX
             For i = 0 To 40 - 1
                 If ch_Teki1_1_BW_V2_Val0_0_3_active(j, i) = 1 Then
                     If m_Back_No = 1 Then

@@ -5,7 +5,7 @@ Partial Public Class Form1
     Sub MoveJiki1_1Shot1_1()
         Dim a As Integer
         Dim py As Integer
-        For a = 0 To 99
+        For a = 0 To ch_Jiki1_1_Shot1_1_MAX
             ' Only slots whose Active is exactly 1 are steered, moved and hit-tested. This method
             ' clears Active when a shot leaves the area or hits, and never sets it back to 1.
             If ch_Jiki1_1_Shot1_1_Active(a) = 1 Then
@@ -716,7 +716,7 @@ Partial Public Class Form1
                 ' Every active shot is tested against enemies 0 to 64. Clearing Active on a hit
                 ' does not end this loop, so one shot can mark several overlapping enemies in the
                 ' same call.
-                For py = 0 To 64
+                For py = 0 To ch_Teki1_1_MAX
                     If py >= 0 And py <= 54 Then
                         ' The overlap test treats the shot as a 30 by 30 box at Px, Py and the
                         ' enemy as 30 wide by 60 tall, and touching edges count as a hit. For an

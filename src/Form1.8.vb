@@ -11,7 +11,7 @@ Partial Public Class Form1
     Sub DisplayJiki1_1Shot1_1(ByVal CanvasWork As Bitmap)
         Using g As Graphics = Graphics.FromImage(CanvasWork)
         ' The shot slots are 0 to 99, so every per-shot array read below must reach index 99.
-        For a = 0 To 99
+        For a = 0 To ch_Jiki1_1_Shot1_1_MAX
             ' Only slots marked 1 are drawn or hit-tested. Any other value, zero included, skips
             ' the slot entirely.
             If ch_Jiki1_1_Shot1_1_Active(a) = 1 Then
@@ -399,7 +399,7 @@ Partial Public Class Form1
                 End Select
                 ' Enemy slots are 0 to 64. A shot and enemy pair is only tested when
                 ' ch_Jiki1_1_Shot1_1_Stb(a, b) is 1.
-                For b = 0 To 64
+                For b = 0 To ch_Teki1_1_MAX
                     If ch_Jiki1_1_Shot1_1_Stb(a, b) = 1 Then
                         ' The enemy must have a Py of -120 or more and a BonBon of 0. The shot
                         ' point must then lie within 30 either side of the enemy's Px, and between

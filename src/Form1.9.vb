@@ -8,9 +8,9 @@ Partial Public Class Form1
         Dim ch_Jiki1_1_Stb1 As Integer         'Jiki1_1の種類
         Dim ch_Jiki1_1_Shot1 As Integer        'Jiki1_1のショット数
         Dim ch_Jiki1_1_Shot_Cnt1 As Integer    'Jiki1_1ショット発射個数
-        For ch_Jiki1_1_Stb1 = 0 To 64
-            For ch_Jiki1_1_Shot1 = 0 To 99
-                For ch_Jiki1_1_Shot_Cnt1 = 0 To 7
+        For ch_Jiki1_1_Stb1 = 0 To ch_Teki1_1_MAX
+            For ch_Jiki1_1_Shot1 = 0 To ch_Jiki1_1_Shot1_1_MAX
+                For ch_Jiki1_1_Shot_Cnt1 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     ' The parking point lies far outside the bounds that remove fragments, so a
                     ' parked slot is never mistaken for one in play.
                     ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Jiki1_1_Stb1, ch_Jiki1_1_Shot1, ch_Jiki1_1_Shot_Cnt1) = -2550
@@ -33,9 +33,9 @@ Partial Public Class Form1
         Dim ch_Jiki1_1_Shot1 As Integer        'Jiki1_1のショット数
         Dim ch_Jiki1_1_Shot_Cnt1 As Integer    'Jiki1_1ショット発射個数
 
-        For ch_Jiki1_1_Stb1 = 0 To 64
-            For ch_Jiki1_1_Shot1 = 0 To 99
-                For ch_Jiki1_1_Shot_Cnt1 = 0 To 7
+        For ch_Jiki1_1_Stb1 = 0 To ch_Teki1_1_MAX
+            For ch_Jiki1_1_Shot1 = 0 To ch_Jiki1_1_Shot1_1_MAX
+                For ch_Jiki1_1_Shot_Cnt1 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     'ch_Jiki1_1_Active = 0で、ch_Jiki1_1_Shot1_1_Stbが1なら、発射する
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Jiki1_1_Stb1, ch_Jiki1_1_Shot1, ch_Jiki1_1_Shot_Cnt1) = 0 And _
                         ch_Jiki1_1_Shot1_1_Stb(ch_Jiki1_1_Shot1, ch_Jiki1_1_Stb1) = 1 Then
@@ -96,9 +96,9 @@ Partial Public Class Form1
         Dim ch_Jiki1_1_Shot1 As Integer        'Jiki1_1のショット数
         Dim ch_Jiki1_1_Shot_Cnt1 As Integer    'Jiki1_1ショット発射個数
 
-        For ch_Jiki1_1_Stb1 = 0 To 64
-            For ch_Jiki1_1_Shot1 = 0 To 99
-                For ch_Jiki1_1_Shot_Cnt1 = 0 To 7
+        For ch_Jiki1_1_Stb1 = 0 To ch_Teki1_1_MAX
+            For ch_Jiki1_1_Shot1 = 0 To ch_Jiki1_1_Shot1_1_MAX
+                For ch_Jiki1_1_Shot_Cnt1 = 0 To ch_Jiki1_1_Stb1_1_Shot1_1_MAX
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Jiki1_1_Stb1, ch_Jiki1_1_Shot1, ch_Jiki1_1_Shot_Cnt1) = 1 Then
                         Dim gra As Graphics = Graphics.FromImage(CanvasWork)
                         ' The source is an 8x8 tile at x = 8 * fragment index, so the image holds
@@ -137,7 +137,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1()
         Dim ch_Teki1_1 As Integer
-        For ch_Teki1_1 = 0 To 64
+        For ch_Teki1_1 = 0 To ch_Teki1_1_MAX
             'Teki1_1の最初の出現位置テーブル
             ch_Teki1_1_Px(ch_Teki1_1) = (Me.Field_Width - 30) / 2 + WG
             ' Starts far above the screen so an idle enemy is not in view.

@@ -30,8 +30,8 @@ Partial Public Class Form1
         Dim f As Integer
 
         ' These bounds must match the array sizes.
-        For e = 0 To 64
-            For f = 0 To 39
+        For e = 0 To ch_Teki1_1_MAX
+            For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                 If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
 
                     ' Within a stage the row ranges do not overlap, so each bullet is steered at
@@ -208,7 +208,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
 
             e = 56
-            For f = 0 To 39
+            For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                 If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                     If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 
@@ -241,7 +241,7 @@ Partial Public Class Form1
             ' Rows 41-44 and then row 56 each use their own sprite, matching the two steering
             ' groups of stage 2 in Move.
             For e = 41 To 44
-                For f = 0 To 39
+                For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
             Next
 
             e = 56
-            For f = 0 To 39
+            For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                 If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                     If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 
@@ -292,7 +292,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             For e = 50 To 54
-                For f = 0 To 39
+                For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 
@@ -320,7 +320,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             'VAL01 TG
             For e = 26 To 28
-                For f = 0 To 39
+                For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 
@@ -341,7 +341,7 @@ Partial Public Class Form1
             Next
 
             For e = 41 To 43
-                For f = 0 To 39
+                For f = 0 To ch_Teki1_1_BW_V2_Val0_0_2_MAX
                     If ch_Teki1_1_BW_V2_Val0_0_2_active(e, f) = 1 Then
                         If ch_Teki1_1_BW_V2_Val0_0_2_bonbon(e, f) = 0 Then
 

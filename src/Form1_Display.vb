@@ -218,7 +218,7 @@ Partial Public Class Form1
             ' The loop reads indices 0 to 64, so ch_Teki1_1_BonBon_Cnt must hold at least 65
             ' elements or this throws IndexOutOfRangeException. Every bar is drawn at the same
             ' spot in the same colour, so the visible fill is the longest of the 65.
-            For i As Integer = 0 To 64
+            For i As Integer = 0 To ch_Teki1_1_MAX
                 g.DrawString("BAKUHATU", f3, sb3, pt3)
                 ' This bar rises and falls like the BladeCircle bar but at 18 px per step: 0..10
                 ' grows it up to 180 px, and 11..20 brings it back from 180 to 18. The fill starts
