@@ -113,458 +113,456 @@ Partial Public Class Form1
     ''' array below uses that same index for the same shot. Px and Py are Double while Dx and Dy are
     ''' Integer, so positions can hold fractions but the stored steps cannot.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_1_Px(99) As Double
-    Dim ch_Jiki1_1_Shot1_1_Py(99) As Double
-    Dim ch_Jiki1_1_Shot1_1_Dx(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Dy(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Drt(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Dr(99) As Double
-    Dim ch_Jiki1_1_Shot1_1_Drt2(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Dr2(99) As Double
-    Dim ch_Jiki1_1_Shot1_1_Active(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Acnt(99) As Integer
-    Dim ch_Jiki1_1_Shot1_1_Stf(99) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Px(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Dim ch_Jiki1_1_Shot1_1_Py(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Dim ch_Jiki1_1_Shot1_1_Dx(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Dy(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Drt(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Dr(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Dim ch_Jiki1_1_Shot1_1_Drt2(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Dr2(ch_Jiki1_1_Shot1_1_MAX) As Double
+    Dim ch_Jiki1_1_Shot1_1_Active(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Acnt(ch_Jiki1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Stf(ch_Jiki1_1_Shot1_1_MAX) As Integer
     ''' <summary>
     ''' The second bound of 64 gives 65 entries per shot, the same 0 to 64 range as the ch_Teki1_1
     ''' arrays.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_1_Stb(99, 64) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Stb(ch_Jiki1_1_Shot1_1_MAX, ch_Teki1_1_MAX) As Integer
     Dim ch_Jiki1_1_Shot1_1_No As Integer = 1
     Dim ch_Jiki1_2_Shot1_1_No As Integer = 1
     ''' <summary>
     ''' The dimensions (64, 99, 7) match the 65 enemy indices and the 100 shot slots, with 8 entries
     ''' per pair. That makes 65 × 100 × 8 = 52,000 Integers per array. The six arrays take 52,000 ×
-    ''' 4 × 6 = 1,248,000 bytes, allocated when the form is constructed. Changing the enemy or shot
-    ''' counts means changing these bounds to match.
+    ''' 4 × 6 = 1,248,000 bytes, allocated when the form is constructed.
     ''' </summary>
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(64, 99, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Py(64, 99, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(64, 99, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dy(64, 99, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(64, 99, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(64, 99, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Py(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dy(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(ch_Teki1_1_MAX, ch_Jiki1_1_Shot1_1_MAX, ch_Jiki1_1_Stb1_1_Shot1_1_MAX) As Integer
     ''' <summary>
     ''' Player explosion pieces use 129 slots, 0 through 128. All ten arrays in this group share
     ''' that index.
     ''' </summary>
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_y(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dy(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(128) As Double
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_drt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(128) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dy(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Double
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_drt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
     ''' <summary>
     ''' Each per-enemy array has bound 64, giving 65 slots, 0 through 64. The first dimension of
-    ''' every two-dimensional ch_Teki1_1 array below uses the same range. Growing the enemy count
-    ''' means changing all of them together, or indexes past 64 raise IndexOutOfRangeException.
+    ''' every two-dimensional ch_Teki1_1 array below uses the same range.
     ''' </summary>
-    Dim ch_Teki1_1_Px(64) As Integer
-    Dim ch_Teki1_1_Py(64) As Integer
-    Dim ch_Teki1_1_Dx(64) As Integer
-    Dim ch_Teki1_1_Dy(64) As Integer
-    Dim ch_Teki1_1_BonBon(64) As Integer
-    Dim ch_Teki1_1_BonBon_Cnt(64) As Integer
-    Dim ch_Teki1_1_Active(64) As Integer
-    Dim ch_Teki1_1_Mrt1_1(64) As Integer
-    Dim ch_Teki1_1_Mr1_1(64) As Integer
-    Dim ch_Teki1_1_Drt1_1(64) As Integer
-    Dim ch_Teki1_1_Dr1_1(64) As Integer
-    Dim ch_Teki1_1_Rt1_1(64) As Integer
-    Dim ch_Teki1_1_Rot1_1(64) As Integer
-    Dim ch_Teki1_1_Rt1_2(64) As Integer
-    Dim ch_Teki1_1_Rot1_2(64) As Integer
-    Dim ch_Teki1_1_Rt1_3(64) As Integer
-    Dim ch_Teki1_1_Rot1_3(64) As Integer
-    Dim ch_Teki1_1_Rt1_4(64) As Integer
-    Dim ch_Teki1_1_Rt1_5(64) As Integer
-    Dim ch_Teki1_1_Rt1_6(64) As Integer
-    Dim ch_Teki1_1_Rt1_7(64) As Integer
-    Dim ch_Teki1_1_Rt1_8(64) As Integer
-    Dim ch_Teki1_1_Rt1_9(64) As Integer
-    Dim ch_Teki1_1_Rt1_10(64) As Integer
-    Dim ch_Teki1_1_Sxyt1_1(64) As Integer
-    Dim ch_Teki1_1_Sx1_1(64) As Integer
-    Dim ch_Teki1_1_Sx1_2(64) As Integer
-    Dim ch_Teki1_1_Sy1_1(64) As Integer
-    Dim ch_Teki1_1_Sy1_2(64) As Integer
-    Dim ch_Teki1_1_BkfCt1_1(64) As Integer
-    Dim ch_Teki1_1_BkfCnt1_1(64) As Integer
-    Dim ch_Teki1_1_Acnt1_1(64) As Integer
-    Dim ch_Teki1_1_Acn1_1(64) As Integer
+    Dim ch_Teki1_1_Px(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Py(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dx(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dy(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BonBon(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Active(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Mrt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Mr1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Drt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dr1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_3(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_3(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_4(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_5(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_6(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_7(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_8(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_9(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_10(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sxyt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sx1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sx1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sy1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sy1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BkfCt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BkfCnt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Acnt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Acn1_1(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Each enemy gets 65 explosion pieces, so each array holds 65 × 65 = 4,225 entries. The
     ''' matching _cnt array below keeps one value per enemy, not per piece.
     ''' </summary>
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_y(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dy(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(64, 64) As Double
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_drt(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_active(64, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(64) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Double
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Every bullet set from here on follows one layout: the first index is the enemy (0 to 64) and
     ''' the second is the bullet slot. x, y and dr are Double; the rest are Integer. Each set also
     ''' has its own _cnt array with one entry per enemy. Slots per enemy by set: V1 20, V2 40, V3
     ''' 60, V4 80, V5 100, V18_108 108, V36 36.
     ''' </summary>
-    Dim ch_Teki1_1_C_V1_Val0_0_0_x(64, 19) As Double
-    Dim ch_Teki1_1_C_V1_Val0_0_0_y(64, 19) As Double
-    Dim ch_Teki1_1_C_V1_Val0_0_0_dx(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_dy(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_dr(64, 19) As Double
-    Dim ch_Teki1_1_C_V1_Val0_0_0_drt(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_acnt(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_stf(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_bonbon(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_bonbon_cnt(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_active(64, 19) As Integer
-    Dim ch_Teki1_1_C_V1_Val0_0_0_cnt(64) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V1_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V1_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V1_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V1_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' C_V2 has four sets, Val0 through Val3, each of 65 × 40 = 2,600 slots. The sets share a shape
     ''' but no storage, so filling one leaves the others untouched.
     ''' </summary>
-    Dim ch_Teki1_1_C_V2_Val0_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val0_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val0_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val0_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val1_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val1_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val1_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val1_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val2_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val2_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val2_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val2_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val3_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val3_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_C_V2_Val3_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_C_V2_Val3_0_0_cnt(64) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val2_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val2_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val2_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val2_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val2_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val3_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val3_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Double
+    Dim ch_Teki1_1_C_V2_Val3_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_C_V2_Val3_0_0_MAX) As Integer
+    Dim ch_Teki1_1_C_V2_Val3_0_0_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' CLR_V3 and LRS_V3 use a bound of 59, giving 60 slots per enemy and 3,900 per array. The
     ''' _0_0_0 and _0_0_1 sets are separate arrays of the same shape.
     ''' </summary>
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_x(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_y(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dx(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dy(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dr(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_drt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_stf(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_active(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_x(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_y(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dx(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dy(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dr(64, 59) As Double
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_drt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_stf(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_active(64, 59) As Integer
-    Dim ch_Teki1_1_CLR_V3_Val0_0_1_cnt(64) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_x(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_y(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dx(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dy(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dr(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_drt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_stf(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_active(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_x(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_y(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dx(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dy(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dr(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_drt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_stf(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_active(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val0_0_1_cnt(64) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_x(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_y(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dx(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dy(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dr(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_drt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_stf(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_active(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_x(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_y(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dx(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dy(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dr(64, 59) As Double
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_drt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_acnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_stf(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_bonbon(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_bonbon_cnt(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_active(64, 59) As Integer
-    Dim ch_Teki1_1_LRS_V3_Val1_0_1_cnt(64) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V3_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_0_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Double
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_LRS_V3_Val1_0_1_MAX) As Integer
+    Dim ch_Teki1_1_LRS_V3_Val1_0_1_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' CLR_V4 uses a bound of 79, giving 80 slots per enemy and 5,200 per array.
     ''' </summary>
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_x(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_y(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dx(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dy(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dr(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_drt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_acnt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_stf(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_bonbon(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_bonbon_cnt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_active(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_x(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_y(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dx(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dy(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dr(64, 79) As Double
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_drt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_acnt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_stf(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_bonbon(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_bonbon_cnt(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_active(64, 79) As Integer
-    Dim ch_Teki1_1_CLR_V4_Val0_0_1_cnt(64) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_CLR_V4_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_CLR_V4_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' A_V5 uses a bound of 99, giving 100 slots per enemy and 6,500 per array.
     ''' </summary>
-    Dim ch_Teki1_1_A_V5_Val0_0_0_x(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_0_y(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_0_dx(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_dy(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_dr(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_0_drt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_acnt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_stf(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_bonbon(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_bonbon_cnt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_active(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_x(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_1_y(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_1_dx(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_dy(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_dr(64, 99) As Double
-    Dim ch_Teki1_1_A_V5_Val0_0_1_drt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_acnt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_stf(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_bonbon(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_bonbon_cnt(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_active(64, 99) As Integer
-    Dim ch_Teki1_1_A_V5_Val0_0_1_cnt(64) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_A_V5_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_A_V5_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_A_V5_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' A bound of 107 gives 108 slots per enemy, so 65 × 108 = 7,020 per array. One slot across the
     ''' 3 Double and 8 Integer arrays takes 3 × 8 + 8 × 4 = 56 bytes. That is about 393 KB per set,
     ''' and there are two sets.
     ''' </summary>
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_x(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_y(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dx(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dy(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dr(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_drt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_acnt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_stf(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon_cnt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_active(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_x(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_y(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dx(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dy(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dr(64, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_drt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_acnt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_stf(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon_cnt(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_active(64, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_cnt(64) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_V18_108_En_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' V36 sets use a bound of 35, giving 36 slots per enemy. Unlike every other bullet set here,
     ''' they have no _stf array, so code written for the other sets cannot be copied over unchanged.
     ''' </summary>
-    Dim ch_Teki1_1_V36_Val0_0_0_x(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_0_y(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_0_dx(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_dy(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_dr(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_0_drt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_acnt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_bonbon(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_active(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_x(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_1_y(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_1_dx(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_dy(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_dr(64, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_1_drt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_acnt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_active(64, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_cnt(64) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_V36_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_V36_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' YW_V2 and BW_V2 each have four sets, _0_0_0 through _0_0_3. Each set has 40 slots per enemy,
     ''' the same shape as C_V2.
     ''' </summary>
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_x(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_y(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_dx(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_dy(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_dr(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_drt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_stf(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_active(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_1_cnt(64) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_x(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_y(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_dx(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_dy(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_dr(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_drt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_stf(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_active(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_2_cnt(64) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_x(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_y(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_dx(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_dy(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_dr(64, 39) As Double
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_drt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_stf(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_active(64, 39) As Integer
-    Dim ch_Teki1_1_YW_V2_Val0_0_3_cnt(64) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_x(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_y(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_dx(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_dy(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_dr(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_drt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_stf(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_active(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_0_cnt(64) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_x(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_y(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_dx(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_dy(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_dr(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_drt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_stf(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_active(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_1_cnt(64) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_x(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_y(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_dx(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_dy(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_dr(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_drt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_stf(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_active(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_2_cnt(64) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_x(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_y(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_dx(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_dy(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_dr(64, 39) As Double
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_drt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_acnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_stf(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_bonbon(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_bonbon_cnt(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_active(64, 39) As Integer
-    Dim ch_Teki1_1_BW_V2_Val0_0_3_cnt(64) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_2_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_x(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_y(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_dx(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_dy(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_dr(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_drt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_acnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_stf(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_active(ch_Teki1_1_MAX, ch_Teki1_1_YW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_YW_V2_Val0_0_3_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_2_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_2_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_x(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_y(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_dx(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_dy(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_dr(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Double
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_drt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_acnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_stf(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_active(ch_Teki1_1_MAX, ch_Teki1_1_BW_V2_Val0_0_3_MAX) As Integer
+    Dim ch_Teki1_1_BW_V2_Val0_0_3_cnt(ch_Teki1_1_MAX) As Integer
     Dim ch_Item1_1_Jiki1_1_Speed As Integer = 0
     Dim ch_GameOver_Scnt As Integer = 0
 
