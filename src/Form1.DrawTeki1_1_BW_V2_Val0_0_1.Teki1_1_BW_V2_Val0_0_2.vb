@@ -282,8 +282,6 @@ Partial Public Class Form1
 	'指定されたただろIDを消去する(初期化)
     Public Sub InitTeki1_1_BW_V2_Val0_0_2()
 
-        Dim k As Integer
-
 
         ' Resets all 65 parents by 40 slots. Every slot becomes inactive, so the next Put call for
         ' it goes through. x and y hold fixed values until a spawn overwrites them.
