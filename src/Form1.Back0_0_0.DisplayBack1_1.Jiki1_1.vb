@@ -14,7 +14,7 @@ Partial Public Class Form1
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_2_Px + 41, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img1, New Rectangle(New Point(ch_Back0_0_2_Px + 41, ch_Back0_0_2_Py + 28 + 35 + 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
 
-		' The right frame mirrors the left, 41 px in from the right edge of the Field_Width field.
+		' The right frame mirrors the left, 41 px in from the right edge of the field, Field_Width wide.
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35 - 720), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35 - 360), New Size(110, 360)), New Rectangle(New Point(0, 360), New Size(110, 360)), GraphicsUnit.Pixel)
 		cvs.DrawImage(Img2, New Rectangle(New Point(ch_Back0_0_2_Px - 41 + Field_Width - 110, ch_Back0_0_2_Py + 28 + 35), New Size(110, 360)), New Rectangle(New Point(0, 0), New Size(110, 360)), GraphicsUnit.Pixel)
