@@ -46,7 +46,7 @@ Partial Public Class Form1
                                 ' height, so it runs down the middle of the wide sprite.
                                 cv.DrawImage(PicShot1_2.Image, CInt(ch_Jiki1_1_Shot1_1_Px(a) - 5), CInt(ch_Jiki1_1_Shot1_1_Py(a) - 30), 10, 60)
                             End If
-                            ' The flash is drawn through a fresh Graphics with no transform, so it
+                            ' The flash is drawn through g, which has no transform, so it
                             ' is never rotated. It is placed from the ship's position, not the
                             ' shot's. With the ship at (100, 400) it covers x 95..155 and y
                             ' 366..410.

@@ -278,8 +278,8 @@ Partial Public Class Form1
                                                         , ch_Teki1_1_Py(i) + 15)) '回転の軸となる座標を指定
 
                             ' This Graphics holds the transform on its own. Every other draw here
-                            ' makes a new one with Graphics.FromImage, which starts with no
-                            ' transform, so the rotation reaches only these parts.
+                            ' goes through gw, which has no transform, so the rotation reaches
+                            ' only these parts.
                             Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
                             g.Transform = m
